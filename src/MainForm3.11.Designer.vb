@@ -1,0 +1,55 @@
+Partial Class MainForm3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ExitMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FirstSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OpenMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadWorker2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents PasteMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SecondSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RunButton As System.Windows.Forms.Button
+    Friend WithEvents CancelButton7 As System.Windows.Forms.Button
+    Friend WithEvents MainStatusStrip As System.Windows.Forms.StatusStrip
+    Friend WithEvents StatusLabelOne As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents SecondStatusStrip As System.Windows.Forms.StatusStrip
+    Friend WithEvents StatusLabelTwo As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusLabelThree As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusLabelFour As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusLabelFive As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusLabelSix As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusLabelSeven As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ViewMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ThirdSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents HelpMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SettingsMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FourthSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ZoomComboBox As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents FilterComboBox As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents FifthSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents WindowMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RecentMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UndoMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RedoMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CutMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectAllMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReloadMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CloseMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExpandMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CollapseMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoomInMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoomOutMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProfileComboBox As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents PreviewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolbarMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusBarMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LogMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HistoryMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+End Class

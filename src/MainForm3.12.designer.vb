@@ -1,0 +1,50 @@
+Partial Class MainForm3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RecordMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StopMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FirstSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PlayMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Recorder As AudioSoundRecorder.AudioSoundRecorder
+    Friend WithEvents ClearMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SettingsMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WindowMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UndoMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RedoMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasteMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SecondSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ThirdSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TrayMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VolumeTrackBar2 As System.Windows.Forms.TrackBar
+    Friend WithEvents PositionTrackBar As System.Windows.Forms.TrackBar
+    Friend WithEvents ContextMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FourthSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FifthSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ImportWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents ExportWorker2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents ToggleMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RefreshMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoomMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SixthSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ListMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GridMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DetailsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ThumbnailMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FilterMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SortMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeventhSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TagMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LabelMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,49 @@
+Partial Class MainForm3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FirstMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SecondMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ThirdMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FirstCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents SecondCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents ThirdCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents FirstTrackBar As System.Windows.Forms.TrackBar
+    Friend WithEvents FourthCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents FifthCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents SixthCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents SecondTrackBar As System.Windows.Forms.TrackBar
+    Friend WithEvents ItemsContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents FourthMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FifthMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SixthMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeventhMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EighthMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FirstSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents NinthMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TenthMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EleventhMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TwelfthMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ThirteenthMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FourteenthMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SecondSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FifteenthMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SixteenthMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeventeenthMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EighteenthMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ThirdSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FourthSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents NineteenthMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TwentiethMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TwentyFirstMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TwentySecondMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TwentyThirdMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TwentyFourthMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FifthSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TwentyFifthMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TwentySixthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SixthSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TwentySeventhMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TwentyEighthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TwentyNinthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ThirtiethMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

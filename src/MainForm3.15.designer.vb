@@ -1,0 +1,57 @@
+Partial Class MainForm3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents OpenMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileMenuSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExitMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasteMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CutMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UndoMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditMenuSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RedoMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PreviewPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents ThumbnailPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents ImagePictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents ZoomInMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoomOutMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RotateMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FlipMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CropMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResetMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LogoPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents BannerPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents IconPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents StatusPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents TitleLabel As System.Windows.Forms.Label
+    Friend WithEvents SubtitleLabel As System.Windows.Forms.Label
+    Friend WithEvents StatusLabel2 As System.Windows.Forms.Label
+    Friend WithEvents CountLabel As System.Windows.Forms.Label
+    Friend WithEvents SizeLabel As System.Windows.Forms.Label
+    Friend WithEvents DateLabel As System.Windows.Forms.Label
+    Friend WithEvents AuthorLabel As System.Windows.Forms.Label
+    Friend WithEvents PathLabel As System.Windows.Forms.Label
+    Friend WithEvents NameLabel As System.Windows.Forms.Label
+    Friend WithEvents HintLabel3 As System.Windows.Forms.Label
+    Friend WithEvents ImageContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ContextOpenItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextCloseItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ContextSaveItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextDeleteItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InfoLabel As System.Windows.Forms.Label
+    Friend WithEvents DropZoneButton As System.Windows.Forms.Button
+    Friend WithEvents BrowseButton As System.Windows.Forms.Button
+    Friend WithEvents ApplyButton3 As System.Windows.Forms.Button
+    Friend WithEvents CancelButton3 As System.Windows.Forms.Button
+    Friend WithEvents ListContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents AboutMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpMenuSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RecentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,52 @@
+Partial Class MainForm3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FileMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolsMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WindowMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExitMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SettingsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents UndoMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RedoMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CopyMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RefreshTimer2 As System.Windows.Forms.Timer
+    Friend WithEvents ZoomInMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoomOutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoomSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ResetMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResetSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PasteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CutMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FindMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReplaceMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectAllMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HistoryMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LogMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LogSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents VolumeTrackBar3 As System.Windows.Forms.TrackBar
+    Friend WithEvents BrowseButton3 As System.Windows.Forms.Button
+    Friend WithEvents CancelButton2 As System.Windows.Forms.Button
+    Friend WithEvents ClearMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FilterMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SortMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ScaleMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewDetailsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewListMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewSeparator2 As System.Windows.Forms.ToolStripSeparator
+End Class

@@ -1,0 +1,49 @@
+Partial Class MainForm3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MouseMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MouseMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MouseMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PlainMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MouseMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MouseMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PlainMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MouseMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MouseMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Separator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DragButton1 As System.Windows.Forms.Button
+    Friend WithEvents DragButton2 As System.Windows.Forms.Button
+    Friend WithEvents MouseMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MouseMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MouseMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MouseMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MouseMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator102 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MouseMenuItem13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MouseMenuItem14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MouseMenuItem15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DragLabel1 As System.Windows.Forms.Label
+    Friend WithEvents DragLabel2 As System.Windows.Forms.Label
+    Friend WithEvents MouseMenuItem16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator112 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Separator122 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MouseMenuItem17 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MouseMenuItem18 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MouseMenuItem19 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator132 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Separator142 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MainContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ClickMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator152 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ClickMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClickMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Separator162 As System.Windows.Forms.ToolStripSeparator
+End Class
