@@ -56,7 +56,7 @@ Partial Public Class ButtonGridForm
             ActionButton74.BackgroundImage = ImageResources.KeyP
             ActionButton5.BackgroundImage = ImageResources.KeyQ
             ActionButton2.BackgroundImage = ImageResources.KeyR
-            ActionButton152.BackgroundImage = ImageResources.KeyS
+            ActionButton152.BackgroundImage = ImageResources.KeySImage
             ActionButton1.BackgroundImage = ImageResources.KeyT
             ActionButton77.BackgroundImage = ImageResources.KeyU
             ActionButton242.BackgroundImage = ImageResources.KeyV

@@ -880,7 +880,7 @@ Partial Class ButtonGridForm
         'ActionButton152
         '
         Me.ActionButton152.BackColor = System.Drawing.Color.White
-        Me.ActionButton152.BackgroundImage = CType(ImageResources.KeyS, System.Drawing.Image)
+        Me.ActionButton152.BackgroundImage = CType(ImageResources.KeySImage, System.Drawing.Image)
         Me.ActionButton152.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.ActionButton152.Font = New System.Drawing.Font(UiText.ActionButton152Font, 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ActionButton152.Location = New System.Drawing.Point(199, 240)

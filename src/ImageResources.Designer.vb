@@ -151,7 +151,7 @@ Friend Module ImageResources
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property Application() As System.Drawing.Bitmap
+    Friend ReadOnly Property ApplicationImage() As System.Drawing.Bitmap
         Get
             Dim obj As Object = Manager.GetObject("application", resourceCulture)
             Return CType(obj, System.Drawing.Bitmap)
@@ -561,7 +561,7 @@ Friend Module ImageResources
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property Format() As System.Drawing.Bitmap
+    Friend ReadOnly Property FormatImage() As System.Drawing.Bitmap
         Get
             Dim obj As Object = Manager.GetObject("format", resourceCulture)
             Return CType(obj, System.Drawing.Bitmap)
@@ -1561,7 +1561,7 @@ Friend Module ImageResources
     '''<summary>
     '''  Looks up a localized resource of type System.Drawing.Bitmap.
     '''</summary>
-    Friend ReadOnly Property KeyS() As System.Drawing.Bitmap
+    Friend ReadOnly Property KeySImage() As System.Drawing.Bitmap
         Get
             Dim obj As Object = Manager.GetObject("key-S", resourceCulture)
             Return CType(obj, System.Drawing.Bitmap)

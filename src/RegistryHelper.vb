@@ -4,37 +4,37 @@ Public Class RegistryHelper
 
     Public ReadOnly Property LocalMachineKey() As RegistryKey
         Get
-            Return Registry.LocalMachine
+            Return Microsoft.Win32.Registry.LocalMachine
         End Get
     End Property
 
     Public ReadOnly Property ClassesRootKey() As RegistryKey
         Get
-            Return Registry.ClassesRoot
+            Return Microsoft.Win32.Registry.ClassesRoot
         End Get
     End Property
 
     Public ReadOnly Property CurrentUserKey() As RegistryKey
         Get
-            Return Registry.CurrentUser
+            Return Microsoft.Win32.Registry.CurrentUser
         End Get
     End Property
 
     Public ReadOnly Property UsersKey() As RegistryKey
         Get
-            Return Registry.Users
+            Return Microsoft.Win32.Registry.Users
         End Get
     End Property
 
     Public ReadOnly Property CurrentConfigKey() As RegistryKey
         Get
-            Return Registry.CurrentConfig
+            Return Microsoft.Win32.Registry.CurrentConfig
         End Get
     End Property
 
     Public ReadOnly Property DynDataKey() As RegistryKey
         Get
-            Return Registry.DynData
+            Return Microsoft.Win32.Registry.DynData
         End Get
     End Property
 
