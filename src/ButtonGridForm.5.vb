@@ -393,11 +393,11 @@ Partial Public Class ButtonGridForm
     End Sub
     Private Sub PersistOption7Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowTitleCheckBox.CheckedChanged
         RefreshCellDisplay()
-        Globals.SettingsStore.WriteSetting(UiText.OptionSetting7, OptionCheckBox11.Checked, -1, -1, -1)
+        Globals.SettingsStore.WriteSetting(UiText.OptionSetting7, ShowTitleCheckBox.Checked, -1, -1, -1)
     End Sub
     Private Sub PersistOption8Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionCheckBox14.CheckedChanged
         RefreshCellDisplay()
-        Globals.SettingsStore.WriteSetting(UiText.OptionSetting8, ShowTitleCheckBox.Checked, -1, -1, -1)
+        Globals.SettingsStore.WriteSetting(UiText.OptionSetting8, OptionCheckBox14.Checked, -1, -1, -1)
     End Sub
     Private Sub PersistOption9Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionCheckBox10.CheckedChanged
         RefreshCellDisplay()

@@ -173,16 +173,6 @@ Partial Public Class ButtonGridForm
     ''' </summary>
     Private isCaptureEnabled As Boolean = True 'State for button check.
 
-    ' Function for capturing screen button images for changing button color
-    Private Declare Function BitBlt Lib "gdi32.dll" (ByVal hdcDest As IntPtr, _
-           ByVal nXDest As Integer, _
-           ByVal nYDest As Integer, _
-           ByVal nWidth As Integer, _
-           ByVal nHeight As Integer, _
-           ByVal hdcSrc As IntPtr, _
-           ByVal nXSrc As Integer, _
-           ByVal nYSrc As Integer, _
-           ByVal dwRop As Integer) As Long
 
     ''' <summary>
     ''' Every control field below stays Nothing until InitializeComponent runs, so any code in this

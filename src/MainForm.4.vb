@@ -54,21 +54,21 @@ Partial Public Class MainForm
         SetButtonTooltip(FirstButton, 211, False)
     End Sub
 
-    Private Sub MaximizeWindow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MaximizeMenuItem.Click
+    Private Sub MaximizeWindow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetMenuItem.Click
         Me.WindowState = FormWindowState.Maximized
     End Sub
 
-    Private Sub RestoreWindow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestoreMenuItem.Click
+    Private Sub RestoreWindow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoMenuItem.Click
         Me.WindowState = FormWindowState.Normal
     End Sub
 
-    Private Sub ResetWindowSize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetSizeMenuItem.Click
+    Private Sub ResetWindowSize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RedoMenuItem.Click
         ' Fixed default window size in pixels.
         Me.Width = 524
         Me.Height = 293
     End Sub
 
-    Private Sub ShrinkWindow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShrinkMenuItem.Click
+    Private Sub ShrinkWindow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyMenuItem.Click
         Dim i As Integer
         Dim j As Integer
 
@@ -83,7 +83,7 @@ Partial Public Class MainForm
         Me.Height = j
     End Sub
 
-    Private Sub EnlargeWindow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnlargeMenuItem.Click
+    Private Sub EnlargeWindow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteMenuItem.Click
         Dim i As Integer
         Dim j As Integer
 
@@ -95,7 +95,7 @@ Partial Public Class MainForm
         Me.Height = j
     End Sub
 
-    Private Sub BrowseAndLoadFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrowseButton.Click
+    Private Sub BrowseAndLoadFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondButton.Click
         Dim r As DialogResult
 
         ' Checked again after the dialog closes because playback can start while the modal dialog
@@ -142,7 +142,7 @@ Partial Public Class MainForm
         LoadCheckStates()
     End Sub
 
-    Private Sub CloseForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseMenuItem.Click
+    Private Sub CloseForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveMenuItem.Click
         Me.Close()
     End Sub
 
@@ -334,7 +334,7 @@ Partial Public Class MainForm
         End If
         FirstTrackBar2.Value = 0
         ApplyVolumeAndTempo()
-        LoadCheckStates()
+        UpdateMenuChecks()
 
     End Sub
 
@@ -353,7 +353,7 @@ Partial Public Class MainForm
         FirstTrackBar2.Value = 0
         Globals.ChannelPans(deckIndex) = 0
         ApplyVolumeAndTempo()
-        LoadCheckStates()
+        UpdateMenuChecks()
 
     End Sub
 
@@ -372,7 +372,7 @@ Partial Public Class MainForm
         FirstTrackBar2.Value = 0
         Globals.ChannelPans(deckIndex) = 0
         ApplyVolumeAndTempo()
-        LoadCheckStates()
+        UpdateMenuChecks()
 
     End Sub
 
@@ -416,7 +416,7 @@ Partial Public Class MainForm
             ' A start silence of 30000 or more, or a negative one, is treated as no usable intro
             ' and the start marker becomes 0.
             If e.nInitialSilencePos >= 30000 Or e.nInitialSilencePos < 0 Then
-                Globals.ChannelIndexes(e.nPlayerIndex) = 0
+                Globals.ChannelIndexes(deckIndex) = 0
 
             Else
                 Globals.ChannelIndexes(deckIndex) = e.nInitialSilencePos
@@ -466,8 +466,8 @@ Partial Public Class MainForm
     Private Sub OnPlaybackEnded(ByVal sender As System.Object, ByVal e As AudioDjStudio.PlayerEventArgs) Handles AudioEngine.SoundDone
         ' History and play stats are written before UnloadTrack, which clears ChannelNames for
         ' this deck.
-        Globals.RecentHistory.AddToHistory(Globals.ChannelNames(e.nPlayerIndex), Globals.ChannelTrims(e.nPlayerIndex))
-        Globals.PlayStats.RecordPlay(Globals.ChannelNames(e.nPlayerIndex), False, Globals.ChannelTrims(e.nPlayerIndex))
+        Globals.RecentHistory.AddToHistory(Globals.ChannelNames(deckIndex), Globals.ChannelTrims(deckIndex))
+        Globals.PlayStats.RecordPlay(Globals.ChannelNames(deckIndex), False, Globals.ChannelTrims(deckIndex))
 
         If ImportMenuItem.Checked Then
             UnloadTrack()
@@ -653,7 +653,7 @@ Partial Public Class MainForm
     Private Sub UnloadTrack()
         ' The graphics window for this deck is closed before its sound is released.
         NotifyCdgClose()
-        AudioEngine.CloseSound(deckIndex)
+        AudioEngine.CloseSound(0)
 
         ' -1 means not set, unlike -2, which means detection is pending.
         Globals.ChannelIndexes(deckIndex) = -1

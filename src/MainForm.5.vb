@@ -423,7 +423,7 @@ Partial Public Class MainForm
 
 #Region "Display"
 
-    Private Sub RefreshDisplay(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisplayTimer.Tick
+    Private Sub RefreshDisplay(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaybackTimer.Tick
         ' Runs first so every derived value below reflects this tick's position.
         UpdatePositionState()
         Dim HasTrack As Boolean = HasCurrentEntry()
@@ -792,20 +792,20 @@ Partial Public Class MainForm
 #Region "Handlers"
 
     ''' <summary>
-    ''' Bound to MessageTimer.Tick; each tick processes pending mini player messages.
+    ''' Bound to UpdateTimer.Tick; each tick processes pending mini player messages.
     ''' </summary>
-    Private Sub HandleStartMarkClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MessageTimer.Tick
+    Private Sub HandleStartMarkClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateTimer.Tick
         ProcessMiniPlayerMessages()
     End Sub
 
     ''' <summary>
-    ''' Bound to OutputDeviceButton.Click.
+    ''' Bound to NinthButton2.Click.
     ''' </summary>
-    Private Sub HandleEndMarkClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutputDeviceButton.Click
+    Private Sub HandleEndMarkClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NinthButton2.Click
         CycleOutputDevice()
     End Sub
 
-    Private Sub AddToPlaylistClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddToPlaylistButton.Click
+    Private Sub AddToPlaylistClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeventhButton2.Click
 
         ' Refused while playing. This check comes before the empty-deck check.
         If AudioEngine.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING Then
@@ -826,7 +826,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub InsertIntoListClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertIntoListButton.Click
+    Private Sub InsertIntoListClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstButton.Click
 
         ' The free mini player is checked first, so an empty deck with no free player reports the
         ' missing player.
@@ -849,10 +849,10 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Bound to UnloadTrackButton.Click. An empty deck is ignored, and a playing one is never
+    ''' Bound to EleventhButton.Click. An empty deck is ignored, and a playing one is never
     ''' unloaded.
     ''' </summary>
-    Private Sub ShowDetailsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnloadTrackButton.Click
+    Private Sub ShowDetailsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EleventhButton.Click
 
         If HasCurrentEntry() = True Then
             If AudioEngine.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING Then

@@ -3,7 +3,7 @@ Imports AudioDjStudio
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub PlayButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles NextTrackButton.Click
+    Private Sub PlayButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles EighthButton2.Click
         ' Only player 0's status gates the request. deckNumber is sent as text so the receiver
         ' knows which deck asked, and the remaining fields are left empty.
         If (AudioEngine.GetPlayerStatus(0) = enumPlayerStatus.PLAYER_STATUS_PLAYING) Then
@@ -13,11 +13,11 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub StopButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles PlayEntryButton.Click
+    Private Sub StopButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles ThirdButton2.Click
         PlayCurrentEntry()
     End Sub
 
-    Private Sub ForwardDeckEvent(ByVal sender As Object, ByVal e As EventArgs) Handles BrowseButton.Click
+    Private Sub ForwardDeckEvent(ByVal sender As Object, ByVal e As EventArgs) Handles ExportMenuItem.Click
         BrowseAndLoadFile(sender, e)
     End Sub
 
@@ -34,7 +34,7 @@ Partial Public Class MainForm
         ApplyVolumeAndTempo()
     End Sub
 
-    Private Sub ToggleLoopClick(ByVal sender As Object, ByVal e As EventArgs) Handles PlayPauseButton.Click
+    Private Sub ToggleLoopClick(ByVal sender As Object, ByVal e As EventArgs) Handles TertiaryDropButton.Click
         TogglePlayPause()
     End Sub
 
@@ -63,7 +63,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub RewindProgressClick(ByVal sender As Object, ByVal e As EventArgs) Handles RewindButton.Click
+    Private Sub RewindProgressClick(ByVal sender As Object, ByVal e As EventArgs) Handles SecondaryDropButton.Click
         If Not HasCurrentEntry() Then
             Exit Sub
         End If
@@ -71,15 +71,15 @@ Partial Public Class MainForm
         SeekTo(0)
     End Sub
 
-    Private Sub CueButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles StartMarkerButton.Click
+    Private Sub CueButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles PrimaryDropButton.Click
         SeekToStartMarker()
     End Sub
 
-    Private Sub MarkerButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles EndMarkerButton.Click
+    Private Sub MarkerButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles SixthButton.Click
         SeekToEndMarker()
     End Sub
 
-    Private Sub ResetTrackClick(ByVal sender As Object, ByVal e As EventArgs) Handles RangeEndButton.Click
+    Private Sub ResetTrackClick(ByVal sender As Object, ByVal e As EventArgs) Handles TenthButton2.Click
         SeekToRangeEnd()
     End Sub
 
@@ -124,7 +124,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub DeckLabelMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NudgeBackLabel.MouseUp
+    Private Sub DeckLabelMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles FourthButton.MouseUp
         ' The right button moves the position only on an enabled channel; otherwise it reports the
         ' deck one-based. The left button toggles enabled, and other buttons do nothing.
         If (e.Button = System.Windows.Forms.MouseButtons.Right) Then
@@ -141,7 +141,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub OtherDeckLabelMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NudgeForwardLabel.MouseUp
+    Private Sub OtherDeckLabelMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles FifthButton.MouseUp
         ' Same rule as the back label, moving by VolumeStep.
         If (e.Button = System.Windows.Forms.MouseButtons.Right) Then
             If (Globals.ChannelsEnabled(deckIndex)) Then
@@ -157,20 +157,22 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub SetActiveDeckMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DeckPanel.MouseDown
+    Private Sub SetActiveDeckMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DropLabel.MouseDown, NinthButton2.MouseDown
         ' Pressing any mouse button on the panel makes this deck the selected channel.
         Globals.SelectedChannel = deckNumber
+        ' The shared device menu is rebuilt with this deck's handler before the output button opens it.
+        If sender Is NinthButton2 Then RefreshOutputDevices()
     End Sub
 
-    Private Sub VolumeMinClick(ByVal sender As Object, ByVal e As EventArgs) Handles VolumeMinMenuItem.Click
+    Private Sub VolumeMinClick(ByVal sender As Object, ByVal e As EventArgs) Handles ContextPlayMenuItem.Click
         SecondTrackBar2.Value = SecondTrackBar2.Minimum
     End Sub
 
-    Private Sub VolumeMaxClick(ByVal sender As Object, ByVal e As EventArgs) Handles VolumeMaxMenuItem.Click
+    Private Sub VolumeMaxClick(ByVal sender As Object, ByVal e As EventArgs) Handles ContextQueueMenuItem.Click
         SecondTrackBar2.Value = SecondTrackBar2.Maximum
     End Sub
 
-    Private Sub VolumeUpClick(ByVal sender As Object, ByVal e As EventArgs) Handles VolumeUpMenuItem.Click
+    Private Sub VolumeUpClick(ByVal sender As Object, ByVal e As EventArgs) Handles ContextRemoveMenuItem.Click
         Dim newValue As Integer
 
         newValue = SecondTrackBar2.Value
@@ -183,7 +185,7 @@ Partial Public Class MainForm
         SecondTrackBar2.Value = newValue
     End Sub
 
-    Private Sub VolumeDownClick(ByVal sender As Object, ByVal e As EventArgs) Handles VolumeDownMenuItem.Click
+    Private Sub VolumeDownClick(ByVal sender As Object, ByVal e As EventArgs) Handles ContextInfoMenuItem.Click
         Dim newValue As Integer
 
         newValue = SecondTrackBar2.Value
@@ -195,11 +197,11 @@ Partial Public Class MainForm
         SecondTrackBar2.Value = newValue
     End Sub
 
-    Private Sub SyncOnClick(ByVal sender As Object, ByVal e As EventArgs) Handles SetStartMarkerMenuItem.Click
+    Private Sub SyncOnClick(ByVal sender As Object, ByVal e As EventArgs) Handles PlaylistAddMenuItem.Click
         SetStartMarker(True)
     End Sub
 
-    Private Sub LoadCueTrackClick(ByVal sender As Object, ByVal e As EventArgs) Handles SetStartPositionMenuItem.Click
+    Private Sub LoadCueTrackClick(ByVal sender As Object, ByVal e As EventArgs) Handles PlaylistSortMenuItem.Click
         ' The start position goes at the last clicked position only while that value is zero or
         ' more and the channel is enabled; otherwise it goes at ChannelTrims. VB's And evaluates
         ' both operands.
@@ -210,15 +212,15 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub LoadCurrentTrackClick(ByVal sender As Object, ByVal e As EventArgs) Handles StartAtDeckMenuItem.Click
-        SetStartPosition(deckIndex)
+    Private Sub LoadCurrentTrackClick(ByVal sender As Object, ByVal e As EventArgs) Handles PlaylistShuffleMenuItem.Click
+        SetStartPosition(0)
     End Sub
 
-    Private Sub UnloadTrackClick(ByVal sender As Object, ByVal e As EventArgs) Handles ClearStartMarkerMenuItem.Click
+    Private Sub UnloadTrackClick(ByVal sender As Object, ByVal e As EventArgs) Handles HelpMenuItem.Click
         ClearStartMarker()
     End Sub
 
-    Private Sub LoadTrackAltClick(ByVal sender As Object, ByVal e As EventArgs) Handles SetEndPositionMenuItem.Click
+    Private Sub LoadTrackAltClick(ByVal sender As Object, ByVal e As EventArgs) Handles AboutMenuItem.Click
         ' The end position uses the same choice as the start position.
         If (Globals.ChannelDurations(deckIndex) >= 0 And Globals.ChannelsEnabled(deckIndex)) Then
             SetEndPosition(Globals.ChannelDurations(deckIndex))
@@ -227,15 +229,15 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub ClearTrackClick(ByVal sender As Object, ByVal e As EventArgs) Handles ClearEndMarkerMenuItem.Click
+    Private Sub ClearTrackClick(ByVal sender As Object, ByVal e As EventArgs) Handles SettingsMenuItem.Click
         ClearEndMarker()
     End Sub
 
-    Private Sub PlayAfterLoadClick(ByVal sender As Object, ByVal e As EventArgs) Handles SetEndMarkerMenuItem.Click
+    Private Sub PlayAfterLoadClick(ByVal sender As Object, ByVal e As EventArgs) Handles LogMenuItem.Click
         SetEndMarker(True)
     End Sub
 
-    Private Sub LoadTrackToMixerClick(ByVal sender As Object, ByVal e As EventArgs) Handles SetRangeStartMenuItem.Click
+    Private Sub LoadTrackToMixerClick(ByVal sender As Object, ByVal e As EventArgs) Handles WindowMenuItem.Click
         ' The range start uses the same choice as the start position.
         If (Globals.ChannelDurations(deckIndex) >= 0 And Globals.ChannelsEnabled(deckIndex)) Then
             SetRangeStart(Globals.ChannelDurations(deckIndex))
@@ -244,13 +246,13 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub LoadEndTrackClick(ByVal sender As Object, ByVal e As EventArgs) Handles RangeStartAtEndMenuItem.Click
+    Private Sub LoadEndTrackClick(ByVal sender As Object, ByVal e As EventArgs) Handles CloseMenuItem.Click
         ' ChannelPitches is the value the bar's right edge maps to when seeking by click, so the
         ' range starts at that end.
         SetRangeStart(Globals.ChannelPitches(deckIndex))
     End Sub
 
-    Private Sub ApplyTrackClick(ByVal sender As Object, ByVal e As EventArgs) Handles ClearRangeMarkerMenuItem.Click
+    Private Sub ApplyTrackClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExitMenuItem.Click
         ClearRangeMarker()
     End Sub
 
@@ -281,21 +283,21 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub PitchMinClick(ByVal sender As Object, ByVal e As EventArgs) Handles PitchMinMenuItem.Click
+    Private Sub PitchMinClick(ByVal sender As Object, ByVal e As EventArgs) Handles OpenMenuItem2.Click
         FirstTrackBar2.Value = FirstTrackBar2.Minimum
     End Sub
 
-    Private Sub PitchResetClick(ByVal sender As Object, ByVal e As EventArgs) Handles PitchResetMenuItem.Click
+    Private Sub PitchResetClick(ByVal sender As Object, ByVal e As EventArgs) Handles OptionsMenuItem.Click
         ' Zero must lie within the slider's Minimum..Maximum, or setting Value throws. The mode
         ' methods below rely on the same rule.
         FirstTrackBar2.Value = 0
     End Sub
 
-    Private Sub PitchMaxClick(ByVal sender As Object, ByVal e As EventArgs) Handles PitchMaxMenuItem.Click
+    Private Sub PitchMaxClick(ByVal sender As Object, ByVal e As EventArgs) Handles PlayMenuItem.Click
         FirstTrackBar2.Value = FirstTrackBar2.Maximum
     End Sub
 
-    Private Sub PitchUpClick(ByVal sender As Object, ByVal e As EventArgs) Handles PitchUpMenuItem.Click
+    Private Sub PitchUpClick(ByVal sender As Object, ByVal e As EventArgs) Handles StopMenuItem.Click
         Dim newValue As Integer = FirstTrackBar2.Value + 10
         If (newValue > FirstTrackBar2.Maximum) Then
             newValue = FirstTrackBar2.Maximum
@@ -303,7 +305,7 @@ Partial Public Class MainForm
         FirstTrackBar2.Value = newValue
     End Sub
 
-    Private Sub PitchDownClick(ByVal sender As Object, ByVal e As EventArgs) Handles PitchDownMenuItem.Click
+    Private Sub PitchDownClick(ByVal sender As Object, ByVal e As EventArgs) Handles PauseMenuItem.Click
         Dim newValue As Integer = FirstTrackBar2.Value - 10
         If (newValue < FirstTrackBar2.Minimum) Then
             newValue = FirstTrackBar2.Minimum
@@ -311,26 +313,26 @@ Partial Public Class MainForm
         FirstTrackBar2.Value = newValue
     End Sub
 
-    Private Sub ClearTempoModeClick(ByVal sender As Object, ByVal e As EventArgs) Handles ClearModeMenuItem.Click
+    Private Sub ClearTempoModeClick(ByVal sender As Object, ByVal e As EventArgs) Handles NoneLevelMenuItem.Click
         ClearModes()
     End Sub
 
-    Private Sub TempoModeChecked(ByVal sender As Object, ByVal e As EventArgs) Handles TempoModeMenuItem.Click
+    Private Sub TempoModeChecked(ByVal sender As Object, ByVal e As EventArgs) Handles FirstChannelMenuItem.Click
         ThirdCheckBox2.Checked = True
         ApplyTempoMode()
     End Sub
 
-    Private Sub PitchModeChecked(ByVal sender As Object, ByVal e As EventArgs) Handles PitchModeMenuItem.Click
+    Private Sub PitchModeChecked(ByVal sender As Object, ByVal e As EventArgs) Handles SecondChannelMenuItem.Click
         SecondCheckBox2.Checked = True
         ApplyPitchMode()
     End Sub
 
-    Private Sub RateModeChecked(ByVal sender As Object, ByVal e As EventArgs) Handles RateModeMenuItem.Click
+    Private Sub RateModeChecked(ByVal sender As Object, ByVal e As EventArgs) Handles ThirdChannelMenuItem.Click
         FirstCheckBox2.Checked = True
         ApplyRateMode()
     End Sub
 
-    Private Sub CycleModeClick(ByVal sender As Object, ByVal e As EventArgs) Handles CycleModeMenuItem.Click
+    Private Sub CycleModeClick(ByVal sender As Object, ByVal e As EventArgs) Handles RepeatMenuItem.Click
         ' Modes cycle tempo, pitch, rate, none, then back to tempo. The first checked box in that
         ' order decides the next mode.
         If (ThirdCheckBox2.Checked) Then
@@ -347,27 +349,27 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub LoopLength4Click(ByVal sender As Object, ByVal e As EventArgs) Handles LoopLength4MenuItem.Click
+    Private Sub LoopLength4Click(ByVal sender As Object, ByVal e As EventArgs) Handles Level4MenuItem.Click
         ApplyLoopLength(4)
     End Sub
 
-    Private Sub LoopLength8Click(ByVal sender As Object, ByVal e As EventArgs) Handles LoopLength8MenuItem.Click
+    Private Sub LoopLength8Click(ByVal sender As Object, ByVal e As EventArgs) Handles Level8MenuItem.Click
         ApplyLoopLength(8)
     End Sub
 
-    Private Sub LoopLength16Click(ByVal sender As Object, ByVal e As EventArgs) Handles LoopLength16MenuItem.Click
+    Private Sub LoopLength16Click(ByVal sender As Object, ByVal e As EventArgs) Handles Level16MenuItem.Click
         ApplyLoopLength(16)
     End Sub
 
-    Private Sub LoopLength32Click(ByVal sender As Object, ByVal e As EventArgs) Handles LoopLength32MenuItem.Click
+    Private Sub LoopLength32Click(ByVal sender As Object, ByVal e As EventArgs) Handles Level32MenuItem.Click
         ApplyLoopLength(32)
     End Sub
 
-    Private Sub LoopLength50Click(ByVal sender As Object, ByVal e As EventArgs) Handles LoopLength50MenuItem.Click
+    Private Sub LoopLength50Click(ByVal sender As Object, ByVal e As EventArgs) Handles DefaultLevelMenuItem.Click
         ApplyLoopLength(50)
     End Sub
 
-    Private Sub LoopLengthChanged(ByVal sender As Object, ByVal e As EventArgs) Handles LoopLengthButton.Click
+    Private Sub LoopLengthChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CloseMenuItem2.Click
         ' Lengths cycle 4, 8, 16, 32, 50 and back to 4. Any other stored value leaves the length
         ' unchanged.
         If (Globals.ChannelVolumes(deckIndex) = 4) Then
@@ -520,7 +522,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub DropOnZone01(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget01.DragDrop
+    Private Sub DropOnZone01(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FirstButton.DragDrop
         ' While no list, the history list or the suggest list is active, the selection in the
         ' current tab's playlist view is cleared before the drop loads. HandleDrop then sets
         ' ActiveList to None. Every drop zone below follows the same steps.
@@ -530,26 +532,26 @@ Partial Public Class MainForm
         HandleDrop(sender, e)
     End Sub
 
-    Private Sub DragOverZone01(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget01.DragEnter
+    Private Sub DragOverZone01(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FirstButton.DragEnter
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DragOverZone02(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget01.DragOver
+    Private Sub DragOverZone02(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FirstButton.DragOver
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DropOnZone02(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget02.DragDrop
+    Private Sub DropOnZone02(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SecondButton.DragDrop
         If (Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest) Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
 
-    Private Sub DragOverZone03(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget02.DragEnter
+    Private Sub DragOverZone03(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SecondButton.DragEnter
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DragOverZone04(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget02.DragOver
+    Private Sub DragOverZone04(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SecondButton.DragOver
         UpdateDragEffect(e)
     End Sub
 
@@ -561,18 +563,18 @@ Partial Public Class MainForm
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DropOnZone03(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget03.DragDrop
+    Private Sub DropOnZone03(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ThirdButton2.DragDrop
         If (Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest) Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
 
-    Private Sub DragOverZone07(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget03.DragEnter
+    Private Sub DragOverZone07(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ThirdButton2.DragEnter
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DragOverZone08(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget03.DragOver
+    Private Sub DragOverZone08(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ThirdButton2.DragOver
         UpdateDragEffect(e)
     End Sub
 
@@ -587,171 +589,171 @@ Partial Public Class MainForm
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DragEffectFromBaseArgs(ByVal sender As Object, ByVal e As EventArgs) Handles SecondTrackBar2.Enter
+    Private Sub DragEffectFromBaseArgs(ByVal sender As Object, ByVal e As EventArgs) Handles SecondTrackBar2.DragEnter
         Dim dragArgs As System.Windows.Forms.DragEventArgs = TryCast(e, System.Windows.Forms.DragEventArgs)
         If (dragArgs IsNot Nothing) Then
             UpdateDragEffect(dragArgs)
         End If
     End Sub
 
-    Private Sub DropOnZone05(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget05.DragDrop
+    Private Sub DropOnZone05(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FourthButton.DragDrop
         If (Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest) Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
 
-    Private Sub DragOverZone10(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget05.DragEnter
+    Private Sub DragOverZone10(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FourthButton.DragEnter
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DragOverZone11(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget05.DragOver
+    Private Sub DragOverZone11(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FourthButton.DragOver
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DropOnZone06(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget06.DragDrop
+    Private Sub DropOnZone06(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FifthButton.DragDrop
         If (Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest) Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
 
-    Private Sub DragOverZone12(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget06.DragEnter
+    Private Sub DragOverZone12(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FifthButton.DragEnter
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DragOverZone13(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget06.DragOver
+    Private Sub DragOverZone13(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FifthButton.DragOver
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DropOnZone07(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget07.DragDrop
+    Private Sub DropOnZone07(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TitleLabel.DragDrop
         If (Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest) Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
 
-    Private Sub DragOverZone14(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget07.DragEnter
+    Private Sub DragOverZone14(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TitleLabel.DragEnter
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DragOverZone15(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget07.DragOver
+    Private Sub DragOverZone15(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TitleLabel.DragOver
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DropOnZone08(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget08.DragDrop
+    Private Sub DropOnZone08(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FirstTrackBar2.DragDrop
         If (Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest) Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
 
-    Private Sub DragOverZone16(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget08.DragEnter
+    Private Sub DragOverZone16(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FirstTrackBar2.DragEnter
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DragOverZone17(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget08.DragOver
+    Private Sub DragOverZone17(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FirstTrackBar2.DragOver
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DropOnZone09(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget09.DragDrop
+    Private Sub DropOnZone09(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FirstCheckBox2.DragDrop
         If (Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest) Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
 
-    Private Sub DragOverZone18(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget09.DragEnter
+    Private Sub DragOverZone18(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FirstCheckBox2.DragEnter
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DragOverZone19(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget09.DragOver
+    Private Sub DragOverZone19(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FirstCheckBox2.DragOver
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DropOnZone10(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget10.DragDrop
+    Private Sub DropOnZone10(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SecondCheckBox2.DragDrop
         If (Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest) Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
 
-    Private Sub DragOverZone20(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget10.DragEnter
+    Private Sub DragOverZone20(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SecondCheckBox2.DragEnter
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DragOverZone21(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget10.DragOver
+    Private Sub DragOverZone21(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SecondCheckBox2.DragOver
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DropOnZone11(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget11.DragDrop
+    Private Sub DropOnZone11(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ThirdCheckBox2.DragDrop
         If (Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest) Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
 
-    Private Sub DragOverZone22(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget11.DragEnter
+    Private Sub DragOverZone22(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ThirdCheckBox2.DragEnter
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DragOverZone23(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget11.DragOver
+    Private Sub DragOverZone23(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ThirdCheckBox2.DragOver
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DropOnZone12(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget12.DragDrop
+    Private Sub DropOnZone12(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles CaptionLabel.DragDrop
         If (Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest) Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
 
-    Private Sub DragOverZone24(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget12.DragEnter
+    Private Sub DragOverZone24(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles CaptionLabel.DragEnter
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DragOverZone25(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget12.DragOver
+    Private Sub DragOverZone25(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles CaptionLabel.DragOver
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DropOnZone13(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DeckPanel.DragDrop
+    Private Sub DropOnZone13(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropLabel.DragDrop
         If (Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest) Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
 
-    Private Sub DragOverZone26(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DeckPanel.DragEnter
+    Private Sub DragOverZone26(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropLabel.DragEnter
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DragOverZone27(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DeckPanel.DragOver
+    Private Sub DragOverZone27(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropLabel.DragOver
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DropOnZone14(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget14.DragDrop
+    Private Sub DropOnZone14(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SixthButton.DragDrop
         If (Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest) Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
 
-    Private Sub DragOverZone28(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget14.DragEnter
+    Private Sub DragOverZone28(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SixthButton.DragEnter
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DragOverZone29(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropTarget14.DragOver
+    Private Sub DragOverZone29(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SixthButton.DragOver
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub DropOnZone15(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles RewindButton.DragDrop
+    Private Sub DropOnZone15(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SecondaryDropButton.DragDrop
         If (Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest) Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
 
-    Private Sub DragOverZone30(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles RewindButton.DragEnter
+    Private Sub DragOverZone30(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SecondaryDropButton.DragEnter
         UpdateDragEffect(e)
     End Sub
 

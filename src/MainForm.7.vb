@@ -8,7 +8,7 @@ Partial Public Class MainForm
     ''' move, so the allowed effect is recomputed the whole time the pointer stays over the control,
     ''' not just once on entry.
     ''' </summary>
-    Private Sub ForwardDragEvent01(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᡖᙄ.DragOver
+    Private Sub ForwardDragEvent01(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SecondaryDropButton.DragOver
         UpdateDragEffect(e)
     End Sub
     ''' <summary>
@@ -16,7 +16,7 @@ Partial Public Class MainForm
     ''' views first, then passes the drop on. The same body is repeated for each control below, so
     ''' any change to the rule has to be made in every copy.
     ''' </summary>
-    Private Sub ClearSelectionDragEvent01(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles gpa.DragDrop
+    Private Sub ClearSelectionDragEvent01(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ThirdLabel.DragDrop
         ' The test uses Or rather than OrElse, so all three comparisons always run. That costs
         ' nothing here because they are plain value checks. Only None, History and Suggest lead to
         ' a clear; any other active list keeps its selection through the drop.
@@ -35,18 +35,18 @@ Partial Public Class MainForm
     ''' Windows Forms raises DragDrop only when the effect last set during DragEnter or DragOver is
     ''' not None. UpdateDragEffect therefore decides whether the drop handlers below run at all.
     ''' </summary>
-    Private Sub ForwardDragEvent02(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles gpa.DragEnter
+    Private Sub ForwardDragEvent02(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ThirdLabel.DragEnter
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent03(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles gpa.DragOver
+    Private Sub ForwardDragEvent03(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ThirdLabel.DragOver
         UpdateDragEffect(e)
     End Sub
 
     ''' <summary>
-    ''' Same clear-then-drop order as the handler for gpa. Moving HandleDrop above the clear would
+    ''' Same clear-then-drop order as the handler for FirstButton. Moving HandleDrop above the clear would
     ''' let it see the old selection.
     ''' </summary>
-    Private Sub ClearSelectionDragEvent02(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles gov.DragDrop
+    Private Sub ClearSelectionDragEvent02(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ContainerPanel.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
@@ -54,10 +54,10 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub ForwardDragEvent04(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles gov.DragEnter
+    Private Sub ForwardDragEvent04(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ContainerPanel.DragEnter
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent05(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles gov.DragOver
+    Private Sub ForwardDragEvent05(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ContainerPanel.DragOver
         UpdateDragEffect(e)
     End Sub
 
@@ -66,164 +66,164 @@ Partial Public Class MainForm
     ''' Same rule as above. The view on the selected tab is cleared, whichever control takes the
     ''' drop.
     ''' </summary>
-    Private Sub ClearSelectionDragEvent03(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles goy.DragDrop
+    Private Sub ClearSelectionDragEvent03(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FourthLabel2.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
-    Private Sub ForwardDragEvent06(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles goy.DragEnter
+    Private Sub ForwardDragEvent06(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FourthLabel2.DragEnter
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent07(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles goy.DragOver
+    Private Sub ForwardDragEvent07(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FourthLabel2.DragOver
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent08(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles gos.DragEnter
+    Private Sub ForwardDragEvent08(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FifthLabel2.DragEnter
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent09(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles gos.DragOver
+    Private Sub ForwardDragEvent09(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FifthLabel2.DragOver
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent10(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles got.DragEnter
+    Private Sub ForwardDragEvent10(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SeventhButton2.DragEnter
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent11(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles got.DragOver
+    Private Sub ForwardDragEvent11(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SeventhButton2.DragOver
         UpdateDragEffect(e)
     End Sub
-    Private Sub ClearSelectionDragEvent04(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᠰᙄ.DragDrop
+    Private Sub ClearSelectionDragEvent04(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles EighthButton2.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
-    Private Sub ForwardDragEvent12(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᠰᙄ.DragEnter
+    Private Sub ForwardDragEvent12(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles EighthButton2.DragEnter
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent13(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᠰᙄ.DragOver
+    Private Sub ForwardDragEvent13(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles EighthButton2.DragOver
         UpdateDragEffect(e)
     End Sub
     ''' <summary>
     ''' Same rule as above. Drops on this control also clear the selected tab's view when the active
     ''' list is None, History or Suggest.
     ''' </summary>
-    Private Sub ClearSelectionDragEvent05(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles goz.DragDrop
+    Private Sub ClearSelectionDragEvent05(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles NinthButton2.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
-    Private Sub ForwardDragEvent14(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles goz.DragEnter
+    Private Sub ForwardDragEvent14(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles NinthButton2.DragEnter
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent15(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles goz.DragOver
+    Private Sub ForwardDragEvent15(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles NinthButton2.DragOver
         UpdateDragEffect(e)
     End Sub
-    Private Sub ClearSelectionDragEvent06(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᠤᙄ.DragDrop
+    Private Sub ClearSelectionDragEvent06(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TenthButton2.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
-    Private Sub ForwardDragEvent16(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᠤᙄ.DragEnter
+    Private Sub ForwardDragEvent16(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TenthButton2.DragEnter
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent17(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᠤᙄ.DragOver
+    Private Sub ForwardDragEvent17(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TenthButton2.DragOver
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent18(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ដᙄ.DragEnter
+    Private Sub ForwardDragEvent18(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SixthLabel2.DragEnter
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent19(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ដᙄ.DragOver
+    Private Sub ForwardDragEvent19(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SixthLabel2.DragOver
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent20(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᝰᙄ.DragEnter
+    Private Sub ForwardDragEvent20(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SeventhLabel2.DragEnter
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent21(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᝰᙄ.DragOver
+    Private Sub ForwardDragEvent21(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SeventhLabel2.DragOver
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent22(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ងᙄ.DragEnter
+    Private Sub ForwardDragEvent22(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles EleventhButton.DragEnter
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent23(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ងᙄ.DragOver
+    Private Sub ForwardDragEvent23(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles EleventhButton.DragOver
         UpdateDragEffect(e)
     End Sub
     ''' <summary>
     ''' Same rule as above. HandleDrop receives this control as sender.
     ''' </summary>
-    Private Sub ClearSelectionDragEvent07(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles goq.DragDrop
+    Private Sub ClearSelectionDragEvent07(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PrimaryDropButton.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
-    Private Sub ForwardDragEvent24(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles goq.DragEnter
+    Private Sub ForwardDragEvent24(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PrimaryDropButton.DragEnter
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent25(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles goq.DragOver
+    Private Sub ForwardDragEvent25(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PrimaryDropButton.DragOver
         UpdateDragEffect(e)
     End Sub
-    Private Sub ClearSelectionDragEvent08(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles gor.DragDrop
+    Private Sub ClearSelectionDragEvent08(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TertiaryDropButton.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
-    Private Sub ForwardDragEvent26(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles gor.DragEnter
+    Private Sub ForwardDragEvent26(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TertiaryDropButton.DragEnter
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent27(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles gor.DragOver
+    Private Sub ForwardDragEvent27(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TertiaryDropButton.DragOver
         UpdateDragEffect(e)
     End Sub
-    Private Sub ClearSelectionDragEvent09(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᡊᙄ.DragDrop
+    Private Sub ClearSelectionDragEvent09(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropHintLabel.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
-    Private Sub ForwardDragEvent28(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᡊᙄ.DragEnter
+    Private Sub ForwardDragEvent28(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropHintLabel.DragEnter
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent29(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᡊᙄ.DragOver
+    Private Sub ForwardDragEvent29(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropHintLabel.DragOver
         UpdateDragEffect(e)
     End Sub
-    Private Sub ClearSelectionDragEvent10(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᡰᙘ.DragDrop
+    Private Sub ClearSelectionDragEvent10(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropStatusLabel.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
-    Private Sub ForwardDragEvent30(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᡰᙘ.DragEnter
+    Private Sub ForwardDragEvent30(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropStatusLabel.DragEnter
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent31(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᡰᙘ.DragOver
+    Private Sub ForwardDragEvent31(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropStatusLabel.DragOver
         UpdateDragEffect(e)
     End Sub
-    Private Sub ClearSelectionDragEvent11(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles gos.DragDrop
+    Private Sub ClearSelectionDragEvent11(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles FifthLabel2.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
-    Private Sub ClearSelectionDragEvent12(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles got.DragDrop
+    Private Sub ClearSelectionDragEvent12(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SeventhButton2.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
-    Private Sub ClearSelectionDragEvent13(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ងᙄ.DragDrop
+    Private Sub ClearSelectionDragEvent13(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles EleventhButton.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
-    Private Sub ClearSelectionDragEvent14(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᝰᙄ.DragDrop
+    Private Sub ClearSelectionDragEvent14(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SeventhLabel2.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
-    Private Sub ClearSelectionDragEvent15(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ដᙄ.DragDrop
+    Private Sub ClearSelectionDragEvent15(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles SixthLabel2.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
@@ -234,7 +234,7 @@ Partial Public Class MainForm
     ''' DragEnter and DragOver are not handled in this region, so whether a drop reaches it depends
     ''' on the effect set elsewhere.
     ''' </summary>
-    Private Sub ClearSelectionDragEvent16(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᠬᙘ.DragDrop
+    Private Sub ClearSelectionDragEvent16(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PlaybackProgressBar.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
@@ -244,35 +244,35 @@ Partial Public Class MainForm
     ''' Same clear-then-drop order. The DragEnter and DragOver forwarders for this control follow
     ''' below.
     ''' </summary>
-    Private Sub ClearSelectionDragEvent17(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᣠᙆ.DragDrop
+    Private Sub ClearSelectionDragEvent17(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TrackTitleLabel.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
 
-    Private Sub ForwardDragEvent32(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᣠᙆ.DragEnter
+    Private Sub ForwardDragEvent32(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TrackTitleLabel.DragEnter
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent33(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᣠᙆ.DragOver
+    Private Sub ForwardDragEvent33(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TrackTitleLabel.DragOver
         UpdateDragEffect(e)
     End Sub
 
     ''' <summary>
     ''' Same clear-then-drop order for the last drop target in this region.
     ''' </summary>
-    Private Sub ClearSelectionDragEvent18(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᣦᙆ.DragDrop
+    Private Sub ClearSelectionDragEvent18(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MainGroupBox.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
 
-    Private Sub ForwardDragEvent34(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᣦᙆ.DragEnter
+    Private Sub ForwardDragEvent34(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MainGroupBox.DragEnter
         UpdateDragEffect(e)
     End Sub
 
-    Private Sub ForwardDragEvent35(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ᣦᙆ.DragOver
+    Private Sub ForwardDragEvent35(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MainGroupBox.DragOver
         UpdateDragEffect(e)
     End Sub
 #End Region

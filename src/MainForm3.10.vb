@@ -221,7 +221,7 @@ Partial Public Class MainForm3
         ' Val returns a Double that is rounded into the Integer. An empty or non-numeric setting
         ' gives 0.
         value = Val(Globals.SettingsStore.ReadSetting(UiText.SetValueSourceKey, -1, -1, -1))
-        Globals.SettingsStore.ToggleSetting(UiText.SetValueTargetKey, value, -1)
+        Globals.SettingsStore.WriteSetting(UiText.SetValueTargetKey, value, -1, -1, -1)
         DisplayList()
     End Sub
 
@@ -681,9 +681,8 @@ Partial Public Class MainForm3
                 For entryIndex = 0 To entries.GetUpperBound(0)
                     If Len(Trim(entries(entryIndex))) > 0 Then
                         Globals.ListViewHelper.AddBlankRow(Globals.PlaylistViews(listIndex))
-                        ' The row is addressed by entryIndex. This relies on the list being empty
-                        ' before loading, so that the appended rows line up with the entries.
-                        Globals.PlaylistViews(listIndex).Items(entryIndex).SubItems(1).Text = entries(entryIndex)
+                        ' The entry goes into the row just appended, so blank entries leave no gaps.
+                        Globals.PlaylistViews(listIndex).Items(Globals.PlaylistViews(listIndex).Items.Count - 1).SubItems(1).Text = entries(entryIndex)
 
                     End If
                 Next entryIndex
@@ -703,6 +702,72 @@ Partial Public Class MainForm3
         For listIndex = 0 To Globals.PlaylistViews.GetUpperBound(0)
             LoadListFromSetting(listIndex)
         Next listIndex
+    End Sub
+
+    Private Sub ReloadLists()
+        For listIndex As Integer = 0 To Globals.PlaylistViews.GetUpperBound(0)
+            Globals.PlaylistViews(listIndex).Items.Clear()
+        Next
+        LoadAllLists()
+        Globals.ListsReady = True
+    End Sub
+
+    Private Sub LoadList(ByVal sender As Object, ByVal e As System.EventArgs)
+        Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items.Clear()
+        LoadListFromSetting(Globals.MainTabs.SelectedIndex)
+        UpdateSelectionSummary()
+    End Sub
+
+    Private Sub SaveList(ByVal sender As Object, ByVal e As System.EventArgs)
+        SaveListToSetting(Globals.MainTabs.SelectedIndex)
+        TabCheck()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the stored step sizes as check marks, and refreshes the list tabs and the current
+    ''' list.
+    ''' </summary>
+    Private Sub DisplayList()
+        CheckMenuItems(UiText.Step5Key, {Step5MenuItem, Step10MenuItem, Step15MenuItem, Step20MenuItem, Step25MenuItem, Step30MenuItem, Step35MenuItem, Step40MenuItem, Step45MenuItem, Step50MenuItem}, {5, 10, 15, 20, 25, 30, 35, 40, 45, 50})
+        CheckMenuItems(UiText.Step5bKey, {Step5bMenuItem, Step10bMenuItem, Step15bMenuItem, Step20bMenuItem, Step25bMenuItem, Step30bMenuItem, Step35bMenuItem, Step40bMenuItem, Step45bMenuItem, Step50bMenuItem}, {5, 10, 15, 20, 25, 30, 35, 40, 45, 50})
+        TabCheck()
+        If Globals.MainTabs.SelectedIndex >= 0 Then
+            PlayList_ResizeDisplayArea(Globals.MainTabs.SelectedIndex)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Captions each list tab with its number, its stored name and its item count.
+    ''' </summary>
+    Private Sub TabCheck()
+        Dim caption As String
+        For listIndex As Integer = 0 To UBound(Globals.ListTabs)
+            caption = Trim(listIndex + 1 & " " & Globals.SettingsStore.ReadSetting(UiText.ListNameKey, listIndex, -1, -1))
+            Globals.ListTabs(listIndex).Text = caption & " (" & Globals.PlaylistViews(listIndex).Items.Count & ")"
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Shows a list in the stored view mode (a ListView View value; -1 or none stored gives
+    ''' details) and fits it to its tab.
+    ''' </summary>
+    Private Sub PlayList_ResizeDisplayArea(ByVal listIndex As Integer)
+        Dim stored As String = CStr(Globals.SettingsStore.ReadSetting(UiText.eek, -1, -1, -1))
+        Dim mode As Integer = CInt(Val(stored))
+        If Len(stored) = 0 Or mode < 0 Or mode > View.List Then
+            mode = View.Details
+        End If
+        Globals.PlaylistViews(listIndex).View = CType(mode, View)
+        Globals.PlaylistViews(listIndex).Dock = DockStyle.Fill
+    End Sub
+
+    Private Sub PlayList_ResizeColumns()
+        Dim list As ListView = Globals.PlaylistViews(Globals.MainTabs.SelectedIndex)
+        If list.Items.Count > 0 Then
+            list.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
+        Else
+            list.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)
+        End If
     End Sub
 
     Private Sub OnClearListClick(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -38,7 +38,7 @@ Partial Public Class MainForm3
             Globals.ListViewHelper.RemoveSelectedItems(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex), -1)
             SaveListToSetting(Globals.MainTabs.SelectedIndex)
             UpdateSelectionSummary()
-            UpdateListTotals()
+            TabCheck()
             ' The list number is shown one-based. For example, removing 3 items from the tab at
             ' index 1 logs "3 ", the pluralised word, the removed text, "2", the list-name text,
             ' the stored name of list 1, then ")".
@@ -101,6 +101,8 @@ Partial Public Class MainForm3
             ' source rows still exist while the add runs.
             AddFilesToList(files, -1, Globals.NewItemPosition.Bottom, targetList, True, True)
             Globals.ListViewHelper.RemoveSelectedItems(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex), -1)
+            SaveListToSetting(targetList)
+            SaveListToSetting(Globals.MainTabs.SelectedIndex)
         End If
     End Sub
 
@@ -113,6 +115,7 @@ Partial Public Class MainForm3
         ' argument of RemoveSelectedItems. Other callers in this class pass -1 there.
         result = DeleteFiles(files, 0)
         Globals.ListViewHelper.RemoveSelectedItems(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex), result)
+        SaveListToSetting(Globals.MainTabs.SelectedIndex)
     End Sub
 
     Private Sub QueueToDeckAMenuItem_Click(sender As Object, e As EventArgs) Handles QueueToDeckAMenuItem.Click
@@ -242,6 +245,75 @@ Partial Public Class MainForm3
         ApplyFontSize()
         Call QueueLogMessage(UiText.FontSizeSetText & size)
 
+    End Sub
+
+    ''' <summary>
+    ''' Rereads a file's length; False when the file is missing or has no readable length.
+    ''' </summary>
+    Private Function RefreshTrackInfo(ByVal path As String) As Boolean
+        If Not Globals.FileUtils.FileExists(path) Then
+            Return False
+        End If
+        Dim duration As Integer = GetClipDuration(path)
+        If duration <= 0 Then
+            Return False
+        End If
+        Globals.PlayStats.SetDuration(path, duration)
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Deletes the "|"-joined files from disk, from position firstIndex on, each after the user
+    ''' confirms it; a refusal or a failed delete ends the run. Returns how many of the leading
+    ''' entries were handled, the rows RemoveSelectedItems then takes out.
+    ''' </summary>
+    Private Function DeleteFiles(ByVal files As String, ByVal firstIndex As Integer) As Integer
+        Dim paths() As String = Split(files, "|")
+        Dim deleted As Integer = 0
+        ' The joined text ends with "|", so its last piece is empty and names no file.
+        For index As Integer = firstIndex To paths.GetUpperBound(0) - 1
+            If Len(paths(index)) > 0 Then
+                If MsgBox(UiText.DeleteConfirmPrefix & Globals.Utility.GetPathPart(paths(index), False, 0, True, True) & UiText.DeleteConfirmMiddle & Application.ProductName & UiText.DeleteConfirmSuffix, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, UiText.DeleteConfirmTitle) <> MsgBoxResult.Yes OrElse Not Globals.FileUtils.DeleteFile(paths(index)) Then
+                    Exit For
+                End If
+            End If
+            deleted += 1
+        Next
+        Return deleted
+    End Function
+
+    ''' <summary>
+    ''' Shows grid lines on every list while a style is stored.
+    ''' </summary>
+    Private Sub ApplyListStyle()
+        Dim style As String = CStr(Globals.SettingsStore.ReadSetting(UiText.StyleReadKey, -1, -1, -1))
+        For Each list As ListView In Globals.PlaylistViews
+            list.GridLines = (Len(style) > 0)
+        Next
+    End Sub
+
+    Private Sub ApplyFontSize()
+        Dim size As Single = CSng(Val(Globals.SettingsStore.ReadSetting(UiText.FontSizeReadKey, -1, -1, -1)))
+        For Each list As ListView In Globals.PlaylistViews
+            list.Font = New Font(list.Font.FontFamily, size)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Shows the stored list options, list mode, mode, style and interval as check marks.
+    ''' </summary>
+    Private Sub RefreshOptionMenus()
+        Dim optionItems() As ToolStripMenuItem = {ListOption1MenuItem, ListOption2MenuItem, ListOption3MenuItem, ListOption4MenuItem, ListOption5MenuItem, ListOption6MenuItem, ListOption7MenuItem, ListOption8MenuItem, ListOption9MenuItem, ListOption10MenuItem, ListOption11MenuItem, ListOption12MenuItem, ListOption13MenuItem, ListOption14MenuItem, ListOption15MenuItem}
+        Dim optionKeys() As String = {UiText.ListOption1Key, UiText.ListOption2Key, UiText.ListOption3Key, UiText.ListOption4Key, UiText.ListOption5Key, UiText.ListOption6Key, UiText.ListOption7Key, UiText.ListOption8Key, UiText.ListOption9Key, UiText.ListOption10Key, UiText.ListOption11Key, UiText.ListOption12Key, UiText.ListOption13Key, UiText.ListOption14Key, UiText.ListOption15Key}
+        For index As Integer = 0 To optionItems.Length - 1
+            optionItems(index).Checked = (Globals.SettingsStore.ReadSetting(optionKeys(index), -1, -1, -1) = True)
+        Next
+        CheckMenuItems(UiText.ListMode0Key, {ListMode0MenuItem, ListMode1MenuItem, ListMode2MenuItem, ListMode3MenuItem, ListMode4MenuItem, ListMode5MenuItem, ListMode6MenuItem, ListMode7MenuItem, ListMode8MenuItem, ListMode9MenuItem, ListMode10MenuItem, ListMode11MenuItem, ListMode12MenuItem, ListMode13MenuItem, ListMode14MenuItem, ListMode15MenuItem}, {0, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15})
+        Dim mode As String = CStr(Globals.SettingsStore.ReadSetting(UiText.ModeKeyA, -1, -1, -1))
+        ModeAMenuItem.Checked = (mode = UiText.ModeValueA)
+        ModeBMenuItem.Checked = (mode = UiText.ModeValueB)
+        SetStyleMenuItem.Checked = (CStr(Globals.SettingsStore.ReadSetting(UiText.StyleReadKey, -1, -1, -1)) = UiText.StyleValue)
+        IntervalMenuItem.Checked = (Val(Globals.SettingsStore.ReadSetting(UiText.IntervalReadKey, -1, -1, -1)) > 0)
     End Sub
 
     ''' <summary>

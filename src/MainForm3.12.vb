@@ -77,8 +77,8 @@ Partial Public Class MainForm3
         Next listIndex
 
         If replacedCount > 0 Then
-            ᣊᙳ(listIndex)
-            ᙄᙙ()
+            ᣊᙳ(Globals.MainTabs.SelectedIndex)
+            PlayList_ResizeColumns()
             Me.QueueLogMessage(UiText.ឞᙒ)
         Else
             Me.QueueLogMessage(UiText.ហᙒ)
@@ -86,7 +86,7 @@ Partial Public Class MainForm3
     End Sub
 
     Private Sub RelayClickEvent(ByVal sender As Object, ByVal e As System.EventArgs) Handles ᣘᙄ.Click
-        ᙘᙚ(sender, e)
+        ImportFromFile(sender, e)
     End Sub
 
     Private Sub ShuffleSelected(ByVal sender As Object, ByVal e As System.EventArgs) Handles gdy.Click
@@ -264,7 +264,7 @@ Partial Public Class MainForm3
             ProgressWorker.CancelAsync()
             ᣉᙳ()
         Else
-            ᙒᙙ(CInt(Globals.SettingsStore.ReadSetting(UiText.efs, -1, -1, -1)))
+            StartFileSearch(CInt(Globals.SettingsStore.ReadSetting(UiText.efs, -1, -1, -1)))
         End If
     End Sub
 
@@ -278,7 +278,7 @@ Partial Public Class MainForm3
             emptyIndex = Globals.ListViewHelper.EmptyList()
             ' A negative result means no empty list was found.
             If emptyIndex >= 0 Then
-                ᙒᙙ(emptyIndex)
+                StartFileSearch(emptyIndex)
             Else
                 Me.QueueLogMessage(UiText.efu)
             End If
@@ -290,7 +290,7 @@ Partial Public Class MainForm3
             ProgressWorker.CancelAsync()
             ᣉᙳ()
         Else
-            ᙒᙙ(Globals.MainTabs.SelectedIndex)
+            StartFileSearch(Globals.MainTabs.SelectedIndex)
         End If
     End Sub
 
@@ -318,7 +318,6 @@ Partial Public Class MainForm3
         Dim answer As Microsoft.VisualBasic.MsgBoxResult
 
         '/Check to see that at least 1 list has songs
-        If Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items.Count = 0 Then Exit Sub
 
         For listIndex = 0 To Globals.PlaylistViews.GetUpperBound(0)
             If Globals.PlaylistViews(listIndex).Items.Count > 0 Then filledCount = filledCount + 1
@@ -451,10 +450,9 @@ Partial Public Class MainForm3
         ' Shifting runs only when the count is at least 2 and at most two less than the drop-down
         ' item count. Otherwise only the removed slot is blanked.
         If folderCount > 1 And folderCount < gcr.DropDownItems.Count - 1 Then
-            ' Each slot takes the value of the slot after it, up to and including slot
-            ' folderCount. With 3 folders and slot 0 removed, slots 0 to 3 take the values of
-            ' slots 1 to 4.
-            For slotIndex = itemIndex To folderCount
+            ' Each slot takes the value of the slot after it, up to the last stored slot. With 3
+            ' folders and slot 0 removed, slots 0 to 2 take the values of slots 1 to 3.
+            For slotIndex = itemIndex To folderCount - 1
                 Globals.SettingsStore.WriteSetting(UiText.ᡮᙒ, Globals.SettingsStore.ReadSetting(UiText.ᡰᙒ, slotIndex + 1, -1, -1), slotIndex, -1, -1) 'shuffle down to fill gap
             Next slotIndex
         End If
@@ -473,6 +471,18 @@ Partial Public Class MainForm3
         ' folder slot 0 and position 6 is slot 2. Clicking a folder entry removes it from the
         ' list.
         RemoveRecentItem(itemIndex - 4)
+    End Sub
+
+    Private Sub ᣊᙳ(ByVal listIndex As Integer)
+        PlayList_ResizeDisplayArea(listIndex)
+    End Sub
+
+    Private Sub ᣉᙳ()
+        TabCheck()
+    End Sub
+
+    Private Sub ᣆᙳ()
+        RefreshOptionMenus()
     End Sub
 
     Private Sub ImportFromFile(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -537,15 +547,15 @@ Partial Public Class MainForm3
                 Globals.SettingsStore.WriteSetting(UiText.ᢾᙒ, Globals.Utility.GetPathPart(gcu.FileName, False, 0, True, False), Globals.MainTabs.SelectedIndex, -1, -1)
                 ᣊᙳ(Globals.MainTabs.SelectedIndex)
                 ᣉᙳ()
-                kc()
+                UpdateSelectionSummary()
                 SaveListToSetting(Globals.MainTabs.SelectedIndex)
-                ᙄᙙ()
+                PlayList_ResizeColumns()
+            End If
 
-                If addedCount > 0 Then
-                    Me.QueueLogMessage(UiText.ᢒᙒ & addedCount & " " & Globals.Utility.Pluralise(UiText.ᢔᙒ, addedCount) & UiText.ᢖᙒ & Globals.Utility.GetPathPart(gcu.FileName, False, 0, True, True) & "'")
-                Else
-                    Me.QueueLogMessage(UiText.ᢀᙒ & Globals.Utility.GetPathPart(gcu.FileName, False, 0, True, True) & "'")
-                End If
+            If addedCount > 0 Then
+                Me.QueueLogMessage(UiText.ᢒᙒ & addedCount & " " & Globals.Utility.Pluralise(UiText.ᢔᙒ, addedCount) & UiText.ᢖᙒ & Globals.Utility.GetPathPart(gcu.FileName, False, 0, True, True) & "'")
+            Else
+                Me.QueueLogMessage(UiText.ᢀᙒ & Globals.Utility.GetPathPart(gcu.FileName, False, 0, True, True) & "'")
             End If
         Catch errorInfo
         End Try

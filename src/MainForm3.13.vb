@@ -37,7 +37,7 @@ Partial Public Class MainForm3
             End If
             ' The refresh runs after every export attempt, whether it succeeded, wrote nothing or
             ' failed.
-            RefreshAfterExport()
+            RefreshAllDisplays()
         End If
     End Sub
 
@@ -153,28 +153,19 @@ Partial Public Class MainForm3
         OnCountSelectedClick(sender, e)
     End Sub
     Private Sub ForwardSaveCommand(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveCommandItem.Click
-        SaveCommandClick(sender, e)
+        SaveList(sender, e)
     End Sub
     Private Sub ForwardLoadCommand(ByVal sender As Object, ByVal e As System.EventArgs) Handles LoadCommandItem.Click
-        LoadCommandClick(sender, e)
+        LoadList(sender, e)
     End Sub
     Private Sub ForwardDeleteCommand(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteCommandItem.Click
-        DeleteCommandClick(sender, e)
+        RemoveSelectedMenuItem_Click(sender, e)
     End Sub
     Private Sub ForwardRenameCommand(ByVal sender As Object, ByVal e As System.EventArgs) Handles RenameCommandItem.Click
-        RenameCommandClick(sender, e)
+        RenameTab(sender, e)
     End Sub
     Private Sub ForwardCopyCommand(ByVal sender As Object, ByVal e As System.EventArgs) Handles CopyCommandItem.Click
-        CopyCommandClick(sender, e)
-    End Sub
-    Private Sub ForwardPasteCommand(ByVal sender As Object, ByVal e As System.EventArgs) Handles PasteCommandItem.Click
-        PasteCommandClick(sender, e)
-    End Sub
-    Private Sub ForwardUndoCommand(ByVal sender As Object, ByVal e As System.EventArgs) Handles UndoCommandItem.Click
-        UndoCommandClick(sender, e)
-    End Sub
-    Private Sub ForwardRedoCommand(ByVal sender As Object, ByVal e As System.EventArgs) Handles RedoCommandItem.Click
-        RedoCommandClick(sender, e)
+        CopyEntryClick(sender, e)
     End Sub
 
 
@@ -182,24 +173,18 @@ Partial Public Class MainForm3
 
 #Region "Search Databases"
     Private Sub ForwardRefreshCommand(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshCommandItem.Click
-        RefreshCommandClick(sender, e)
+        RefreshInfoMenuItem_Click(sender, e)
     End Sub
 
     Private Sub ForwardSearchCommand(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchCommandItem.Click
-        SearchCommandClick(sender, e)
+        ToggleSelectedOperation(sender, e)
     End Sub
 #End Region
 
 #Region "clear playlist"
-    Private Sub ForwardSortCommand(ByVal sender As Object, ByVal e As System.EventArgs) Handles SortCommandItem.Click
-        SortCommandClick(sender, e)
-    End Sub
 #End Region
 
 #Region "delete track"
-    Private Sub ForwardFilterCommand(ByVal sender As Object, ByVal e As System.EventArgs) Handles FilterCommandItem.Click
-        FilterCommandClick(sender, e)
-    End Sub
 #End Region
 
 #Region "True Fullscreen Mode"
@@ -264,7 +249,7 @@ Partial Public Class MainForm3
     Private Sub ResetCounterAndRefresh(ByVal sender As Object, ByVal e As System.EventArgs) Handles ResetCounterItem.Click
         ' The toggle is written first so the refresh reads the new value.
         Globals.SettingsStore.ToggleSetting(UiText.ResetToggleSettingKey, -1, -1)
-        RefreshAfterToggle()
+        RefreshAllDisplays()
     End Sub
 #End Region
 #Region "Jog Undo"
@@ -361,7 +346,7 @@ Partial Public Class MainForm3
     ''' </summary>
     Private Sub SelectFirstSlot(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstSlotItem.Click
         If Globals.ChannelsEnabled(0) Then
-            ApplyChannelOffset(0, Globals.VolumeStep)
+            NudgeChannelPosition(0, Globals.VolumeStep)
         Else
             QueueLogMessage(UiText.FirstChannelOffText)
         End If
@@ -372,7 +357,7 @@ Partial Public Class MainForm3
     ''' </summary>
     Private Sub SelectFirstSlotAlternate(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstSlotAlternateItem.Click
         If Globals.ChannelsEnabled(0) Then
-            ApplyChannelOffset(0, Globals.MinOffset)
+            NudgeChannelPosition(0, Globals.MinOffset)
         Else
             QueueLogMessage(UiText.FirstChannelOffTextAlt)
         End If
@@ -381,7 +366,7 @@ Partial Public Class MainForm3
 
     Private Sub SelectSecondSlot(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondSlotItem.Click
         If Globals.ChannelsEnabled(1) Then
-            ApplyChannelOffset(1, Globals.VolumeStep)
+            NudgeChannelPosition(1, Globals.VolumeStep)
         Else
             QueueLogMessage(UiText.SecondChannelOffText)
         End If
@@ -390,7 +375,7 @@ Partial Public Class MainForm3
 
     Private Sub SelectSecondSlotAlternate(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondSlotAlternateItem.Click
         If Globals.ChannelsEnabled(1) Then
-            ApplyChannelOffset(1, Globals.MinOffset)
+            NudgeChannelPosition(1, Globals.MinOffset)
         Else
             QueueLogMessage(UiText.SecondChannelOffTextAlt)
         End If
@@ -405,7 +390,7 @@ Partial Public Class MainForm3
     ''' </summary>
     Private Sub ToggleFirstSlot(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToggleFirstSlotItem.Click
         If Globals.ChannelsEnabled(0) = False Then
-            If CanEnableChannel(0) = True Then
+            If ConfirmDeckAction(0) = True Then
                 SetChannelEnabled(True, 0)
             End If
         Else
@@ -414,7 +399,7 @@ Partial Public Class MainForm3
     End Sub
     Private Sub ToggleSecondSlot(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToggleSecondSlotItem.Click
         If Globals.ChannelsEnabled(1) = False Then
-            If CanEnableChannel(1) = True Then
+            If ConfirmDeckAction(1) = True Then
                 SetChannelEnabled(True, 1)
             End If
         Else
@@ -455,7 +440,7 @@ Partial Public Class MainForm3
 
 #Region "Single Second Jog"
     Private Sub ForwardResetCommand(ByVal sender As Object, ByVal e As System.EventArgs) Handles ResetCommandItem.Click
-        ResetFirstMode()
+        ResetDeck1Adjustment()
     End Sub
 #End Region
 
@@ -467,15 +452,15 @@ Partial Public Class MainForm3
     ''' </summary>
     Private Sub SelectModeOne(ByVal sender As Object, ByVal e As System.EventArgs) Handles ModeOneItem.Click
         FirstCheckBox.Checked = True
-        ApplyModeOne()
+        ToggleDeck1Tempo()
     End Sub
     Private Sub SelectModeTwo(ByVal sender As Object, ByVal e As System.EventArgs) Handles ModeTwoItem.Click
         ThirdCheckBox.Checked = True
-        ApplyModeTwo()
+        ToggleDeck1Pitch()
     End Sub
     Private Sub SelectModeThree(ByVal sender As Object, ByVal e As System.EventArgs) Handles ModeThreeItem.Click
         SecondCheckBox.Checked = True
-        ApplyModeThree()
+        ToggleDeck1Rate()
     End Sub
     ''' <summary>
     ''' The cycle runs First (mode one) → Third (mode two) → Second (mode three) → ResetFirstMode.
@@ -486,38 +471,38 @@ Partial Public Class MainForm3
 
         If FirstCheckBox.Checked = True Then
             ThirdCheckBox.Checked = True
-            ApplyModeTwo()
+            ToggleDeck1Pitch()
             Exit Sub
         End If
         If ThirdCheckBox.Checked = True Then
             SecondCheckBox.Checked = True
-            ApplyModeThree()
+            ToggleDeck1Rate()
             Exit Sub
         End If
         If SecondCheckBox.Checked = True Then
-            ResetFirstMode()
+            ResetDeck1Adjustment()
             Exit Sub
         End If
         FirstCheckBox.Checked = True
-        ApplyModeOne()
+        ToggleDeck1Tempo()
     End Sub
 #End Region
 
 #Region "play modes"
     Private Sub ApplyFirstPreset4(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstPreset4Item.Click
-        ApplyPreset(0, 4)
+        SetChannelVolume(0, 4)
     End Sub
     Private Sub ApplyFirstPreset8(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstPreset8Item.Click
-        ApplyPreset(0, 8)
+        SetChannelVolume(0, 8)
     End Sub
     Private Sub ApplyFirstPreset16(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstPreset16Item.Click
-        ApplyPreset(0, 16)
+        SetChannelVolume(0, 16)
     End Sub
     Private Sub ApplyFirstPreset32(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstPreset32Item.Click
-        ApplyPreset(0, 32)
+        SetChannelVolume(0, 32)
     End Sub
     Private Sub ApplyFirstPreset50(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstPreset50Item.Click
-        ApplyPreset(0, 50)
+        SetChannelVolume(0, 50)
     End Sub
     Private Sub RefreshFirstPreset(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshFirstPresetItem.Click
         ' The cycle runs 4 → 8 → 16 → 32 → 50 → 4. Any other volume leaves the channel unchanged.
@@ -555,7 +540,7 @@ Partial Public Class MainForm3
         SecondTrackBar.Value = newValue
     End Sub
     Private Sub ForwardSecondResetCommand(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondResetCommandItem.Click
-        ResetAltMode()
+        ResetDeck2Adjustment()
     End Sub
 
 #End Region
@@ -563,15 +548,15 @@ Partial Public Class MainForm3
 #Region "offsert clear"
     Private Sub SelectAltModeOne(ByVal sender As Object, ByVal e As System.EventArgs) Handles AltModeOneItem.Click
         SixthCheckBox.Checked = True
-        ApplyAltModeOne()
+        ToggleDeck2Tempo()
     End Sub
     Private Sub SelectAltModeTwo(ByVal sender As Object, ByVal e As System.EventArgs) Handles AltModeTwoItem.Click
         FifthCheckBox.Checked = True
-        ApplyAltModeTwo()
+        ToggleDeck2Pitch()
     End Sub
     Private Sub SelectAltModeThree(ByVal sender As Object, ByVal e As System.EventArgs) Handles AltModeThreeItem.Click
         FourthCheckBox.Checked = True
-        ApplyAltModeThree()
+        ToggleDeck2Rate()
     End Sub
     ''' <summary>
     ''' The cycle runs Sixth (alt mode one) → Fifth → Fourth → ResetAltMode, then back to Sixth when
@@ -580,39 +565,39 @@ Partial Public Class MainForm3
     Private Sub CycleAltMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles CycleAltModeItem.Click
         If SixthCheckBox.Checked = True Then
             FifthCheckBox.Checked = True
-            ApplyAltModeTwo()
+            ToggleDeck2Pitch()
             Exit Sub
         End If
         If FifthCheckBox.Checked = True Then
             FourthCheckBox.Checked = True
-            ApplyAltModeThree()
+            ToggleDeck2Rate()
             Exit Sub
         End If
         If FourthCheckBox.Checked = True Then
-            ResetAltMode()
+            ResetDeck2Adjustment()
             Exit Sub
         End If
         SixthCheckBox.Checked = True
-        ApplyAltModeOne()
+        ToggleDeck2Tempo()
     End Sub
 
 #End Region
 
 #Region "play modes"
     Private Sub ApplySecondPreset4(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondPreset4Item.Click
-        ApplyPreset(1, 4)
+        SetChannelVolume(1, 4)
     End Sub
     Private Sub ApplySecondPreset8(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondPreset8Item.Click
-        ApplyPreset(1, 8)
+        SetChannelVolume(1, 8)
     End Sub
     Private Sub ApplySecondPreset16(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondPreset16Item.Click
-        ApplyPreset(1, 16)
+        SetChannelVolume(1, 16)
     End Sub
     Private Sub ApplySecondPreset32(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondPreset32Item.Click
-        ApplyPreset(1, 32)
+        SetChannelVolume(1, 32)
     End Sub
     Private Sub ApplySecondPreset50(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondPreset50Item.Click
-        ApplyPreset(1, 50)
+        SetChannelVolume(1, 50)
     End Sub
     Private Sub RefreshSecondPreset(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshSecondPresetItem.Click
         ' This is the same 4 → 8 → 16 → 32 → 50 → 4 cycle for the second channel. Other values are
@@ -662,7 +647,6 @@ Partial Public Class MainForm3
         ' set without one.
         If Len(Globals.SettingsStore.ReadSetting(UiText.ExistingPasswordSettingKey, -1, -1, -1)) > 0 Then
             oldPassword = InputBox(UiText.OldPasswordPrompt, UiText.OldPasswordTitle)
-            MsgBox(Globals.SettingsStore.ReadSetting(UiText.DisplayedSettingKey, -1, -1, -1))
             If oldPassword <> Globals.Crypto.DecryptString(Globals.SettingsStore.ReadSetting(UiText.OldStoredPasswordKey, -1, -1, -1), Globals.EncryptionType.Default) Then QueueLogMessage(UiText.WrongOldPasswordText) : Exit Sub
         End If
         newPassword = InputBox(UiText.NewPasswordPrompt, UiText.NewPasswordTitle)
@@ -689,6 +673,19 @@ Partial Public Class MainForm3
         Me.Hide()
         ' The notice is shown unless the setting holds exactly the off value.
         If Globals.SettingsStore.ReadSetting(UiText.TrayNoticeSettingKey, -1, -1, -1) <> UiText.TrayNoticeOffValue Then ShowTrayNotice(System.Windows.Forms.Application.ProductName & UiText.TrayTitleSuffix, UiText.TrayTextPrefix & System.Windows.Forms.Application.ProductName & UiText.TrayTextSuffix, Globals.BackgroundTask.Minimised)
+    End Sub
+
+    ''' <summary>
+    ''' Shows a notice from the tray icon. The background workers call it from their own thread,
+    ''' so it then hands itself to the window's thread.
+    ''' </summary>
+    Private Sub ShowTrayNotice(ByVal title As String, ByVal text As String, ByVal task As Globals.BackgroundTask)
+        If Me.InvokeRequired Then
+            Me.BeginInvoke(New Action(Of String, String, Globals.BackgroundTask)(AddressOf ShowTrayNotice), title, text, task)
+            Exit Sub
+        End If
+        TrayIcon.Visible = True
+        TrayIcon.ShowBalloonTip(3000, title, text, ToolTipIcon.Info)
     End Sub
 #End Region
 

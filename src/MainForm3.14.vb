@@ -8,7 +8,7 @@ Partial Class MainForm3
     ''' every write is guarded by a comparison with the control's current value, so controls whose
     ''' value has not changed are not touched and are not refitted.
     ''' </summary>
-    Private Sub RefreshPlayerDisplay(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisplayTimer.Tick
+    Private Sub RefreshPlayerDisplay(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisplayTimer.Tick, RefreshTimer2.Tick
         Dim PlayerClock As Color
         Dim player2vcolor As Color
         Dim positiontext As String
@@ -354,12 +354,12 @@ Partial Class MainForm3
             PercentDoneFormatted = UiText.Deck1PercentOff
         End If
         ' ProgressBar.Value throws ArgumentOutOfRangeException outside Minimum to Maximum, so the
-        ' value is clamped before it is assigned.
+        ' value is clamped before it is assigned, after the out-of-range text checks.
+        If PercentDone > Deck1ProgressBar.Maximum Then PercentDoneFormatted = CStr(Deck1ProgressBar.Maximum)
+        If PercentDone < Deck1ProgressBar.Minimum Then PercentDoneFormatted = CStr(Deck1ProgressBar.Minimum)
         If PercentDone < Deck1ProgressBar.Minimum Then PercentDone = Deck1ProgressBar.Minimum
         If PercentDone > Deck1ProgressBar.Maximum Then PercentDone = Deck1ProgressBar.Maximum
         If PercentDone <> Deck1ProgressBar.Value Then Deck1ProgressBar.Value = PercentDone
-        If PercentDone > Deck1ProgressBar.Maximum Then PercentDoneFormatted = CStr(Deck1ProgressBar.Maximum)
-        If PercentDone < Deck1ProgressBar.Minimum Then PercentDoneFormatted = CStr(Deck1ProgressBar.Minimum)
         If PercentDoneFormatted <> Deck1PercentLabel.Text Then
             Deck1PercentLabel.Text = PercentDoneFormatted
             Globals.Utility.FitFontToControl(Deck1PercentLabel)
@@ -825,7 +825,7 @@ Partial Class MainForm3
         ' set and the next tick runs them again.
         If Globals.IsRefreshing Then
             UpdateSelectionSummary()
-            RemasterList()
+            RefreshPlaylistStats()
             Globals.IsRefreshing = False
         End If
     End Sub

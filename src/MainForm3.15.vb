@@ -38,7 +38,7 @@ Partial Public Class MainForm3
                 ChannelLevels(c) = ChannelRates(c)
 
             End If
-            If DeckIsActive(c) Then
+            If IsPlayerReady(c) Then
                 Dim sound_duration As Integer = ActivePlayer.GetSoundDuration(c)
 
                 ChannelWeights(c) = sound_duration - ChannelPitches(c)
@@ -83,8 +83,8 @@ Partial Public Class MainForm3
                 Dim gridNo As String = Mid(SearchText, 1, 4)
                 Dim timeSlot As Integer = Val(Mid(gridNo, 1, 2))
                 Dim miniPlayerSlot As Integer = Val(Mid(gridNo, 3, 2))
-                send_receive_to_miniPlayer(GridTitles(timeSlot, miniPlayerSlot))
-                selectNextShow(timeSlot, miniPlayerSlot, True)
+                PlayClip(GridTitles(timeSlot, miniPlayerSlot))
+                ClearQueued(timeSlot, miniPlayerSlot, True)
             End If
         End If
 
@@ -93,13 +93,13 @@ Partial Public Class MainForm3
             ' 2000. A cutoff of 60000 acts only after position 62000. A negative cutoff disables
             ' this.
             If ChannelDurations(0) >= 0 And ActivePlayer.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING And ChannelTrims(0) > ChannelDurations(0) + 2000 Then
-                JumpToNextCart(0, ChannelDurations(0))
+                SeekPlayer(0, ChannelDurations(0))
             End If
         End If
 
         If ChannelsEnabled(1) Then
             If ChannelDurations(1) >= 0 And ActivePlayer.GetPlayerStatus(1) = enumPlayerStatus.SOUND_PLAYING And ChannelTrims(1) > ChannelDurations(1) + 2000 Then
-                JumpToNextCart(1, ChannelDurations(1))
+                SeekPlayer(1, ChannelDurations(1))
             End If
         End If
 
@@ -109,20 +109,20 @@ Partial Public Class MainForm3
 
             If ScanCount < 0 Then
 
-                If DeckIsActive(0) Then
+                If IsPlayerReady(0) Then
                     ScanCount = 0
-                ElseIf DeckIsActive(1) Then
+                ElseIf IsPlayerReady(1) Then
                     ScanCount = 1
                 End If
 
             End If
 
-            If ScanCount = 0 And (Not DeckIsActive(0)) AndAlso DeckIsActive(1) Then
+            If ScanCount = 0 And (Not IsPlayerReady(0)) AndAlso IsPlayerReady(1) Then
                 ScanCount = 1
             End If
 
-            If ScanCount = 1 And (Not DeckIsActive(1)) Then
-                If DeckIsActive(0) Then
+            If ScanCount = 1 And (Not IsPlayerReady(1)) Then
+                If IsPlayerReady(0) Then
                     ScanCount = 0
                 End If
 
@@ -156,7 +156,7 @@ Partial Public Class MainForm3
             inactive_deck_index = 0
         End If
 
-        If DeckIsActive(inactive_deck_index) = False Then
+        If IsPlayerReady(inactive_deck_index) = False Then
             inactive_deck_index = -1
         End If
 
@@ -171,7 +171,7 @@ Partial Public Class MainForm3
 
                 If ChannelRates(ScanCount) <= 0 Then
 
-                    If (DeckIsActive(LoadAttempts)) Then
+                    If (IsPlayerReady(LoadAttempts)) Then
                         ToggleCrossfade()
                         LastFadeDuration = 0
 
@@ -219,9 +219,9 @@ Partial Public Class MainForm3
             End If
             SelectedKeyIndex = -1
 
-            occurringAllDeckLabelEvents()
+            SetAllToolTips()
 
-            refreshLists()
+            RefreshPlaylistButtons()
 
         End If
 
@@ -232,8 +232,8 @@ Partial Public Class MainForm3
             Dim next_app_cmd As String = RenamedFiles.Dequeue
             Dim next_app_cmd_lines() As String = Split(next_app_cmd, "|")
             If next_app_cmd_lines.Length = 2 Then
-                externalCommandRequested(next_app_cmd_lines(0), next_app_cmd_lines(1))
-                externalCommandRequested_initiate_netGrab(next_app_cmd_lines(0), next_app_cmd_lines(1))
+                ChangeColumnCategoryName(next_app_cmd_lines(0), next_app_cmd_lines(1))
+                ChangeSceneFileCategoryName(next_app_cmd_lines(0), next_app_cmd_lines(1))
             End If
 
         End If
@@ -270,7 +270,7 @@ Partial Public Class MainForm3
             ' The same dequeued object is passed as sender and as key arguments. Anything other
             ' than a KeyEventArgs makes CType throw.
             Dim pending_key As Object = PendingDeletes.Dequeue
-            OnPlaylistKeyDown(pending_key, CType(pending_key, KeyEventArgs))
+            HandleShortcutKeyDown(pending_key, CType(pending_key, KeyEventArgs))
 
         End If
 
@@ -309,7 +309,7 @@ Partial Public Class MainForm3
 
         ' Resizes when RetryAttempts moved this tick or still differs from WarningCount.
         If Not list0_height = WarningCount Or Not desired_list0_height = RetryAttempts Then
-            reSizeListheights()
+            UpdatePlayerVolumes()
         End If
 
         ' active_players starts at 0. Slots whose auxiliary player has stopped get their text
@@ -320,7 +320,7 @@ Partial Public Class MainForm3
 
                 If AuxiliaryPlayer.GetPlayerStatus(c) <> enumPlayerStatus.SOUND_PLAYING Then
                     DisplayTexts(c) = ""
-                    UpdateStatus(c)
+                    RefreshArtistLabel(c)
                 Else
                     active_players = active_players + 1
                 End If
@@ -379,14 +379,14 @@ Partial Public Class MainForm3
     ''' <summary>
     ''' Deck state is refreshed before queued commands, so commands see this tick's deck choice.
     ''' </summary>
-    Private Sub OnUpdateTick(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateTimer.Tick
+    Private Sub OnUpdateTick(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateTimer.Tick, MainTimer.Tick
 
         UpdateDeckState()
         ProcessAppMessages()
 
     End Sub
 
-    Private Sub OnRefreshTick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnRefreshTick(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshTimer3.Tick
 
         ' CursorPosition counts consecutive idle ticks, meaning no auxiliary player and neither
         ' deck playing. Any activity resets it to 0.
@@ -416,12 +416,12 @@ Partial Public Class MainForm3
 
                 ' Only empty decks are filled, each from the front of the playlist. An empty
                 ' result leaves the deck empty.
-                If DeckIsActive(c) = False Then
+                If IsPlayerReady(c) = False Then
 
                     resp_filename = PopFirstItem()
 
                     If Len(resp_filename) > 0 Then
-                        addTrackToDeck(c, resp_filename, SettingsStore.ReadSetting(UiText.AutoLoadModeSetting, -1, -1, -1), False)
+                        LoadPlayer(c, resp_filename, SettingsStore.ReadSetting(UiText.AutoLoadModeSetting, -1, -1, -1), False)
                     End If
                 End If
 
@@ -485,7 +485,7 @@ Partial Public Class MainForm3
 
         For c As Integer = 0 To 1
 
-            If DeckIsActive(c) = True Then
+            If IsPlayerReady(c) = True Then
                 If ActivePlayer.GetPlayerStatus(c) = enumPlayerStatus.SOUND_PLAYING Then
 
                     ' The position of each playing deck is stored on every tick.
@@ -506,11 +506,21 @@ Partial Public Class MainForm3
         End If
         CutMenuItem.ToolTipText = deck1_curr_filename_status
 
-        checkTitlesForLiveToDisk()
+        ReloadFolders()
 
-        checkIfTracksToBeRemovedBeforeCopied()
+        LoadFilesLengthInBackground()
         UpdateStatusText()
 
+    End Sub
+
+    ''' <summary>
+    ''' Marks the list item that the duration check is on with DefaultStatus when its file is there
+    ''' but measured 0 ms, so it is passed over like other entries that cannot be played. A
+    ''' missing file is left to ReloadFolders.
+    ''' </summary>
+    Private Sub SkipCurrentCart()
+        Dim item As ListViewItem = PlaylistViews(ActiveChannelCount).Items(BufferedCount)
+        If FileUtils.FileExists(item.SubItems(1).Text) Then item.Text = DefaultStatus
     End Sub
 
     ''' <summary>
@@ -539,7 +549,7 @@ Partial Public Class MainForm3
                 Dim sec_diff As Integer = DateDiff(DateInterval.Second, active_since, Now)
                 ' Messages that waited 5 seconds or more get their age appended. A message queued
                 ' 7 seconds earlier shows 7.
-                If sec_diff >= 5 And InStr(newestmessage, UiText.AgeMarker, CompareMethod.Binary) = 0 Then
+                If sec_diff >= 5 And InStr(popup, UiText.AgeMarker, CompareMethod.Binary) = 0 Then
                     newestmessage = popup & UiText.AgePrefix & sec_diff.ToString & UiText.AgeSuffix
                 Else
                     newestmessage = popup

@@ -405,7 +405,7 @@ Partial Public Class MainForm3
                 If Globals.ChannelDurations(channel) > (Globals.ChannelPitches(channel) - 1) Then
                     Globals.ChannelDurations(channel) = (Globals.ChannelPitches(channel) - 1)
                 End If
-                SeekDeck(channel, Globals.ChannelDurations(channel))
+                SeekPlayer(channel, Globals.ChannelDurations(channel))
             End If
         End If
     End Sub
@@ -444,7 +444,7 @@ Partial Public Class MainForm3
     Private Sub SetChannelVolume(ByVal channel As Integer, ByVal volume As Integer)
         Globals.SettingsStore.WriteSetting(UiText.VolumeSettingKey, volume, channel, -1, -1)
         Globals.ChannelVolumes(channel) = volume
-        ApplyChannelVolumes()
+        UpdatePlayerVolumes()
         UpdateSlotPanel(channel)
         RefreshDisplay()
         QueueLogMessage(UiText.VolumeMessageStart & (channel + 1) & UiText.VolumeMessageMiddle & volume & "%")
@@ -478,10 +478,10 @@ Partial Public Class MainForm3
         CycleDeckMode(1)
     End Sub
     Private Sub DetailsButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DetailsButton1.Click
-        ShowDeckDetails(0)
+        ShowTrackInfo(0)
     End Sub
     Private Sub DetailsButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DetailsButton2.Click
-        ShowDeckDetails(1)
+        ShowTrackInfo(1)
     End Sub
     Private Sub BrowseButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BrowseButton1.Click
         BrowseDeckFile(0)
@@ -502,7 +502,7 @@ Partial Public Class MainForm3
             ' The seek happens whether or not the channel is enabled. The stored position follows
             ' only for an enabled channel, so a later nudge on that channel starts from the
             ' clicked point.
-            SeekDeck(1, position)
+            SeekPlayer(1, position)
             If Globals.ChannelsEnabled(1) Then
                 Globals.ChannelDurations(1) = position
             End If
@@ -570,7 +570,7 @@ Partial Public Class MainForm3
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             ' Same mapping as for the second deck, scaled by deck 0's pitch and this bar's width.
             Dim position As Integer = CInt(e.X / FirstLoadProgressBar.Width * Globals.ChannelPitches(0))
-            SeekDeck(0, position)
+            SeekPlayer(0, position)
             If Globals.ChannelsEnabled(0) Then
                 Globals.ChannelDurations(0) = position
             End If
@@ -584,7 +584,7 @@ Partial Public Class MainForm3
         If Not IsDeckLoaded(0) Then
             Return
         End If
-        SeekDeck(0, 0)
+        SeekPlayer(0, 0)
     End Sub
     Private Sub JumpToCue(ByVal deck As Integer)
         If Not IsDeckLoaded(deck) Then
@@ -595,7 +595,7 @@ Partial Public Class MainForm3
         If (Globals.ChannelIndexes(deck) < 0) Then
             QueueLogMessage(UiText.NoCueMessage & Globals.Utility.GetPathPart(Globals.ChannelNames(deck), False, 0, True, False) & "'")
         Else
-            SeekDeck(deck, Globals.ChannelIndexes(deck))
+            SeekPlayer(deck, Globals.ChannelIndexes(deck))
         End If
     End Sub
     Private Sub JumpToMarker(ByVal deck As Integer)
@@ -606,7 +606,7 @@ Partial Public Class MainForm3
         If (Globals.ChannelStates(deck) < 0) Then
             QueueLogMessage(UiText.NoMarkerMessage & Globals.Utility.GetPathPart(Globals.ChannelNames(deck), False, 0, True, False) & "'")
         Else
-            SeekDeck(deck, Globals.ChannelStates(deck))
+            SeekPlayer(deck, Globals.ChannelStates(deck))
         End If
     End Sub
     Private Sub JumpToEndOffset(ByVal deck As Integer)
@@ -619,7 +619,7 @@ Partial Public Class MainForm3
             ' Seeks to the stored end offset counted back from the pitch value, plus one. With a
             ' pitch of 1000 and an offset of 100, the target is 901. A negative offset means none
             ' is set, and only a log line is written.
-            SeekDeck(deck, (Globals.ChannelPitches(deck) - Globals.ChannelPlayPositions(deck)) + 1)
+            SeekPlayer(deck, (Globals.ChannelPitches(deck) - Globals.ChannelPlayPositions(deck)) + 1)
         End If
     End Sub
     Private Sub CueButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CueButton1.Click
@@ -638,13 +638,13 @@ Partial Public Class MainForm3
         JumpToEndOffset(0)
     End Sub
     Private Sub PlayButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PlayButton1.Click
-        StartDeckPlayback(0)
+        PlayPlayer(0)
     End Sub
     Private Sub PauseButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PauseButton1.Click
-        PauseDeckPlayback(0)
+        PausePlayer(0)
     End Sub
     Private Sub StopButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StopButton1.Click
-        StopDeckPlayback(0)
+        StopDeck(0)
     End Sub
     Private Sub ResetButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ResetButton1.Click
         ResetDeck(0, False, True)
@@ -656,7 +656,7 @@ Partial Public Class MainForm3
         If Not IsDeckLoaded(1) Then
             Return
         End If
-        SeekDeck(1, 0)
+        SeekPlayer(1, 0)
     End Sub
     Private Sub CueButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CueButton2.Click
         JumpToCue(1)

@@ -10,7 +10,7 @@ Partial Public Class MainForm3
     ''' Confirmation is asked only when deck 1 reports SOUND_PLAYING. With any other status the deck
     ''' is stopped at once.
     ''' </summary>
-    Private Sub OnStopClick(ByVal sender As Object, ByVal e As EventArgs) Handles StopButton1.Click
+    Private Sub OnStopClick(ByVal sender As Object, ByVal e As EventArgs)
         If ActivePlayer.GetPlayerStatus(1) = enumPlayerStatus.SOUND_PLAYING Then
             ' The style flags are added together, giving an exclamation icon with Yes and No
             ' buttons.
@@ -31,17 +31,17 @@ Partial Public Class MainForm3
     ''' Every button in this region acts on deck 1, the same index the stop check reads.
     ''' </summary>
     Private Sub OnPreviousClick(ByVal sender As Object, ByVal e As EventArgs) Handles PreviousButton1.Click
-        PlayPreviousTrack(1)
+        TogglePlayPause(1)
     End Sub
 
     Private Sub OnNextClick(ByVal sender As Object, ByVal e As EventArgs) Handles NextButton1.Click
-        PlayNextTrack(1)
+        LoadNextFromList(1)
     End Sub
-    Private Sub OnPauseClick(ByVal sender As Object, ByVal e As EventArgs) Handles PauseButton1.Click
-        PauseDeck(1)
+    Private Sub OnPauseClick(ByVal sender As Object, ByVal e As EventArgs)
+        PausePlayer(1)
     End Sub
     Private Sub OnOpenFilesClick(ByVal sender As Object, ByVal e As EventArgs) Handles OpenFilesButton1.Click
-        OpenFilesForDeck(1, False, True)
+        BrowseDeckFile(1)
     End Sub
 
     Private Sub OnRepeatClick(ByVal sender As Object, ByVal e As EventArgs) Handles RepeatButton1.Click
@@ -67,15 +67,15 @@ Partial Public Class MainForm3
             ' In this branch the third argument is always 2, matching ReadyCount. The setting is
             ' written before the search is applied and the results are refreshed.
             Globals.SettingsStore.WriteSetting(UiText.SearchModeSetting, index, 2, -1, -1) ' Searching
-            ApplySearchSelection()
-            RefreshSearchResults()
+            SetPlayersOutputDevice()
+            UpdateCounterLabel()
 
         ElseIf Globals.ReadyCount = 0 Or Globals.ReadyCount = 1 Then ' Play Emotion click 
             ' ReadyCount itself is the third argument and is also passed to both calls below. The
             ' saved setting, the loaded set and the refreshed panel therefore always use the same
             ' value.
             Globals.SettingsStore.WriteSetting(UiText.EmotionModeSetting, index, Globals.ReadyCount, -1, -1) 'הפעלת אמוציות
-            LoadEmotionSet(Globals.ReadyCount)
+            ApplyOutputDevice(Globals.ReadyCount)
             UpdateSlotPanel(Globals.ReadyCount)
         End If
     End Sub

@@ -245,7 +245,7 @@ Partial Public Class MainForm3
 
     Private Sub DetectStartPosition(ByVal channel As Integer, ByVal showMessage As Boolean)
         ' showMessage only silences the log. A missing track still ends the call early either way.
-        If Not IsTrackLoaded(channel) Then
+        If Not IsPlayerReady(channel) Then
             If showMessage Then
                 ' Channels are 0-based internally and 1-based in messages, so channel 0 is
                 ' reported as 1.
@@ -265,7 +265,7 @@ Partial Public Class MainForm3
     End Sub
 
     Private Sub DetectEndPosition(ByVal channel As Integer, ByVal showMessage As Boolean)
-        If Not IsTrackLoaded(channel) Then
+        If Not IsPlayerReady(channel) Then
             If showMessage Then
                 QueueLogMessage(UiText.NoTrackForEndDetection & CStr(channel + 1))
             End If
@@ -285,7 +285,7 @@ Partial Public Class MainForm3
     ''' Marks both start and fade slots pending and requests detection in Both mode.
     ''' </summary>
     Private Sub DetectStartAndEndPositions(ByVal channel As Integer, ByVal showMessage As Boolean)
-        If Not IsTrackLoaded(channel) Then
+        If Not IsPlayerReady(channel) Then
             If showMessage Then
                 QueueLogMessage(UiText.NoTrackForBothDetection & CStr(channel + 1))
             End If
@@ -306,7 +306,7 @@ Partial Public Class MainForm3
     ''' point.
     ''' </summary>
     Private Sub ApplyStartPosition(ByVal channel As Integer, ByVal position As Integer)
-        If Not IsTrackLoaded(channel) Then
+        If Not IsPlayerReady(channel) Then
             QueueLogMessage(UiText.NoTrackForSetStart & CStr(channel + 1))
             Exit Sub
         End If
@@ -332,7 +332,7 @@ Partial Public Class MainForm3
     ''' Sets, persists and logs the end point, refusing an end before the start.
     ''' </summary>
     Private Sub ApplyEndPosition(ByVal channel As Integer, ByVal position As Integer)
-        If Not IsTrackLoaded(channel) Then
+        If Not IsPlayerReady(channel) Then
             QueueLogMessage(UiText.NoTrackForSetEnd & CStr(channel + 1))
             Exit Sub
         End If
@@ -354,7 +354,7 @@ Partial Public Class MainForm3
     ''' Sets, persists and logs the fade point, refusing one at or before the start or end.
     ''' </summary>
     Private Sub ApplyFadePosition(ByVal channel As Integer, ByVal position As Integer)
-        If Not IsTrackLoaded(channel) Then
+        If Not IsPlayerReady(channel) Then
             QueueLogMessage(UiText.NoTrackForSetFade & CStr(channel + 1))
             Exit Sub
         End If
@@ -384,7 +384,7 @@ Partial Public Class MainForm3
     End Sub
 
     Private Sub ClearStartPosition(ByVal channel As Integer)
-        If Not IsTrackLoaded(channel) Then
+        If Not IsPlayerReady(channel) Then
             QueueLogMessage(UiText.NoTrackForClearStart & CStr(channel + 1))
             Exit Sub
         End If
@@ -403,7 +403,7 @@ Partial Public Class MainForm3
     End Sub
 
     Private Sub ClearEndPosition(ByVal channel As Integer)
-        If Not IsTrackLoaded(channel) Then
+        If Not IsPlayerReady(channel) Then
             QueueLogMessage(UiText.NoTrackForClearEnd & CStr(channel + 1))
             Exit Sub
         End If
@@ -420,7 +420,7 @@ Partial Public Class MainForm3
     End Sub
 
     Private Sub ClearFadePosition(ByVal channel As Integer)
-        If Not IsTrackLoaded(channel) Then
+        If Not IsPlayerReady(channel) Then
             QueueLogMessage(UiText.NoTrackForClearFade & CStr(channel + 1))
             Exit Sub
         End If
@@ -533,6 +533,22 @@ Partial Public Class MainForm3
 
     Private Sub ResetFade2Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetFade2Button.Click
         ApplyFadePosition(1, Globals.ChannelPitches(1))
+    End Sub
+
+    ''' <summary>
+    ''' Shows the deck's file with its length, start, end marker and fade point ("-" when not set)
+    ''' and its tempo.
+    ''' </summary>
+    Private Sub ShowTrackInfo(ByVal deck As Integer)
+        If Not IsPlayerReady(deck) Then
+            QueueLogMessage(UiText.DeckNotLoadedStart & CStr(deck + 1) & UiText.DeckNotLoadedEnd)
+            Exit Sub
+        End If
+        Dim shown As Func(Of Integer, String) = Function(ms) If(ms < 0, "-", Globals.Utility.FormatDuration(ms, Globals.HoursDisplayMode.OnlyIfSixtyOrAbove, True))
+        Dim fadePoint As Integer = -1
+        If Globals.ChannelPlayPositions(deck) >= 0 Then fadePoint = Globals.ChannelPitches(deck) - Globals.ChannelPlayPositions(deck)
+        MsgBox(Globals.ChannelNames(deck) & vbCrLf & UiText.TrackInfoLength & shown(Globals.ChannelPitches(deck)) & vbCrLf & UiText.TrackInfoStart & shown(Globals.ChannelIndexes(deck)) & vbCrLf & _
+            UiText.TrackInfoMarker & shown(Globals.ChannelStates(deck)) & vbCrLf & UiText.TrackInfoFade & shown(fadePoint) & vbCrLf & UiText.TrackInfoTempo & Globals.ChannelValues(deck), MsgBoxStyle.Information, UiText.TrackInfoTitle & CStr(deck + 1))
     End Sub
 
     Private Sub TrackInfo1Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackInfo1Button.Click

@@ -96,7 +96,7 @@ Partial Public Class MainForm3
         ' With a single item and an empty target deck, it is loaded straight away and the rest of
         ' the queue is left alone.
         If selectedCount = 1 And Not IsDeckLoaded(deck) Then
-            LoadDeck(deck, Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).SelectedItems(0).SubItems(1).Text, Globals.MainTabs.SelectedIndex, False)
+            LoadPlayer(deck, Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).SelectedItems(0).SubItems(1).Text, Globals.MainTabs.SelectedIndex, False)
             Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items.RemoveAt(Globals.ListViewHelper.FirstSelectedItem(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex)))
             SaveListToSetting(Globals.MainTabs.SelectedIndex)
             Globals.IsScanning = False
@@ -113,11 +113,11 @@ Partial Public Class MainForm3
         ' blocks the load below for it.
         If IsDeckLoaded(0) And Not (ActivePlayer.GetPlayerStatus(0) = AudioDjStudio.enumPlayerStatus.SOUND_PLAYING) Then
             deckOneFile = Globals.ChannelNames(0)
-            EjectDeck(0, True, False)
+            UnloadPlayer(0, True, False)
         End If
         If IsDeckLoaded(1) And Not (ActivePlayer.GetPlayerStatus(1) = AudioDjStudio.enumPlayerStatus.SOUND_PLAYING) Then
             deckTwoFile = Globals.ChannelNames(1)
-            EjectDeck(1, True, False)
+            UnloadPlayer(1, True, False)
         End If
         ' The ejected files go back after the last selected item, with the target deck's file
         ' first. They stay queued behind the new selection instead of being lost.
@@ -143,14 +143,14 @@ Partial Public Class MainForm3
         selectedCount = Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).SelectedItems.Count
         loadedCount = 0
         If Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items.Count > 0 And Not IsDeckLoaded(firstDeck) Then
-            LoadDeck(firstDeck, Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items(0).SubItems(1).Text, Globals.MainTabs.SelectedIndex, False)
+            LoadPlayer(firstDeck, Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items(0).SubItems(1).Text, Globals.MainTabs.SelectedIndex, False)
             Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items.RemoveAt(0)
             loadedCount += 1
         End If
         ' The limit to selectedCount keeps this step from loading a file that was ejected above
         ' and put back into the list, when only one item was selected.
         If Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items.Count > 0 And Not IsDeckLoaded(secondDeck) And loadedCount < selectedCount Then
-            LoadDeck(secondDeck, Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items(0).SubItems(1).Text, Globals.MainTabs.SelectedIndex, False)
+            LoadPlayer(secondDeck, Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items(0).SubItems(1).Text, Globals.MainTabs.SelectedIndex, False)
             Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items.RemoveAt(0)
             loadedCount += 1
         End If
@@ -178,7 +178,7 @@ Partial Public Class MainForm3
                 QueueLogMessage(UiText.DeckStartedPrefix & CStr(deck + 1) & UiText.DeckStartedSuffix)
                 Exit Sub
             End If
-            LoadDeck(deck, OpenDeckFileDialog.FileName, Globals.MainTabs.SelectedIndex, True)
+            LoadPlayer(deck, OpenDeckFileDialog.FileName, Globals.MainTabs.SelectedIndex, True)
             QueueLogMessage(UiText.DeckLoadedPrefix & CStr(deck + 1) & UiText.DeckLoadedSuffix)
         Else
             QueueLogMessage(UiText.BrowseCancelledMessage)
@@ -195,7 +195,7 @@ Partial Public Class MainForm3
         ' Auto-start gets the first chance. If both decks end up playing, startedDeck records deck
         ' 2.
         If Not (ActivePlayer.GetPlayerStatus(0) = AudioDjStudio.enumPlayerStatus.SOUND_PLAYING) And Not (ActivePlayer.GetPlayerStatus(1) = AudioDjStudio.enumPlayerStatus.SOUND_PLAYING) Then
-            AutoStartPlayback(False)
+            DisplayPlayerButtonNotReadyMsg(False)
             If ActivePlayer.GetPlayerStatus(0) = AudioDjStudio.enumPlayerStatus.SOUND_PLAYING Then
                 startedDeck = 0
             End If
@@ -220,11 +220,11 @@ Partial Public Class MainForm3
             deckTwoLoaded = False
             If Not IsDeckLoaded(0) Then
                 deckOneLoaded = True
-                LoadDeck(0, track, CInt(Globals.SettingsStore.ReadSetting(UiText.EmergencyListSetting1, -1, -1, -1)), False)
+                LoadPlayer(0, track, CInt(Globals.SettingsStore.ReadSetting(UiText.EmergencyListSetting1, -1, -1, -1)), False)
                 ' A deck is started only while nothing else plays, so at most one deck starts
                 ' here.
                 If Not (ActivePlayer.GetPlayerStatus(0) = AudioDjStudio.enumPlayerStatus.SOUND_PLAYING) And Not (ActivePlayer.GetPlayerStatus(1) = AudioDjStudio.enumPlayerStatus.SOUND_PLAYING) Then
-                    PlayDeck(0)
+                    PlayPlayer(0)
                     startedDeck = 0
                 End If
                 ' The track is used up only when deck 1 took it. Otherwise the same track is
@@ -245,9 +245,9 @@ Partial Public Class MainForm3
                 usedTracks = usedTracks & track & "|"
                 If Not IsDeckLoaded(1) Then
                     deckTwoLoaded = True
-                    LoadDeck(1, track, CInt(Globals.SettingsStore.ReadSetting(UiText.EmergencyListSetting2, -1, -1, -1)), False)
+                    LoadPlayer(1, track, CInt(Globals.SettingsStore.ReadSetting(UiText.EmergencyListSetting2, -1, -1, -1)), False)
                     If Not (ActivePlayer.GetPlayerStatus(0) = AudioDjStudio.enumPlayerStatus.SOUND_PLAYING) And Not (ActivePlayer.GetPlayerStatus(1) = AudioDjStudio.enumPlayerStatus.SOUND_PLAYING) Then
-                        PlayDeck(1)
+                        PlayPlayer(1)
                         startedDeck = 1
                     End If
                     track = ""
@@ -274,9 +274,9 @@ Partial Public Class MainForm3
 
     Private Sub ApplyPlaybackState(ByVal autoMode As Boolean, ByVal announce As Boolean)
         Globals.SettingsStore.WriteSetting(UiText.AutoModeSetting, autoMode, -1, -1, -1)
-        UpdatePlaybackControls()
+        RefreshPlayerDisplay(Me, EventArgs.Empty)
         RefreshCheckBoxes()
-        UpdateStatusDisplay()
+        UpdateSelectionSummary()
         ' Progress restarts from 0 each time auto mode is switched on.
         If autoMode Then
             Globals.ProgressValue = 0
@@ -341,7 +341,7 @@ Partial Public Class MainForm3
         End If
         Globals.CurrentFadeChannel = fadeInDeck
         If Globals.CurrentFadeChannel >= 0 Then
-            PlayDeck(Globals.CurrentFadeChannel)
+            PlayPlayer(Globals.CurrentFadeChannel)
         End If
         Globals.CurrentFadeMode = Globals.FadeMode.Crossfade
         UpdateTitle()

@@ -3,18 +3,6 @@ Imports AudioDjStudio
 Partial Public Class MainForm3
     Inherits System.Windows.Forms.Form
 
-    Private Sub FirstShortcutButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstShortcutButton.Click
-        RunFirstShortcut(sender, e)
-    End Sub
-
-    Private Sub SecondShortcutButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondShortcutButton.Click
-        RunSecondShortcut(sender, e)
-    End Sub
-
-    Private Sub ThirdShortcutButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThirdShortcutButton.Click
-        RunThirdShortcut(sender, e)
-    End Sub
-
     Private Sub VolumeTrackBar2_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles VolumeTrackBar2.DragEnter
     End Sub
 
@@ -24,22 +12,22 @@ Partial Public Class MainForm3
     ''' </summary>
     Private Sub VolumeTrackBar2_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles VolumeTrackBar2.Scroll
         Globals.ChannelSampleCounts(0) = VolumeTrackBar2.Value
-        ApplyChannelSettings()
+        UpdatePlayerVolumes()
     End Sub
 
     Private Sub VolumeTrackBar2_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VolumeTrackBar2.ValueChanged
         Globals.ChannelSampleCounts(0) = VolumeTrackBar2.Value
-        ApplyChannelSettings()
+        UpdatePlayerVolumes()
     End Sub
 
     Private Sub PositionTrackBar_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles PositionTrackBar.Scroll
         Globals.ChannelSampleCounts(1) = PositionTrackBar.Value
-        ApplyChannelSettings()
+        UpdatePlayerVolumes()
     End Sub
 
     Private Sub PositionTrackBar_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PositionTrackBar.ValueChanged
         Globals.ChannelSampleCounts(1) = PositionTrackBar.Value
-        ApplyChannelSettings()
+        UpdatePlayerVolumes()
     End Sub
 
     ''' <summary>
@@ -62,8 +50,8 @@ Partial Public Class MainForm3
         ' When the bar moves, its ValueChanged handler also writes ChannelPans(0) and applies
         ' settings. AutoAdvance is known to be false at this point.
         FirstTrackBar.Value = 0
-        ApplyChannelSettings()
-        RefreshAdjustmentLabels()
+        UpdatePlayerVolumes()
+        RefreshPlayerDisplay(Me, EventArgs.Empty)
     End Sub
 
     Private Sub ToggleDeck1Pitch()
@@ -80,8 +68,8 @@ Partial Public Class MainForm3
         FirstTrackBar.Value = 0
         ' The explicit write covers a bar that was already at 0, where ValueChanged does not fire.
         Globals.ChannelPans(0) = 0
-        ApplyChannelSettings()
-        RefreshAdjustmentLabels()
+        UpdatePlayerVolumes()
+        RefreshPlayerDisplay(Me, EventArgs.Empty)
     End Sub
 
     Private Sub ToggleDeck1Rate()
@@ -98,8 +86,8 @@ Partial Public Class MainForm3
         End If
         FirstTrackBar.Value = 0
         Globals.ChannelPans(0) = 0
-        ApplyChannelSettings()
-        RefreshAdjustmentLabels()
+        UpdatePlayerVolumes()
+        RefreshPlayerDisplay(Me, EventArgs.Empty)
     End Sub
 
     ''' <summary>
@@ -112,8 +100,8 @@ Partial Public Class MainForm3
         Globals.ChannelAdjustments(0) = Globals.AdjustmentKind.None
         FirstTrackBar.Value = 0
         Globals.ChannelPans(0) = 0
-        ApplyChannelSettings()
-        RefreshAdjustmentLabels()
+        UpdatePlayerVolumes()
+        RefreshPlayerDisplay(Me, EventArgs.Empty)
         QueueLogMessage(UiText.Deck1ResetMessage)
     End Sub
 
@@ -152,8 +140,8 @@ Partial Public Class MainForm3
         End If
         SecondTrackBar.Value = 0
         Globals.ChannelPans(1) = 0
-        ApplyChannelSettings()
-        RefreshAdjustmentLabels()
+        UpdatePlayerVolumes()
+        RefreshPlayerDisplay(Me, EventArgs.Empty)
     End Sub
 
     Private Sub ToggleDeck2Pitch()
@@ -169,8 +157,8 @@ Partial Public Class MainForm3
         End If
         SecondTrackBar.Value = 0
         Globals.ChannelPans(1) = 0
-        ApplyChannelSettings()
-        RefreshAdjustmentLabels()
+        UpdatePlayerVolumes()
+        RefreshPlayerDisplay(Me, EventArgs.Empty)
     End Sub
 
     Private Sub ToggleDeck2Rate()
@@ -186,8 +174,8 @@ Partial Public Class MainForm3
         End If
         SecondTrackBar.Value = 0
         Globals.ChannelPans(1) = 0
-        ApplyChannelSettings()
-        RefreshAdjustmentLabels()
+        UpdatePlayerVolumes()
+        RefreshPlayerDisplay(Me, EventArgs.Empty)
     End Sub
 
     Private Sub ResetDeck2Adjustment()
@@ -197,8 +185,8 @@ Partial Public Class MainForm3
         Globals.ChannelAdjustments(1) = Globals.AdjustmentKind.None
         SecondTrackBar.Value = 0
         Globals.ChannelPans(1) = 0
-        ApplyChannelSettings()
-        RefreshAdjustmentLabels()
+        UpdatePlayerVolumes()
+        RefreshPlayerDisplay(Me, EventArgs.Empty)
         QueueLogMessage(UiText.Deck2ResetMessage)
     End Sub
 
@@ -226,22 +214,22 @@ Partial Public Class MainForm3
     Private Sub FirstTrackBar_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstTrackBar.Scroll
         If Globals.AutoAdvance Then Exit Sub
         Globals.ChannelPans(0) = FirstTrackBar.Value
-        ApplyChannelSettings()
+        UpdatePlayerVolumes()
     End Sub
     Private Sub FirstTrackBar_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstTrackBar.ValueChanged
         If Globals.AutoAdvance Then Exit Sub
         Globals.ChannelPans(0) = FirstTrackBar.Value
-        ApplyChannelSettings()
+        UpdatePlayerVolumes()
     End Sub
     Private Sub SecondTrackBar_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondTrackBar.Scroll
         If Globals.AutoAdvance Then Exit Sub
         Globals.ChannelPans(1) = SecondTrackBar.Value
-        ApplyChannelSettings()
+        UpdatePlayerVolumes()
     End Sub
     Private Sub SecondTrackBar_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondTrackBar.ValueChanged
         If Globals.AutoAdvance Then Exit Sub
         Globals.ChannelPans(1) = SecondTrackBar.Value
-        ApplyChannelSettings()
+        UpdatePlayerVolumes()
     End Sub
 
     ''' <summary>
@@ -324,7 +312,7 @@ Partial Public Class MainForm3
     Private Sub ActivePlayer_SoundDone(ByVal sender As Object, ByVal e As PlayerEventArgs) Handles ActivePlayer.SoundDone
         If Globals.LoadAttempts >= 0 And Globals.LastFadeDuration > 10 Then
             If AutoNextCheckBox.Checked And Globals.CurrentFadeMode = Globals.FadeMode.NoFade And IsPlayerLoaded(Globals.LoadAttempts) And ActivePlayer.GetPlayerStatus(Globals.LoadAttempts) <> enumPlayerStatus.SOUND_PLAYING Then
-                StartPlayer(Globals.LoadAttempts)
+                PlayPlayer(Globals.LoadAttempts)
                 ' Zeroing LastFadeDuration means a later SoundDone cannot start a deck again until
                 ' the value climbs back above 10.
                 Globals.LastFadeDuration = 0
@@ -335,7 +323,7 @@ Partial Public Class MainForm3
         Globals.RecentHistory.AddToHistory(Globals.ChannelNames(e.nPlayerIndex), Globals.ChannelTrims(e.nPlayerIndex))
         Globals.PlayStats.RecordPlay(Globals.ChannelNames(e.nPlayerIndex), False, Globals.ChannelTrims(e.nPlayerIndex))
         ' FinishPlayer runs only after the name and trim have been read for the records above.
-        FinishPlayer(e.nPlayerIndex, True, False)
+        UnloadPlayer(e.nPlayerIndex, True, False)
     End Sub
 
     ''' <summary>
@@ -384,11 +372,11 @@ Partial Public Class MainForm3
         ' written or reopened, but the display is still updated.
         If currentDevice <> candidateDevice Then
             Globals.SettingsStore.WriteSetting(UiText.SelectedOutputDeviceKey, candidateDevice, 2, -1, -1)
-            ReopenOutputDevice()
+            SetPlayersOutputDevice()
             QueueLogMessage(UiText.OutputDeviceChangedMessage & ActivePlayer.GetOutputDeviceDesc(candidateDevice) & "'")
         End If
 
-        UpdateOutputDeviceDisplay()
+        UpdateCounterLabel()
     End Sub
 
 
@@ -397,9 +385,9 @@ Partial Public Class MainForm3
         ' counts as marked.
         If Globals.GridRowCount >= 0 Then
             If Globals.GridCodes(Globals.SecondaryTabs.SelectedIndex, Globals.GridRowCount) > 0 Then
-                UnmarkSlot(Globals.SecondaryTabs.SelectedIndex, Globals.GridRowCount, True)
+                ClearQueued(Globals.SecondaryTabs.SelectedIndex, Globals.GridRowCount, True)
             Else
-                MarkSlot(Globals.SecondaryTabs.SelectedIndex, Globals.GridRowCount, True)
+                ToggleQueued(Globals.SecondaryTabs.SelectedIndex, Globals.GridRowCount, True)
             End If
         End If
     End Sub
@@ -412,7 +400,7 @@ Partial Public Class MainForm3
         ' columns.
         For j = 0 To Globals.LabelTop
             For i = 0 To Globals.LabelSpacing
-                slot = GetSlotIndex(i, j)
+                slot = CellIndex(j, i)
                 ' Only slots with a non-empty file setting are considered. The count covers only
                 ' slots that actually changed.
                 If Len(Globals.SettingsStore.ReadSetting(UiText.SlotFileKey1, slot, Globals.SecondaryTabs.SelectedIndex, -1)) > 0 Then
@@ -420,15 +408,15 @@ Partial Public Class MainForm3
                         ' Each slot passes False, and the grid is redrawn and marks saved once
                         ' after the loop. The single-slot toggle passes True and does neither
                         ' itself.
-                        MarkSlot(Globals.SecondaryTabs.SelectedIndex, slot, False)
+                        ToggleQueued(Globals.SecondaryTabs.SelectedIndex, slot, False)
                         changedCount += 1
                     End If
                 End If
             Next i
         Next j
 
-        RedrawSlots()
-        SaveMarks()
+        RefreshPlaylistButtons()
+        RefreshPlaylistStats()
         QueueLogMessage(changedCount & " " & Globals.Utility.Pluralise(UiText.MarkedTrackWord, changedCount) & UiText.MarkedSuffix)
     End Sub
 
@@ -438,18 +426,18 @@ Partial Public Class MainForm3
 
         For j = 0 To Globals.LabelTop
             For i = 0 To Globals.LabelSpacing
-                slot = GetSlotIndex(i, j)
+                slot = CellIndex(j, i)
                 If Len(Globals.SettingsStore.ReadSetting(UiText.SlotFileKey2, slot, Globals.SecondaryTabs.SelectedIndex, -1)) > 0 Then
                     If Globals.GridCodes(Globals.SecondaryTabs.SelectedIndex, slot) > 0 Then
-                        UnmarkSlot(Globals.SecondaryTabs.SelectedIndex, slot, False)
+                        ClearQueued(Globals.SecondaryTabs.SelectedIndex, slot, False)
                         changedCount += 1
                     End If
                 End If
             Next i
         Next j
 
-        RedrawSlots()
-        SaveMarks()
+        RefreshPlaylistButtons()
+        RefreshPlaylistStats()
         QueueLogMessage(changedCount & " " & Globals.Utility.Pluralise(UiText.UnmarkedTrackWord, changedCount) & UiText.UnmarkedSuffix)
     End Sub
 
@@ -459,12 +447,12 @@ Partial Public Class MainForm3
 
         For j = 0 To Globals.LabelTop
             For i = 0 To Globals.LabelSpacing
-                slot = GetSlotIndex(i, j)
+                slot = CellIndex(j, i)
                 If Len(Globals.SettingsStore.ReadSetting(UiText.SlotFileKey3, slot, Globals.SecondaryTabs.SelectedIndex, -1)) > 0 Then
                     If Globals.GridCodes(Globals.SecondaryTabs.SelectedIndex, slot) > 0 Then
-                        UnmarkSlot(Globals.SecondaryTabs.SelectedIndex, slot, False)
+                        ClearQueued(Globals.SecondaryTabs.SelectedIndex, slot, False)
                     Else
-                        MarkSlot(Globals.SecondaryTabs.SelectedIndex, slot, False)
+                        ToggleQueued(Globals.SecondaryTabs.SelectedIndex, slot, False)
                     End If
                     ' Every filled slot flips, so every filled slot is counted.
                     changedCount += 1
@@ -472,8 +460,8 @@ Partial Public Class MainForm3
             Next i
         Next j
 
-        RedrawSlots()
-        SaveMarks()
+        RefreshPlaylistButtons()
+        RefreshPlaylistStats()
         QueueLogMessage(UiText.InvertedPrefix & changedCount & " " & Globals.Utility.Pluralise(UiText.InvertedTrackWord, changedCount))
     End Sub
 
@@ -498,19 +486,19 @@ Partial Public Class MainForm3
         columnCount = Globals.SettingsStore.ReadSetting(UiText.ColumnMarkColumnsKey, Globals.SecondaryTabs.SelectedIndex, -1, -1)
         ' The column comes from GridRowCount. A stored row count of 0 or less runs no iterations
         ' and logs 0.
-        column = GetSlotColumn(Globals.GridRowCount)
+        column = ColumnOf(Globals.GridRowCount)
 
         Dim changedCount As Integer = 0
         Dim index As Integer
         For index = 0 To (rowCount - 1)
-            If Globals.GridCodes(Globals.SecondaryTabs.SelectedIndex, GetSlotIndex(column, index)) = 0 Then
-                MarkSlot(Globals.SecondaryTabs.SelectedIndex, GetSlotIndex(column, index), False)
+            If Globals.GridCodes(Globals.SecondaryTabs.SelectedIndex, CellIndex(index, column)) = 0 Then
+                ToggleQueued(Globals.SecondaryTabs.SelectedIndex, CellIndex(index, column), False)
                 changedCount += 1
             End If
         Next index
 
-        RedrawSlots()
-        SaveMarks()
+        RefreshPlaylistButtons()
+        RefreshPlaylistStats()
         QueueLogMessage(changedCount & " " & Globals.Utility.Pluralise(UiText.ColumnMarkedTrackWord, changedCount) & UiText.ColumnMarkedSuffix)
     End Sub
 
@@ -523,19 +511,19 @@ Partial Public Class MainForm3
         rowCount = Globals.SettingsStore.ReadSetting(UiText.RowMarkRowsKey, Globals.SecondaryTabs.SelectedIndex, -1, -1)
         columnCount = Globals.SettingsStore.ReadSetting(UiText.RowMarkColumnsKey, Globals.SecondaryTabs.SelectedIndex, -1, -1)
         ' The row comes from GridRowCount, and the loop spans the stored column count.
-        row = GetSlotRow(Globals.GridRowCount)
+        row = RowOf(Globals.GridRowCount)
 
         Dim changedCount As Integer = 0
         Dim index As Integer
         For index = 0 To (columnCount - 1)
-            If Globals.GridCodes(Globals.SecondaryTabs.SelectedIndex, GetSlotIndex(index, row)) = 0 Then
-                MarkSlot(Globals.SecondaryTabs.SelectedIndex, GetSlotIndex(index, row), False)
+            If Globals.GridCodes(Globals.SecondaryTabs.SelectedIndex, CellIndex(row, index)) = 0 Then
+                ToggleQueued(Globals.SecondaryTabs.SelectedIndex, CellIndex(row, index), False)
                 changedCount += 1
             End If
         Next index
 
-        RedrawSlots()
-        SaveMarks()
+        RefreshPlaylistButtons()
+        RefreshPlaylistStats()
         QueueLogMessage(changedCount & " " & Globals.Utility.Pluralise(UiText.RowMarkedTrackWord, changedCount) & UiText.RowMarkedSuffix)
 
     End Sub
@@ -562,7 +550,7 @@ Partial Public Class MainForm3
     End Sub
 
     Private Sub Slot_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
-        HandleSlotDrop(sender, e, 0)
+        DropFiles(sender, e, 0)
     End Sub
 
     Private Sub SetRowCountMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetRowCountMenuItem.Click
@@ -625,6 +613,8 @@ Partial Public Class MainForm3
             QueueLogMessage(newColumnCount & UiText.InvalidColumnsSuffix)
             Exit Sub
         End If
+        Globals.SettingsStore.WriteSetting(UiText.ColumnsKey1, newColumnCount, Globals.SecondaryTabs.SelectedIndex, -1, -1)
+        RebuildGrid()
     End Sub
 
     Private Sub AddColumnMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddColumnMenuItem.Click
@@ -655,11 +645,20 @@ Partial Public Class MainForm3
         RebuildGrid()
     End Sub
 
+    ''' <summary>
+    ''' Lays the grid out again after a row or column count changed, then redraws it.
+    ''' </summary>
+    Private Sub RebuildGrid()
+        LayoutPlaylistButtons()
+        RefreshPlaylistButtons()
+        RefreshPlaylistStats()
+    End Sub
+
     Private Sub MasterTrackBar_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles MasterTrackBar.Scroll
-        ApplyChannelSettings()
+        UpdatePlayerVolumes()
     End Sub
     Private Sub MasterTrackBar_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MasterTrackBar.ValueChanged
-        ApplyChannelSettings()
+        UpdatePlayerVolumes()
     End Sub
 
     Private Sub RenamePageMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RenamePageMenuItem.Click
@@ -683,5 +682,29 @@ Partial Public Class MainForm3
 
     Private Sub AuxiliaryMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AuxiliaryMenuItem.Click
         ShowAuxiliaryMenu(0, 0)
+    End Sub
+
+    ''' <summary>
+    ''' Opens a free mini player with no file, as an extra deck window.
+    ''' </summary>
+    Private Sub ShowAuxiliaryWindow()
+        Dim playerIndex As Integer = Globals.MiniPlayerManager.FindFreeMiniPlayer()
+        If playerIndex < 0 Then
+            QueueLogMessage(UiText.NoFreeMiniPlayer)
+            Exit Sub
+        End If
+        Globals.SettingsStore.WriteSetting(UiText.MiniPlayerFileKey, "", playerIndex, -1, -1)
+        If Globals.MiniPlayerManager.ShowMiniPlayer(playerIndex) Then
+            QueueLogMessage(UiText.MiniPlayerOpenedStart & CStr(playerIndex) & UiText.MiniPlayerOpenedEnd)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows the output device menu for the auxiliary (cart) players at (x, y) on the button that
+    ''' shows their device; ReadyCount 2 makes the chosen item apply to them.
+    ''' </summary>
+    Private Sub ShowAuxiliaryMenu(ByVal x As Integer, ByVal y As Integer)
+        Globals.ReadyCount = 2
+        Globals.PlaylistContextMenu.Show(CancelButton7, New Point(x, y))
     End Sub
 End Class

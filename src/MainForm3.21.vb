@@ -2,243 +2,243 @@ Partial Public Class MainForm3
     Inherits Form
 
     ''' <summary>
-    ''' Each menu item passes its own fixed pair to PlaySlot. The pairs run from (0, 1) through (4,
+    ''' Each menu item passes its own fixed pair to PlayClip. The pairs run from (0, 1) through (4,
     ''' 11).
     ''' </summary>
     Private Sub PlaySlot0_1Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot0_1Item.Click
-        PlaySlot(0, 1)
+        PlayClip(0, 1)
     End Sub
 
     Private Sub PlaySlot0_2Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot0_2Item.Click
-        PlaySlot(0, 2)
+        PlayClip(0, 2)
     End Sub
 
     Private Sub PlaySlot0_3Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot0_3Item.Click
-        PlaySlot(0, 3)
+        PlayClip(0, 3)
     End Sub
 
     Private Sub PlaySlot0_4Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot0_4Item.Click
-        PlaySlot(0, 4)
+        PlayClip(0, 4)
     End Sub
 
     Private Sub PlaySlot0_5Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot0_5Item.Click
-        PlaySlot(0, 5)
+        PlayClip(0, 5)
     End Sub
 
     Private Sub PlaySlot0_6Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot0_6Item.Click
-        PlaySlot(0, 6)
+        PlayClip(0, 6)
     End Sub
 
     Private Sub PlaySlot0_7Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot0_7Item.Click
-        PlaySlot(0, 7)
+        PlayClip(0, 7)
     End Sub
 
     Private Sub PlaySlot0_8Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot0_8Item.Click
-        PlaySlot(0, 8)
+        PlayClip(0, 8)
     End Sub
 
     Private Sub PlaySlot0_9Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot0_9Item.Click
-        PlaySlot(0, 9)
+        PlayClip(0, 9)
     End Sub
 
     Private Sub PlaySlot0_10Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot0_10Item.Click
-        PlaySlot(0, 10)
+        PlayClip(0, 10)
     End Sub
 
     Private Sub PlaySlot0_11Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot0_11Item.Click
-        PlaySlot(0, 11)
+        PlayClip(0, 11)
     End Sub
 
     Private Sub PlaySlot1_0Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot1_0Item.Click
-        PlaySlot(1, 0)
+        PlayClip(1, 0)
     End Sub
 
     Private Sub PlaySlot1_1Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot1_1Item.Click
-        PlaySlot(1, 1)
+        PlayClip(1, 1)
     End Sub
 
     Private Sub PlaySlot1_2Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot1_2Item.Click
-        PlaySlot(1, 2)
+        PlayClip(1, 2)
     End Sub
 
     Private Sub PlaySlot1_3Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot1_3Item.Click
-        PlaySlot(1, 3)
+        PlayClip(1, 3)
     End Sub
 
     Private Sub PlaySlot1_4Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot1_4Item.Click
-        PlaySlot(1, 4)
+        PlayClip(1, 4)
     End Sub
 
     Private Sub PlaySlot1_5Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot1_5Item.Click
-        PlaySlot(1, 5)
+        PlayClip(1, 5)
     End Sub
 
     Private Sub PlaySlot1_6Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot1_6Item.Click
-        PlaySlot(1, 6)
+        PlayClip(1, 6)
     End Sub
 
     Private Sub PlaySlot1_7Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot1_7Item.Click
-        PlaySlot(1, 7)
+        PlayClip(1, 7)
     End Sub
 
     Private Sub PlaySlot1_8Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot1_8Item.Click
-        PlaySlot(1, 8)
+        PlayClip(1, 8)
     End Sub
 
     Private Sub PlaySlot1_9Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot1_9Item.Click
-        PlaySlot(1, 9)
+        PlayClip(1, 9)
     End Sub
 
     Private Sub PlaySlot1_10Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot1_10Item.Click
-        PlaySlot(1, 10)
+        PlayClip(1, 10)
     End Sub
 
     Private Sub PlaySlot1_11Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot1_11Item.Click
-        PlaySlot(1, 11)
+        PlayClip(1, 11)
     End Sub
 
     Private Sub PlaySlot2_0Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot2_0Item.Click
-        PlaySlot(2, 0)
+        PlayClip(2, 0)
     End Sub
 
     Private Sub PlaySlot2_1Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot2_1Item.Click
-        PlaySlot(2, 1)
+        PlayClip(2, 1)
     End Sub
 
     Private Sub PlaySlot2_2Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot2_2Item.Click
-        PlaySlot(2, 2)
+        PlayClip(2, 2)
     End Sub
 
     Private Sub PlaySlot2_3Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot2_3Item.Click
-        PlaySlot(2, 3)
+        PlayClip(2, 3)
     End Sub
 
     Private Sub PlaySlot2_4Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot2_4Item.Click
-        PlaySlot(2, 4)
+        PlayClip(2, 4)
     End Sub
 
     Private Sub PlaySlot2_5Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot2_5Item.Click
-        PlaySlot(2, 5)
+        PlayClip(2, 5)
     End Sub
 
     Private Sub PlaySlot2_6Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot2_6Item.Click
-        PlaySlot(2, 6)
+        PlayClip(2, 6)
     End Sub
 
     Private Sub PlaySlot2_7Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot2_7Item.Click
-        PlaySlot(2, 7)
+        PlayClip(2, 7)
     End Sub
 
     Private Sub PlaySlot2_8Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot2_8Item.Click
-        PlaySlot(2, 8)
+        PlayClip(2, 8)
     End Sub
 
     Private Sub PlaySlot2_9Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot2_9Item.Click
-        PlaySlot(2, 9)
+        PlayClip(2, 9)
     End Sub
 
     Private Sub PlaySlot2_10Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot2_10Item.Click
-        PlaySlot(2, 10)
+        PlayClip(2, 10)
     End Sub
 
     Private Sub PlaySlot2_11Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot2_11Item.Click
-        PlaySlot(2, 11)
+        PlayClip(2, 11)
     End Sub
 
     Private Sub PlaySlot3_0Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot3_0Item.Click
-        PlaySlot(3, 0)
+        PlayClip(3, 0)
     End Sub
 
     Private Sub PlaySlot3_1Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot3_1Item.Click
-        PlaySlot(3, 1)
+        PlayClip(3, 1)
     End Sub
 
     Private Sub PlaySlot3_2Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot3_2Item.Click
-        PlaySlot(3, 2)
+        PlayClip(3, 2)
     End Sub
 
     Private Sub PlaySlot3_3Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot3_3Item.Click
-        PlaySlot(3, 3)
+        PlayClip(3, 3)
     End Sub
 
     Private Sub PlaySlot3_4Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot3_4Item.Click
-        PlaySlot(3, 4)
+        PlayClip(3, 4)
     End Sub
 
     Private Sub PlaySlot3_5Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot3_5Item.Click
-        PlaySlot(3, 5)
+        PlayClip(3, 5)
     End Sub
 
     Private Sub PlaySlot3_6Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot3_6Item.Click
-        PlaySlot(3, 6)
+        PlayClip(3, 6)
     End Sub
 
     Private Sub PlaySlot3_7Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot3_7Item.Click
-        PlaySlot(3, 7)
+        PlayClip(3, 7)
     End Sub
 
     Private Sub PlaySlot3_8Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot3_8Item.Click
-        PlaySlot(3, 8)
+        PlayClip(3, 8)
     End Sub
 
     Private Sub PlaySlot3_9Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot3_9Item.Click
-        PlaySlot(3, 9)
+        PlayClip(3, 9)
     End Sub
 
     Private Sub PlaySlot3_10Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot3_10Item.Click
-        PlaySlot(3, 10)
+        PlayClip(3, 10)
     End Sub
 
     Private Sub PlaySlot3_11Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot3_11Item.Click
-        PlaySlot(3, 11)
+        PlayClip(3, 11)
     End Sub
 
     Private Sub PlaySlot4_0Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot4_0Item.Click
-        PlaySlot(4, 0)
+        PlayClip(4, 0)
     End Sub
 
     Private Sub PlaySlot4_1Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot4_1Item.Click
-        PlaySlot(4, 1)
+        PlayClip(4, 1)
     End Sub
 
     Private Sub PlaySlot4_2Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot4_2Item.Click
-        PlaySlot(4, 2)
+        PlayClip(4, 2)
     End Sub
 
     Private Sub PlaySlot4_3Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot4_3Item.Click
-        PlaySlot(4, 3)
+        PlayClip(4, 3)
     End Sub
 
     Private Sub PlaySlot4_4Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot4_4Item.Click
-        PlaySlot(4, 4)
+        PlayClip(4, 4)
     End Sub
 
     Private Sub PlaySlot4_5Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot4_5Item.Click
-        PlaySlot(4, 5)
+        PlayClip(4, 5)
     End Sub
 
     Private Sub PlaySlot4_6Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot4_6Item.Click
-        PlaySlot(4, 6)
+        PlayClip(4, 6)
     End Sub
 
     Private Sub PlaySlot4_7Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot4_7Item.Click
-        PlaySlot(4, 7)
+        PlayClip(4, 7)
     End Sub
 
     Private Sub PlaySlot4_8Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot4_8Item.Click
-        PlaySlot(4, 8)
+        PlayClip(4, 8)
     End Sub
 
     Private Sub PlaySlot4_9Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot4_9Item.Click
-        PlaySlot(4, 9)
+        PlayClip(4, 9)
     End Sub
 
     Private Sub PlaySlot4_10Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot4_10Item.Click
-        PlaySlot(4, 10)
+        PlayClip(4, 10)
     End Sub
 
     Private Sub PlaySlot4_11Item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlaySlot4_11Item.Click
-        PlaySlot(4, 11)
+        PlayClip(4, 11)
     End Sub
 
     Private Sub SaveCurrentTab(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -247,9 +247,9 @@ Partial Public Class MainForm3
         ' The selected index is stored before the tab is reloaded and the grid and queue marks are
         ' redrawn.
         Globals.SettingsStore.WriteSetting(UiText.CurrentTabKey, Globals.SecondaryTabs.SelectedIndex, -1, -1, -1)
-        LoadTab()
-        RefreshGrid()
-        RefreshQueueMarks()
+        LayoutPlaylistButtons()
+        RefreshPlaylistButtons()
+        RefreshPlaylistStats()
     End Sub
 
     Private Sub SaveTabWidth(ByVal value As Integer)
@@ -291,7 +291,7 @@ Partial Public Class MainForm3
         buttonIndex = Array.IndexOf(Globals.ActionButtons, button)
         titleLength = Len(Globals.GridTitles(Globals.SecondaryTabs.SelectedIndex, buttonIndex))
         If titleLength > 0 Then
-            PlaySlot(buttonIndex)
+            PlayClip(buttonIndex)
         ElseIf Len(Globals.SearchText) > 0 Then
             ' The first queued entry is read as a two-character tab number followed by a
             ' two-character slot number, so the queue formats must produce exactly that width or
@@ -333,8 +333,8 @@ Partial Public Class MainForm3
             Globals.SearchText = Replace(Globals.SearchText, entry, "")
         End If
         If refresh Then
-            RefreshGrid()
-            RefreshQueueMarks()
+            RefreshPlaylistButtons()
+            RefreshPlaylistStats()
         End If
     End Sub
 
@@ -346,8 +346,8 @@ Partial Public Class MainForm3
         entry = Format(tabNumber, UiText.UnqueueTabFormat) & Format(slot, UiText.UnqueueSlotFormat) & "|"
         Globals.SearchText = Replace(Globals.SearchText, entry, "")
         If refresh Then
-            RefreshGrid()
-            RefreshQueueMarks()
+            RefreshPlaylistButtons()
+            RefreshPlaylistStats()
         End If
     End Sub
 
@@ -372,7 +372,7 @@ Partial Public Class MainForm3
                         ' A negative stored duration is treated as unknown and measured. The
                         ' result is written back even when it is zero, so the next lookup does not
                         ' measure again.
-                        If duration < 0 Then duration = MeasureDuration(names(i))
+                        If duration < 0 Then duration = GetClipDuration(names(i))
                         Globals.PlayStats.SetDuration(names(i), duration)
                         ' Only files with a positive duration are placed, so zero-length files are
                         ' left out of both the grid and the count.
@@ -386,8 +386,8 @@ Partial Public Class MainForm3
         End If
         ' The grid is redrawn even when nothing was added. The log message shows the tab number
         ' 1-based.
-        RefreshGrid()
-        RefreshQueueMarks()
+        RefreshPlaylistButtons()
+        RefreshPlaylistStats()
         If added > 0 Then
             tabName = Globals.SettingsStore.ReadSetting(UiText.TabNameKey, Globals.SecondaryTabs.SelectedIndex, -1, -1)
             If tabName <> "" Then tabName = UiText.TabNamePrefix & tabName & ")"
@@ -495,7 +495,7 @@ Partial Public Class MainForm3
                     End If
                 Next
             Next
-            RefreshGrid()
+            RefreshPlaylistButtons()
             QueueLogMessage(UiText.TabClearedPrefix & Globals.SecondaryTabs.SelectedIndex + 1 & UiText.TabClearedMiddle & Globals.SettingsStore.ReadSetting(UiText.ClearedTabNameKey, Globals.SecondaryTabs.SelectedIndex, -1, -1) & UiText.TabClearedSuffix)
         End If
     End Sub
@@ -563,7 +563,7 @@ Partial Public Class MainForm3
         column = ColumnOf(Globals.GridRowCount)
         row = RowOf(Globals.GridRowCount)
         Globals.SettingsStore.WriteSetting(UiText.DeleteSlotKey, "", Globals.GridRowCount, Globals.SecondaryTabs.SelectedIndex, -1)
-        RefreshGrid()
+        RefreshPlaylistButtons()
         ' Column and row are shown 1-based.
         QueueLogMessage(UiText.SongDeletedPrefix & column + 1 & UiText.SongDeletedMiddle & row + 1 & UiText.SongDeletedSuffix)
     End Sub
@@ -584,7 +584,7 @@ Partial Public Class MainForm3
             For index = 0 To columns - 1
                 Globals.SettingsStore.WriteSetting(UiText.ClearRowSlotKey, "", CellIndex(row, index), Globals.SecondaryTabs.SelectedIndex, -1)
             Next
-            RefreshGrid()
+            RefreshPlaylistButtons()
             QueueLogMessage(UiText.RowClearedPrefix & row + 1 & UiText.RowClearedSuffix)
         End If
     End Sub
@@ -597,7 +597,7 @@ Partial Public Class MainForm3
 
         column = ColumnOf(Globals.GridRowCount)
         row = RowOf(Globals.GridRowCount)
-        answer = MsgBox(UiText.ClearColumnPromptPrefix & row + 1 & UiText.ClearColumnPromptSuffix, MsgBoxStyle.Question Or MsgBoxStyle.YesNo, UiText.ClearColumnTitle)
+        answer = MsgBox(UiText.ClearColumnPromptPrefix & column + 1 & UiText.ClearColumnPromptSuffix, MsgBoxStyle.Question Or MsgBoxStyle.YesNo, UiText.ClearColumnTitle)
         If answer = MsgBoxResult.Yes Then
             columns = Globals.SettingsStore.ReadSetting(UiText.ColumnClearColumnsKey, Globals.SecondaryTabs.SelectedIndex, -1, -1)
             Dim index As Integer
@@ -607,7 +607,7 @@ Partial Public Class MainForm3
             For index = 0 To index - 1
                 Globals.SettingsStore.WriteSetting(UiText.ClearColumnSlotKey, "", CellIndex(index, column), Globals.SecondaryTabs.SelectedIndex, -1)
             Next
-            RefreshGrid()
+            RefreshPlaylistButtons()
             QueueLogMessage(UiText.ColumnClearedPrefix & column + 1 & UiText.ColumnClearedSuffix)
         End If
     End Sub
@@ -619,7 +619,7 @@ Partial Public Class MainForm3
     End Sub
 
     Private Sub StatusLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatusLabel.Click
-        ShowNextStatus()
+        SelectNextOutputDevice()
     End Sub
 
     Private Sub StatusLabel_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles StatusLabel.MouseDown

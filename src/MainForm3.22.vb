@@ -89,7 +89,7 @@ Partial Class MainForm3
                 Next
 
                 If blnRemoveFolderFiles = True Then
-                    RefreshPlaylist(i)
+                    PlayList_ResizeDisplayArea(i)
                 End If
             End If
         Next
@@ -100,7 +100,7 @@ Partial Class MainForm3
         For col As Integer = 0 To Globals.PlayerTabs.GetUpperBound(0)
             blnRemoveSceneFiles = False
             'loop through files in each column
-            For colItem As Integer = 0 To (Globals.ActionButtons.GetUpperBound(0) - 1)
+            For colItem As Integer = 0 To Globals.ActionButtons.GetUpperBound(0)
                 strClipTitle = Globals.GridTitles(col, colItem)
                 ' Empty grid slots are skipped.
                 If Len(strClipTitle) > 0 Then
@@ -164,7 +164,7 @@ Partial Class MainForm3
             Next colItem
 
             If blnRemoveSceneFiles = True Then
-                RefreshGrid()
+                RefreshPlaylistButtons()
             End If
 
         Next col
@@ -181,7 +181,7 @@ Partial Class MainForm3
         ' With IsShuffling off the search does nothing, and no finder results are queued.
         If Not Globals.IsShuffling Then Return
         'update the status bar
-        If Globals.SettingsStore.ReadSetting(UiText.FileFinderProcessKey, -1, -1, -1) <> UiText.FileFinderProcess Then UpdateToolStripStatus(UiText.FileFinderCaption, Application.ProductName & UiText.FileFinderBusy, Globals.BackgroundTask.BackgroundActionFileFinder)
+        If Globals.SettingsStore.ReadSetting(UiText.FileFinderProcessKey, -1, -1, -1) <> UiText.FileFinderProcess Then ShowTrayNotice(UiText.FileFinderCaption, Application.ProductName & UiText.FileFinderBusy, Globals.BackgroundTask.BackgroundActionFileFinder)
         Dim arrClipsArray As ArrayList = CType(e.Argument, ArrayList)
         If arrClipsArray.Count = 0 Then Return
         For c As Integer = 0 To arrClipsArray.Count - 1
@@ -277,7 +277,7 @@ Partial Class MainForm3
 
     Private Function PlayClip(ByVal intColumn As Integer, ByVal intRow As Integer) As Boolean
 
-        Dim strClip As String = CStr(Globals.SettingsStore.ReadSetting(UiText.GridClipKey, GetButtonIndex(intColumn, intRow), Globals.SecondaryTabs.SelectedIndex, -1))
+        Dim strClip As String = CStr(Globals.SettingsStore.ReadSetting(UiText.GridClipKey, CellIndex(intRow, intColumn), Globals.SecondaryTabs.SelectedIndex, -1))
         If Len(strClip) > 0 Then
             Return PlayClip(strClip)
         End If
@@ -331,7 +331,7 @@ Partial Class MainForm3
                 End If
 
                 Globals.DisplayTexts(i) = strClip
-                UpdatePlayerDisplay(i)
+                RefreshArtistLabel(i)
 
                 ' A negative ScanCount is raised to 0 so it can be used as a settings index.
                 intScan = Globals.ScanCount
@@ -449,7 +449,7 @@ Partial Class MainForm3
             End If
         Next
 
-        UpdateOutputDeviceDisplay()
+        UpdateCounterLabel()
 
     End Sub
 
@@ -481,7 +481,7 @@ Partial Class MainForm3
                     End If
                 Next
                 If blnChangeMade = True Then
-                    RefreshPlaylist(i)
+                    PlayList_ResizeDisplayArea(i)
                     SaveListToSetting(i)
                 End If
             End If
@@ -518,7 +518,7 @@ Partial Class MainForm3
 
             'refresh the display
             If i = Globals.SecondaryTabs.SelectedIndex And blnChangeMade Then
-                RefreshGrid()
+                RefreshPlaylistButtons()
             End If
         Next i
 
@@ -553,7 +553,7 @@ Partial Class MainForm3
     Private Sub SaveWorker_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs) Handles SaveWorker.DoWork
 
         'update the status bar
-        If Globals.SettingsStore.ReadSetting(UiText.DurationProcessKey, -1, -1, -1) <> UiText.DurationProcess Then UpdateToolStripStatus(UiText.DurationCaption, Application.ProductName & UiText.DurationBusy, Globals.BackgroundTask.BackgroundActionDuration)
+        If Globals.SettingsStore.ReadSetting(UiText.DurationProcessKey, -1, -1, -1) <> UiText.DurationProcess Then ShowTrayNotice(UiText.DurationCaption, Application.ProductName & UiText.DurationBusy, Globals.BackgroundTask.BackgroundActionDuration)
         Dim arrClips As ArrayList = CType(e.Argument, ArrayList)
         If arrClips.Count > 0 Then
 
@@ -604,13 +604,23 @@ Partial Class MainForm3
     End Sub
 
     ''' <summary>
+    ''' With the all-types setting on, every file type filter of the search is switched on.
+    ''' </summary>
+    Private Sub ApplyFileTypeSettings()
+        If Globals.SettingsStore.ReadSetting(UiText.SearchAllTypesKey, -1, -1, -1) = False Then Exit Sub
+        For Each filterKey As String In {UiText.SearchFilterKey1, UiText.SearchFilterKey2, UiText.SearchFilterKey3, UiText.SearchFilterKey4, UiText.SearchFilterKey5, UiText.SearchFilterKey6, UiText.SearchFilterKey7, UiText.SearchFilterKey8, UiText.SearchFilterKey9, UiText.SearchFilterKey10, UiText.SearchFilterKey11, UiText.SearchFilterKey12, UiText.SearchFilterKey13}
+            Globals.SettingsStore.WriteSetting(filterKey, True, -1, -1, -1)
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Calling this while a search runs cancels that search instead of starting another.
     ''' </summary>
     Private Sub StartFileSearch(ByVal intIndex As Integer)
 
         If ProgressWorker.IsBusy Then
             ProgressWorker.CancelAsync()
-            UpdateProgressControls()
+            TabCheck()
             Return
         End If
 
@@ -641,7 +651,7 @@ Partial Class MainForm3
             Globals.ItemCount = intIndex
             Globals.CachedText = strSearch
             ProgressWorker.RunWorkerAsync(strSearch)
-            UpdateProgressControls()
+            TabCheck()
         End If
 
     End Sub

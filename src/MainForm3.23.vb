@@ -331,6 +331,38 @@ Partial Public Class MainForm3
     End Sub
 
     ''' <summary>
+    ''' Applies the recorder and playback settings after each change: a pending skip (ms) moves the
+    ''' current deck once, the stored list choices become the recording quality, file type and
+    ''' stereo mode, and the controls follow. IsFading keeps the list handlers from writing back.
+    ''' </summary>
+    Private Sub TweakRecordingOrPlayback()
+        Dim skip As Integer = CInt(Val(Globals.SettingsStore.ReadSetting(UiText.TWEAK_BY_L1S, -1, -1, -1)))
+        If skip <> 0 Then
+            Globals.SettingsStore.WriteSetting(UiText.TWEAK_BY_L1S, 0, -1, -1, -1)
+            If Globals.ScanCount >= 0 Then SeekPlayer(Globals.ScanCount, Math.Max(0, Globals.ChannelTrims(Globals.ScanCount) + skip))
+        End If
+        Globals.IsFading = True
+        Dim choice As Integer = CInt(Val(Globals.SettingsStore.ReadSetting(UiText.CFGREC_QUAL_SEL, -1, -1, -1)))
+        If choice >= 0 And choice < ZoomComboBox.Items.Count Then
+            ZoomComboBox.SelectedIndex = choice
+            Globals.SettingsStore.WriteSetting(UiText.CFGREC_QUAL, CInt(Val(ZoomComboBox.Text)), -1, -1, -1)
+        End If
+        choice = CInt(Val(Globals.SettingsStore.ReadSetting(UiText.CFGREC_TYPE_SEL, -1, -1, -1)))
+        If choice >= 0 And choice < FilterComboBox.Items.Count Then
+            FilterComboBox.SelectedIndex = choice
+            Globals.SettingsStore.WriteSetting(UiText.CFGREC_TYPE, LCase(FilterComboBox.Text), -1, -1, -1)
+        End If
+        choice = CInt(Val(Globals.SettingsStore.ReadSetting(UiText.CFGREC_FOR_SEL, -1, -1, -1)))
+        If choice >= 0 And choice < ProfileComboBox.Items.Count Then
+            ProfileComboBox.SelectedIndex = choice
+            Globals.SettingsStore.WriteSetting(UiText.CFGREC_FOR, choice, -1, -1, -1)
+        End If
+        Globals.IsFading = False
+        WindowMenuItem.Checked = (Globals.SettingsStore.ReadSetting(UiText.CFGREC_SHOWDSP, -1, -1, -1) = True)
+        AlterRecDetailInfoOnRecStatusChg()
+    End Sub
+
+    ''' <summary>
     ''' Record and pause stay enabled in both states because the same buttons stop, pause and
     ''' resume; settings controls are locked while a recording is active.
     ''' </summary>

@@ -2,7 +2,7 @@ Imports AudioDjStudio
 Partial Public Class MainForm3
     Inherits Form
 
-    Private Sub ToggleCrossfade()
+    Private Sub TogglePause()
         ' Crossfade can only be toggled while at least one deck is playing; otherwise the request
         ' is only logged.
         If ActivePlayer.GetPlayerStatus(0) <> enumPlayerStatus.SOUND_PLAYING And ActivePlayer.GetPlayerStatus(1) <> enumPlayerStatus.SOUND_PLAYING Then
@@ -246,10 +246,15 @@ Partial Public Class MainForm3
             Else
                 Globals.ChannelPercentages(1) = 0
             End If
+            If Globals.ChannelPercentages(1) < 0 Then
+                Globals.ChannelOffsets(1) = Math.Abs(Globals.ChannelPercentages(1))
+            Else
+                Globals.ChannelOffsets(1) = 0 - Globals.ChannelPercentages(1)
+            End If
         End If
     End Sub
 
-    Private Sub AssignOutputDevice(ByVal channel As Integer)
+    Private Sub ApplyOutputDevice(ByVal channel As Integer)
         ' The saved device is replaced when it is not marked valid or is at or beyond the device
         ' count (valid indices are 0 to count - 1).
         Dim device As Integer = CInt(Globals.SettingsStore.ReadSetting(UiText.OutputDeviceKey, channel, -1, -1))
@@ -314,7 +319,7 @@ Partial Public Class MainForm3
             End If
             UpdateTitle()
             UpdateSlotPanel(channel)
-            RefreshButtons()
+            RefreshPlayerDisplay(Me, EventArgs.Empty)
             If showMessage Then
                 QueueLogMessage(UiText.PlayerUnloaded & channel + 1 & UiText.PlayerUnloadedSuffix)
             End If
@@ -332,8 +337,57 @@ Partial Public Class MainForm3
         Return False
     End Function
 
+    Private Function IsDeckLoaded(ByVal deck As Integer) As Boolean
+        Return IsPlayerReady(deck)
+    End Function
+
+    Private Function IsPlayerLoaded(ByVal deck As Integer) As Boolean
+        Return IsPlayerReady(deck)
+    End Function
+
+    Private Function IsDeckPlaying(ByVal deck As Integer) As Boolean
+        Return IsPlayerReady(deck) AndAlso ActivePlayer.GetPlayerStatus(deck) = enumPlayerStatus.SOUND_PLAYING
+    End Function
+
+    ''' <summary>
+    ''' Stops a deck: it is paused and put back to its start marker, ready to play again.
+    ''' </summary>
+    Private Sub StopDeck(ByVal deck As Integer)
+        If Not IsPlayerReady(deck) Then
+            Exit Sub
+        End If
+        PausePlayer(deck)
+        UnprefadePlayer(deck)
+    End Sub
+
+    Private Sub ResetDeck(ByVal deck As Integer, Optional ByVal force As Boolean = False, Optional ByVal showMessage As Boolean = False)
+        UnloadPlayer(deck, force, showMessage)
+    End Sub
+
+    ''' <summary>
+    ''' Puts a deck that was faded in back to its start marker (0 when none is set).
+    ''' </summary>
+    Private Sub UnprefadePlayer(ByVal channel As Integer)
+        SeekPlayer(channel, Math.Max(Globals.ChannelIndexes(channel), 0))
+        UpdateSlotPanel(channel)
+    End Sub
+
+    Private Sub CloseChannelVideo(ByVal channel As Integer)
+        Globals.CommandQueue.SendCommand(Globals.AppCommand.CDG_Close, Globals.WindowKind.CdgWindow, channel.ToString(), "", "", "", "")
+    End Sub
+
+    ''' <summary>
+    ''' Shows the channel's CDG window with the companion graphics file of its track.
+    ''' </summary>
+    Private Sub LoadCdgGraphics(ByVal channel As Integer)
+        Globals.ChannelTitles(channel) = Globals.FileUtils.FindCompanionFile(Globals.ChannelNames(channel))
+        Globals.ChannelForms(channel).Show()
+        Globals.ChannelForms(channel).BringToFront()
+        Globals.CommandQueue.SendCommand(Globals.AppCommand.CDG_Load, Globals.WindowKind.CdgWindow, channel.ToString(), "", "", "", "")
+    End Sub
+
     Private Sub LoadPlayer(ByVal channel As Integer, ByVal fileName As String, ByVal listIndex As Integer, ByVal requeueCurrent As Boolean)
-        ' The flag is set for the load and cleared on the load-error exit and at the end.
+        ' The flag is set for the load and cleared on every exit.
         Globals.IsScanning = True
         ' With requeueCurrent, the deck's current file is first put back at the bottom of its
         ' source list.
@@ -377,6 +431,7 @@ Partial Public Class MainForm3
         If Globals.ChannelPitches(channel) < 1 Then
             Globals.ChannelPitches(channel) = 0
             QueueLogMessage(UiText.InvalidDurationPrefix & channel & UiText.InvalidDurationSuffix)
+            Globals.IsScanning = False
             Exit Sub
         End If
         Globals.PlayStats.SetDuration(fileName, Globals.ChannelPitches(channel))
@@ -386,7 +441,7 @@ Partial Public Class MainForm3
         Globals.ChannelNames(channel) = fileName
         Globals.SettingsStore.WriteSetting(UiText.FileNameKey, fileName, channel, -1, -1)
         Globals.SettingsStore.WriteSetting(UiText.ListIndexKey, listIndex, channel, -1, -1)
-        AssignOutputDevice(channel)
+        ApplyOutputDevice(channel)
         Globals.ChannelIndexes(channel) = Globals.PlayStats.GetStartPosition(fileName)
         Globals.ChannelStates(channel) = Globals.PlayStats.GetEndPosition(fileName)
         Globals.ChannelPlayPositions(channel) = Globals.PlayStats.GetFadePosition(fileName)
@@ -395,18 +450,18 @@ Partial Public Class MainForm3
         End If
         ' A value of -2 in the start or fade position selects which seek marker mode is applied.
         If Globals.ChannelPlayPositions(channel) <> -2 And Globals.ChannelIndexes(channel) = -2 Then
-            ApplySeekMarker(channel, Globals.SeekPosition.StartPlusSeekToStart)
+            RequestSilenceDetection(channel, Globals.SeekPosition.StartPlusSeekToStart)
         ElseIf Globals.ChannelPlayPositions(channel) = -2 And Globals.ChannelIndexes(channel) <> -2 Then
-            ApplySeekMarker(channel, Globals.SeekPosition.EndPlusSeekToStart)
+            RequestSilenceDetection(channel, Globals.SeekPosition.EndPlusSeekToStart)
         ElseIf Globals.ChannelPlayPositions(channel) = -2 And Globals.ChannelIndexes(channel) = -2 Then
-            ApplySeekMarker(channel, Globals.SeekPosition.BothPlusSeekToStart)
+            RequestSilenceDetection(channel, Globals.SeekPosition.BothPlusSeekToStart)
         End If
         Globals.ChannelDurations(channel) = -1
         UpdateDeckState()
         Globals.SettingsStore.WriteSetting(UiText.LoadedPlayingKey, False, channel, -1, -1)
         UpdateTitle()
         UpdateSlotPanel(channel)
-        RefreshButtons()
+        RefreshPlayerDisplay(Me, EventArgs.Empty)
         ' Karaoke graphics are loaded only when the file has a matching CDG file.
         If Globals.FileUtils.HasCdgFile(fileName) Then
             LoadCdgGraphics(channel)
@@ -438,7 +493,7 @@ Partial Public Class MainForm3
             Globals.CommandQueue.SendCommand(Globals.AppCommand.CDG_Play, Globals.WindowKind.CdgWindow, channel.ToString(), "", "", "", "")
         End If
         UpdateTitle()
-        RefreshButtons()
+        RefreshPlayerDisplay(Me, EventArgs.Empty)
         Globals.SettingsStore.WriteSetting(UiText.StartedPlayingKey, True, channel, -1, -1)
     End Sub
 

@@ -191,10 +191,10 @@ Partial Public Class MainForm3
             Call IncrementBusyCounter()
             Globals.SecondaryTabs.Appearance = TabAppearance.FlatButtons
             Globals.SecondaryTabs.AllowDrop = True
-            AddHandler Globals.SecondaryTabs.SelectedIndexChanged, AddressOf OnPlayerTabChanged
-            AddHandler Globals.SecondaryTabs.DragOver, AddressOf OnPlayerTabDragOver
-            AddHandler Globals.SecondaryTabs.DragEnter, AddressOf OnPlayerTabDragEnter
-            AddHandler Globals.SecondaryTabs.DragDrop, AddressOf OnPlayerTabDragDrop
+            AddHandler Globals.SecondaryTabs.SelectedIndexChanged, AddressOf SaveCurrentTab
+            AddHandler Globals.SecondaryTabs.DragOver, AddressOf SecondaryTabs_DragOver
+            AddHandler Globals.SecondaryTabs.DragEnter, AddressOf Slot_DragEnter
+            AddHandler Globals.SecondaryTabs.DragDrop, AddressOf Slot_DragDrop
             Call DeckGroupBox.Controls.Add(Globals.SecondaryTabs)
 
             ''ADD PLAYLIST TAB PAGE
@@ -245,10 +245,10 @@ Partial Public Class MainForm3
                 Globals.ActionButtons(index).AllowDrop = True
                 Globals.ActionButtons(index).ContextMenuStrip = Me.ContextMenu06
 
-                AddHandler Globals.ActionButtons(index).Click, AddressOf OnActionButtonClick
-                AddHandler Globals.ActionButtons(index).MouseDown, AddressOf OnActionButtonMouseDown
-                AddHandler Globals.ActionButtons(index).DragDrop, AddressOf OnActionButtonDragDrop
-                AddHandler Globals.ActionButtons(index).DragOver, AddressOf OnActionButtonDragOver
+                AddHandler Globals.ActionButtons(index).Click, AddressOf SlotButton_Click
+                AddHandler Globals.ActionButtons(index).MouseDown, AddressOf SlotButton_MouseDown
+                AddHandler Globals.ActionButtons(index).DragDrop, AddressOf SlotButton_DragDrop
+                AddHandler Globals.ActionButtons(index).DragOver, AddressOf SlotButton_DragEnter
                 Call IncrementBusyCounter()
             Next index
 
@@ -349,7 +349,7 @@ Partial Public Class MainForm3
             Call IncrementBusyCounter()
             Call ApplySettings()
             Call ApplyLayout()
-            Call RefreshControls()
+            Call RefreshAllDisplays()
             Call IncrementBusyCounter()
 
             CoverArtPicture.ContextMenuStrip = Globals.MainContextMenu
@@ -402,10 +402,10 @@ Partial Public Class MainForm3
                 ' between 0 and that channel's ChannelPitches value. With a limit of 10, a stored
                 ' 0 or 10 is skipped and 5 is applied.
                 If (IsDeckLoaded(index) And pitches(index) > 0 And pitches(index) < Globals.ChannelPitches(index)) Then
-                    Call SetChannelPitch(index, pitches(index))
+                    Call SeekPlayer(index, pitches(index))
                 End If
                 If (autoPlay(index) = True) Then
-                    Call AutoPlayDeck(index)
+                    Call PlayPlayer(index)
                 End If
                 Call IncrementBusyCounter()
             Next index
@@ -422,7 +422,7 @@ Partial Public Class MainForm3
 
     End Sub
     Private Sub RefreshDisplay()
-        Call RefreshControls()
+        Call RefreshAllDisplays()
     End Sub
     ''' <summary>
     ''' Shows each mini player whose stored flag is True, checking every index of MiniPlayers.
@@ -502,24 +502,24 @@ Partial Public Class MainForm3
         secondTrack = Globals.SettingsStore.ReadSetting(UiText.ᢾᙍ, 1, -1, -1)
 
         If (Len(firstTrack) > 0) Then
-            Call LoadDeckTrack(0, firstTrack, Globals.SettingsStore.ReadSetting(UiText.ᢒᙍ, 0, -1, -1), False)
+            Call LoadPlayer(0, firstTrack, Globals.SettingsStore.ReadSetting(UiText.ᢒᙍ, 0, -1, -1), False)
         End If
         If (Len(secondTrack) > 0) Then
-            Call LoadDeckTrack(1, secondTrack, Globals.SettingsStore.ReadSetting(UiText.ᢔᙍ, 1, -1, -1), False)
+            Call LoadPlayer(1, secondTrack, Globals.SettingsStore.ReadSetting(UiText.ᢔᙍ, 1, -1, -1), False)
         End If
     End Sub
     Private Sub SuppressKeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         e.Handled = True
     End Sub
     ''' <summary>
-    ''' The recent menu is rebuilt only when the stored flag reads False; InitializeComponent always
+    ''' The recent menu is rebuilt only when the stored flag reads False; WriteDefaultSettings always
     ''' runs.
     ''' </summary>
     Private Sub CheckFirstRun()
         If (Globals.SettingsStore.ReadSetting(UiText.ᢖᙍ, -1, -1, -1) = False) Then
             Call RebuildRecentMenu()
         End If
-        Call InitializeComponent()
+        Call WriteDefaultSettings()
     End Sub
 #End Region
 

@@ -1,7 +1,7 @@
 Partial Public Class MainForm3
     Inherits Form
 
-    Private Sub InitializeComponent()
+    Private Sub WriteDefaultSettings()
         Dim e As Integer
 
         Globals.SettingsStore.WriteSetting(UiText.CoreDefaultBackground, True, -1, -1, -1)

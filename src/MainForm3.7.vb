@@ -11,10 +11,10 @@ Partial Public Class MainForm3
 
         SetControlsEnabled()
         RefreshCheckBoxes()
-        RefreshDeckOptions()
-        RefreshMixerOptions()
-        RefreshCaptions()
-        RefreshQueueList()
+        RefreshMenuChecks()
+        RefreshOutputDeviceMenu()
+        TabCheck()
+        DisplayList()
         UpdateDropDownItems()
         UpdateBothPanels()
         UpdateProgressValue()
@@ -536,11 +536,11 @@ Partial Public Class MainForm3
         For buttonNumber = 0 To Globals.ActionButtons.GetUpperBound(0)
             ' Buttons outside the stored grid are hidden but left in their current container.
             ' Visible ones are added to this tab, which removes each from any previous parent.
-            If GetButtonColumn(buttonNumber) <= columnCount - 1 And GetButtonRow(buttonNumber) <= rowCount - 1 Then
+            If ColumnOf(buttonNumber) <= columnCount - 1 And RowOf(buttonNumber) <= rowCount - 1 Then
                 Globals.ActionButtons(buttonNumber).Width = buttonWidth
                 Globals.ActionButtons(buttonNumber).Height = buttonHeight
-                Globals.ActionButtons(buttonNumber).Top = GetButtonRow(buttonNumber) * buttonHeight
-                Globals.ActionButtons(buttonNumber).Left = GetButtonColumn(buttonNumber) * buttonWidth
+                Globals.ActionButtons(buttonNumber).Top = RowOf(buttonNumber) * buttonHeight
+                Globals.ActionButtons(buttonNumber).Left = ColumnOf(buttonNumber) * buttonWidth
                 Globals.PlayerTabs(playlistTab).Controls.Add(Globals.ActionButtons(buttonNumber))
                 Globals.ActionButtons(buttonNumber).Visible = True
             Else
@@ -552,19 +552,19 @@ Partial Public Class MainForm3
         ' For example, a right edge of 510 on a 508 pixel tab control (limit 500) trims 10 pixels
         ' from the last button in every row. With a single column nothing is trimmed.
         If columnCount > 1 Then
-            Dim lastButton As Integer = GetButtonIndex(0, columnCount - 1)
+            Dim lastButton As Integer = CellIndex(0, columnCount - 1)
             Dim rightEdge As Integer = Globals.ActionButtons(lastButton).Left + Globals.ActionButtons(lastButton).Width
             If rightEdge > Globals.SecondaryTabs.Width - 8 Then
                 Dim overflow As Integer = rightEdge - (Globals.SecondaryTabs.Width - 8)
                 Dim rowIndex As Integer ' Row.
                 For rowIndex = 0 To rowCount - 1
-                    lastButton = GetButtonIndex(rowIndex, columnCount - 1)
+                    lastButton = CellIndex(rowIndex, columnCount - 1)
                     Globals.ActionButtons(lastButton).Width = Globals.ActionButtons(lastButton).Width - overflow
                 Next rowIndex
             End If
         End If
 
-        RefreshButtonGrid()
+        RefreshPlayerDisplay(Me, EventArgs.Empty)
 
     End Sub
 
@@ -593,7 +593,7 @@ Partial Public Class MainForm3
         totalCount = 0
         Dim buttonNumber As Integer
         For buttonNumber = 0 To Globals.ActionButtons.GetUpperBound(0)
-            If GetButtonColumn(buttonNumber) <= columnCount - 1 And GetButtonRow(buttonNumber) <= rowCount - 1 Then ' Is in current playlist dimensions.
+            If ColumnOf(buttonNumber) <= columnCount - 1 And RowOf(buttonNumber) <= rowCount - 1 Then ' Is in current playlist dimensions.
                 totalCount = totalCount + 1 ' Total track count.
                 ' Get length.
                 Dim trackLength As Integer
@@ -638,7 +638,7 @@ Partial Public Class MainForm3
         Dim playlistIndex As Integer
         playlistIndex = CInt(Globals.SettingsStore.ReadSetting(UiText.ButtonPlaylistKey, -1, -1, -1))
 
-        PrepareButtonSettings()
+        LoadGridTitles()
 
         Dim columnCount As Integer
         columnCount = CInt(Globals.SettingsStore.ReadSetting(UiText.ButtonColumnsKey, playlistIndex, -1, -1))
@@ -648,7 +648,7 @@ Partial Public Class MainForm3
         Dim buttonNumber As Integer
         For buttonNumber = 0 To Globals.ActionButtons.GetUpperBound(0)
             ' E.G. 5 * 5, the last possible TK is 24 (0 to 24).
-            If GetButtonColumn(buttonNumber) <= columnCount - 1 And GetButtonRow(buttonNumber) <= rowCount - 1 Then ' Is in current playlist dimensions.
+            If ColumnOf(buttonNumber) <= columnCount - 1 And RowOf(buttonNumber) <= rowCount - 1 Then ' Is in current playlist dimensions.
 
                 ' Initialise TK length calculations.
 
@@ -718,7 +718,7 @@ Partial Public Class MainForm3
             End If
         Next buttonNumber
 
-        RefreshButtonGrid()
+        RefreshPlayerDisplay(Me, EventArgs.Empty)
 
     End Sub
 

@@ -107,7 +107,7 @@ Partial Public Class MainForm3
         ' The flags are set only inside the loop, so an empty or over-threshold list never gets
         ' here with a flag set.
         If patterflag2 = True Or patterflag1 = True Then
-            ScanMissingDurations()
+            LoadFilesLengthInBackground()
         End If
 
         ' This runs even when the list is empty; SelectedItems.Count is then 0 and both date
@@ -445,7 +445,7 @@ Partial Public Class MainForm3
         OpenMenuItem.Enabled = enabledState
 
         ' This runs after every Enabled flag above is set.
-        RefreshMenuState()
+        RefreshMenuChecks()
 
     End Sub
 
@@ -458,13 +458,15 @@ Partial Public Class MainForm3
         'show the saved settings on the option checkboxes
         '--------------------------------------------------------------------------------------------------------------------
 
+        OptionCheckBox1.Checked = Globals.SettingsStore.ReadSetting(UiText.CheckBox1SettingKey, -1, -1, -1)
+
         If OptionCheckBox1.Checked = True Then
             OptionCheckBox1.BackColor = Globals.PrimaryColour
         Else
             OptionCheckBox1.BackColor = Globals.BackgroundColour
         End If
 
-        OptionCheckBox1.Checked = Globals.SettingsStore.ReadSetting(UiText.CheckBox1SettingKey, -1, -1, -1)
+        OptionCheckBox2.Checked = Globals.SettingsStore.ReadSetting(UiText.CheckBox2SettingKey, -1, -1, -1)
 
         If OptionCheckBox2.Checked = True Then
             OptionCheckBox2.BackColor = Globals.PrimaryColour
@@ -474,15 +476,14 @@ Partial Public Class MainForm3
 
         ' One is added to the saved value, so a stored 0 shows as 1.
         OptionCheckBox2.Text = Globals.SettingsStore.ReadSetting(UiText.CheckBox2TextSettingKey, -1, -1, -1) + 1
-        OptionCheckBox2.Checked = Globals.SettingsStore.ReadSetting(UiText.CheckBox2SettingKey, -1, -1, -1)
+
+        OptionCheckBox3.Checked = Globals.SettingsStore.ReadSetting(UiText.CheckBox3SettingKey, -1, -1, -1)
 
         If OptionCheckBox3.Checked = True Then
             OptionCheckBox3.BackColor = Globals.PrimaryColour
         Else
             OptionCheckBox3.BackColor = Globals.BackgroundColour
         End If
-
-        OptionCheckBox3.Checked = Globals.SettingsStore.ReadSetting(UiText.CheckBox3SettingKey, -1, -1, -1)
 
     End Sub
 

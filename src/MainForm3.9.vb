@@ -4,7 +4,7 @@ Partial Public Class MainForm3
     Inherits Form
 
     Private Sub HandleKeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
-        DJ_BUTTON_KEY_PRESSED(sender, e)
+        HandleShortcutKeyDown(sender, e)
 
     End Sub
 
@@ -24,7 +24,7 @@ Partial Public Class MainForm3
             Globals.SettingsStore.WriteSetting(UiText.FormWidthKey, Me.Width, -1, -1, -1)
             Globals.SettingsStore.WriteSetting(UiText.FormHeightKey, Me.Height, -1, -1, -1)
 
-            DJFORM_RESIZE_BUTTONS()
+            LayoutPlaylistButtons()
 
         End If
 
@@ -56,6 +56,50 @@ Partial Public Class MainForm3
         Return OUTPUT_DEVICES_COUNT
 
     End Function
+
+    ''' <summary>
+    ''' Shows the stored choices as check marks on the output device, volume, mode and level menus.
+    ''' </summary>
+    Private Sub RefreshMenuChecks()
+        Dim devices() As ToolStripMenuItem = {DJ_MIXER1, DJ_MIXER2, DJ_MIXER3, DJ_MIXER4, DJ_MIXER5, DJ_MIXER6, DJ_MIXER7, DJ_MIXER8, DJ_MIXER9, DJ_MIXER10}
+        For index As Integer = 0 To devices.Length - 1
+            devices(index).Checked = (Globals.SettingsStore.ReadSetting(UiText.OutputDeviceEnabledKey, index, -1, -1) = True)
+        Next
+        CheckMenuItems(UiText.Volume0Key, {Volume0MenuItem, Volume5MenuItem, Volume10MenuItem, Volume20MenuItem, Volume30MenuItem}, {0, 5, 10, 20, 30})
+        CheckMenuItems(UiText.Mode0Key, {Mode0MenuItem, Mode2MenuItem, Mode4MenuItem, Mode6MenuItem, Mode8MenuItem, Mode10MenuItem}, {0, 2, 4, 6, 8, 10})
+        CheckMenuItems(UiText.Level10Key, {Level10MenuItem, Level20MenuItem, Level30MenuItem, Level40MenuItem, Level50MenuItem, Level60MenuItem, Level70MenuItem, Level80MenuItem, Level90MenuItem, Level100MenuItem}, {10, 20, 30, 40, 50, 60, 70, 80, 90, 100})
+        CheckMenuItems(UiText.SecondLevel0Key, {SecondLevel0MenuItem, SecondLevel10MenuItem, SecondLevel20MenuItem, SecondLevel30MenuItem, SecondLevel40MenuItem, SecondLevel50MenuItem, SecondLevel60MenuItem, SecondLevel70MenuItem, SecondLevel80MenuItem, SecondLevel90MenuItem, SecondLevel100MenuItem}, {0, 10, 20, 30, 40, 50, 60, 70, 80, 90, 100})
+        CheckMenuItems(UiText.ConfirmStartLevelKey, {ConfirmLevel0MenuItem, ConfirmLevel10MenuItem, ConfirmLevel20MenuItem, ConfirmLevel30MenuItem, ConfirmLevel40MenuItem, ConfirmLevel50MenuItem, ConfirmLevel60MenuItem, ConfirmLevel70MenuItem, ConfirmLevel80MenuItem, ConfirmLevel90MenuItem}, {0, 10, 20, 30, 40, 50, 60, 70, 80, 90})
+        CheckMenuItems(UiText.ConfirmFadeLevelKey, {Preset0MenuItem, Preset10MenuItem, Preset20MenuItem, Preset30MenuItem, Preset40MenuItem, Preset50MenuItem, Preset60MenuItem, Preset70MenuItem, Preset80MenuItem, Preset90MenuItem}, {0, 10, 20, 30, 40, 50, 60, 70, 80, 90})
+    End Sub
+
+    ''' <summary>
+    ''' Checks the item whose value is the stored one, and clears the others.
+    ''' </summary>
+    Private Sub CheckMenuItems(ByVal settingKey As String, ByVal items() As ToolStripMenuItem, ByVal values() As Integer)
+        Dim stored As Double = Val(Globals.SettingsStore.ReadSetting(settingKey, -1, -1, -1))
+        For index As Integer = 0 To items.Length - 1
+            items(index).Checked = (stored = values(index))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the deck on a usable output device after the enabled devices changed.
+    ''' </summary>
+    Private Sub DJ_MIXER1_CONFIGMENU_CHECK(ByVal deck As Integer)
+        ApplyOutputDevice(deck)
+    End Sub
+
+    Private Sub SET_MIXERS_MENU_ITEMS()
+        SetPlayersOutputDevice()
+    End Sub
+
+    ''' <summary>
+    ''' Moves the master volume slider to the stored level; its ValueChanged handler applies it.
+    ''' </summary>
+    Private Sub ApplyLevelNow()
+        VolumeTrackBar3.Value = Math.Max(VolumeTrackBar3.Minimum, Math.Min(CInt(Val(Globals.SettingsStore.ReadSetting(UiText.Level10Key, -1, -1, -1))), VolumeTrackBar3.Maximum))
+    End Sub
 
     ''' <summary>
     ''' Returns the lowest index whose active flag is True. It returns -1 when none is active or
@@ -432,7 +476,7 @@ Partial Public Class MainForm3
 
         Globals.DefaultDurationMs = VolumeTrackBar3.Value
 
-        CONTROL_AUDIO_OUTPUT_DEVICE_VOLUME()
+        UpdatePlayerVolumes()
 
     End Sub
 
@@ -495,7 +539,7 @@ Partial Public Class MainForm3
 
         Globals.DefaultDurationMs = VolumeTrackBar3.Value
 
-        CONTROL_AUDIO_OUTPUT_DEVICE_VOLUME()
+        UpdatePlayerVolumes()
 
 
     End Sub
@@ -517,8 +561,8 @@ Partial Public Class MainForm3
         Globals.SettingsStore.WriteSetting(UiText.SelectedTabKey, OUTPUT_DEVICE_SELECTED_INDEX, -1, -1, -1)
 
         RefreshCheckBoxes()
-        RefreshStatusBar()
-        RefreshTabPages()
+        UpdateSelectionSummary()
+        TabCheck()
 
         Globals.MainTabs.SelectedIndex = OUTPUT_DEVICE_SELECTED_INDEX
 
@@ -535,7 +579,7 @@ Partial Public Class MainForm3
 
         RefreshCheckBoxes()
         RefreshMenuChecks()
-        RefreshStatusBar()
+        UpdateSelectionSummary()
 
         If Not Globals.IsBusy Then
 
@@ -614,7 +658,7 @@ Partial Public Class MainForm3
 
         RefreshCheckBoxes()
         RefreshMenuChecks()
-        RefreshStatusBar()
+        UpdateSelectionSummary()
 
         If Globals.SettingsStore.ReadSetting(UiText.SecondaryModeReadKey, -1, -1, -1) = True Then
             QueueLogMessage(UiText.SecondaryModeOnMessage)
@@ -638,19 +682,19 @@ Partial Public Class MainForm3
 
     Private Sub OnRepeatEnable(ByVal sender As Object, ByVal e As EventArgs)
 
-        ToggleRepeat(True)
+        DisplayPlayerButtonNotReadyMsg(True)
 
     End Sub
 
     Private Sub OnShuffleEnable(ByVal sender As Object, ByVal e As EventArgs)
 
-        ToggleShuffle(True)
+        DisplayPauseButtonMsg(True)
 
     End Sub
 
     Private Sub OnMuteEnable(ByVal sender As Object, ByVal e As EventArgs)
 
-        ToggleMute()
+        SwitchPlayers()
 
     End Sub
 
@@ -929,11 +973,11 @@ Partial Public Class MainForm3
                 ' Each loaded deck is reloaded so it uses the new level straight away. Empty decks
                 ' are skipped and pick the level up when next loaded.
                 If IsDeckLoaded(0) Then
-                    ReloadDeckStart(0, False)
+                    DetectStartPosition(0, False)
                 End If
 
                 If IsDeckLoaded(1) Then
-                    ReloadDeckStart(1, False)
+                    DetectStartPosition(1, False)
                 End If
 
             End If
@@ -1008,11 +1052,11 @@ Partial Public Class MainForm3
                 QueueLogMessage(UiText.ConfirmFadeMessage & CStr(LEVEL) & "%")
 
                 If IsDeckLoaded(0) Then
-                    ReloadDeckFade(0, False)
+                    DetectEndPosition(0, False)
                 End If
 
                 If IsDeckLoaded(1) Then
-                    ReloadDeckFade(1, False)
+                    DetectEndPosition(1, False)
                 End If
 
             End If

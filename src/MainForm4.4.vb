@@ -124,7 +124,7 @@ Partial Public Class MainForm4
     End Sub
 
     Private Sub DragTargetListView_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DragTargetListView.DragOver
-        HandleDragOver(e)
+        DragTargetListView_DragEnter(sender, e)
     End Sub
 
     Private Sub DragTargetListView_ItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs) Handles DragTargetListView.ItemDrag
@@ -142,7 +142,7 @@ Partial Public Class MainForm4
 
     End Sub
 
-    Private Sub AddToActiveListMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddToActiveListMenuItem.Click
+    Private Sub AddToActiveListMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem30.Click
 
         ' Add to Playlist/Active List
 
@@ -153,7 +153,7 @@ Partial Public Class MainForm4
 
     End Sub
 
-    Private Sub RemoveTracksMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveTracksMenuItem.Click
+    Private Sub RemoveTracksMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem26.Click
 
         ' Remove Track(s)
 
@@ -161,7 +161,7 @@ Partial Public Class MainForm4
 
     End Sub
 
-    Private Sub DeleteTracksMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteTracksMenuItem.Click
+    Private Sub DeleteTracksMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThirteenthMenuItem.Click, EighthMenuItem.Click
 
         ' Delete Track(s)
 
@@ -366,7 +366,7 @@ Partial Public Class MainForm4
 
     End Sub
 
-    Private Sub ScanDiskMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ScanDiskMenuItem.Click
+    Private Sub ScanDiskMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenMenuItem.Click
 
         ' Scan Disk
 
@@ -374,7 +374,7 @@ Partial Public Class MainForm4
 
     End Sub
 
-    Private Sub AudioMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AudioMenuItem.Click
+    Private Sub AudioMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveMenuItem.Click
 
         ' Audio
 
@@ -382,7 +382,7 @@ Partial Public Class MainForm4
 
     End Sub
 
-    Private Sub ShortTracksMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShortTracksMenuItem.Click
+    Private Sub ShortTracksMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveAsMenuItem.Click
 
         ' Short Tracks
 
@@ -390,7 +390,7 @@ Partial Public Class MainForm4
 
     End Sub
 
-    Private Sub DuplicatesMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DuplicatesMenuItem.Click
+    Private Sub DuplicatesMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PlaylistMenuItem.Click
 
         ' Duplicates
 
@@ -398,7 +398,7 @@ Partial Public Class MainForm4
 
     End Sub
 
-    Private Sub PlaylistsMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PlaylistsMenuItem.Click
+    Private Sub PlaylistsMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FourthMenuItem.Click
 
         ' Playlists
 
@@ -406,7 +406,7 @@ Partial Public Class MainForm4
 
     End Sub
 
-    Private Sub CloseMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseMenuItem.Click
+    Private Sub CloseMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMenuItem2.Click
 
         ' Close Form
 
@@ -414,7 +414,7 @@ Partial Public Class MainForm4
 
     End Sub
 
-    Private Sub StartScanMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StartScanMenuItem.Click
+    Private Sub StartScanMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThemeMenuItem.Click
 
         ' Start Scan
 
@@ -459,15 +459,14 @@ Partial Public Class MainForm4
 
     End Sub
 
-    Private Sub AddFolderMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddFolderMenuItem.Click
+    Private Sub AddFolderMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SeventeenthMenuItem.Click, OpenMenuItem2.Click
 
         ' Add Folder
 
         FolderDialog.Description = UiText.SelectFolderDescription
-        FolderDialog.ShowDialog()
 
         ' The list and the saved setting change only when a path was chosen.
-        If Len(FolderDialog.SelectedPath) > 0 Then
+        If FolderDialog.ShowDialog() = DialogResult.OK AndAlso Len(FolderDialog.SelectedPath) > 0 Then
             ' A trailing separator is added so that every stored folder path has the same form.
             Dim folder As String = Globals.Utility.EnsureTrailingSlash(FolderDialog.SelectedPath)
             SearchListView.Items.Add(folder)
@@ -476,7 +475,7 @@ Partial Public Class MainForm4
 
     End Sub
 
-    Private Sub RemoveFolderMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveFolderMenuItem.Click
+    Private Sub RemoveFolderMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles EighteenthMenuItem.Click, SaveMenuItem2.Click
 
         ' Remove Folder
 
@@ -484,7 +483,7 @@ Partial Public Class MainForm4
 
     End Sub
 
-    Private Sub ClearFoldersMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearFoldersMenuItem.Click
+    Private Sub ClearFoldersMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TwentiethMenuItem.Click, SettingsMenuItem.Click
 
         If SearchListView.Items.Count > 0 Then
 

@@ -11,16 +11,16 @@ Partial Public Class MainForm4
                 SearchListView.Items.Add(Globals.SettingsStore.ReadSetting(UiText.SourceFolderKey, i, -1, -1))
             Next
             ' Runs only when folders were restored.
-            ReloadSources()
+            SaveFolders()
         End If
         SearchListView.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
     End Sub
     Private Sub OnRemoveItemsClick(sender As Object, e As EventArgs) Handles StartButton.Click
-        AddFolder(sender, e)
+        StartScanMenuItem_Click(sender, e)
     End Sub
-    Private Sub RemoveSelectedFiles(sender As Object, e As EventArgs) Handles RemoveFoldersButton.Click
+    Private Sub RemoveSelectedFiles(sender As Object, e As EventArgs) Handles HelpMenuItem2.Click
         Globals.ListViewHelper.RemoveSelectedItems(SearchListView, -1)
-        ReloadSources()
+        SaveFolders()
     End Sub
     Private Sub HandleFoundKeyDown(sender As Object, e As KeyEventArgs) Handles PreviewListView.KeyDown
         If e.KeyCode = Keys.Delete Then RemoveSelectedResult(sender, e)
@@ -105,7 +105,7 @@ Partial Public Class MainForm4
             Dim 第_n个 As Integer = 0
             _previousIndex = _foundFiles.Count
             ' Progress is the share of files already used as a base: 250 left of 1000 gives 75.
-            ImportWorker.ReportProgress(100 - (_previousIndex / _selectedCount) * 100)
+            If _selectedCount > 0 Then ImportWorker.ReportProgress(100 - (_previousIndex / _selectedCount) * 100)
             Dim arr创建文件夹_小匹配 As New ArrayList
             Do
                 If ImportWorker.CancellationPending Then GoTo 任务取消 '取消BG
@@ -154,7 +154,7 @@ Partial Public Class MainForm4
             End If
             ' The base is dropped after every pass, so each pass shrinks the list by at least one
             ' and the outer loop ends.
-            _foundFiles.RemoveAt(0)
+            If _foundFiles.Count > 0 Then _foundFiles.RemoveAt(0)
             If _foundFiles.Count = 0 Then
                 ' -1 stops the remaining-files display before the summary message is queued.
                 _previousIndex = -1
@@ -183,23 +183,23 @@ Partial Public Class MainForm4
     Private Sub LoadSelectedSound()
         AudioEngine.LoadSound(1, TrackListView.SelectedItems(0).SubItems(3).Text)
     End Sub
-    Private Sub RewindPreview(sender As Object, e As EventArgs) Handles RewindButton.Click
+    Private Sub RewindPreview(sender As Object, e As EventArgs) Handles PreviousButton.Click
         AudioEngine.SeekSound(1, 0)
     End Sub
-    Private Sub TogglePlayback(sender As Object, e As EventArgs) Handles PlayButton.Click
+    Private Sub TogglePlayback(sender As Object, e As EventArgs) Handles NextButton.Click
         If AudioEngine.GetPlayerStatus(1) = AudioDjStudio.enumPlayerStatus.SOUND_PLAYING Then
             AudioEngine.PauseSound(1)
         Else
             AudioEngine.PlaySound(1)
         End If
     End Sub
-    Private Sub OnRewindClick(sender As Object, e As EventArgs) Handles RewindMenuItem.Click
+    Private Sub OnRewindClick(sender As Object, e As EventArgs) Handles TwentyFirstMenuItem.Click
         RewindPreview(sender, e)
     End Sub
-    Private Sub OnPlayPauseClick(sender As Object, e As EventArgs) Handles PlayPauseMenuItem.Click
+    Private Sub OnPlayPauseClick(sender As Object, e As EventArgs) Handles MenuItem01.Click
         TogglePlayback(sender, e)
     End Sub
-    Private Sub DeleteSelectedFile(ByVal ss As Object, ByVal e As EventArgs) Handles DeleteFileButton.Click
+    Private Sub DeleteSelectedFile(ByVal ss As Object, ByVal e As EventArgs) Handles StopButton.Click
         If TrackListView.SelectedItems.Count = 1 Then
             Dim 文件路径 As String
             Dim 第一个选择索引 As Integer = Globals.ListViewHelper.FirstSelectedItem(TrackListView)
@@ -235,7 +235,7 @@ Partial Public Class MainForm4
             End If
         End If
     End Sub
-    Private Sub ClearAllResults(sender As Object, e As EventArgs) Handles ClearAllButton.Click
+    Private Sub ClearAllResults(sender As Object, e As EventArgs) Handles RemoveMenuItem.Click
         Dim 删除提示 As MsgBoxResult = MsgBox(UiText.ClearAllConfirmText, MsgBoxStyle.YesNo Or MsgBoxStyle.Information, UiText.ClearAllConfirmTitle)
         If 删除提示 = vbYes Then
             PreviewListView.Items.Clear()
@@ -246,7 +246,7 @@ Partial Public Class MainForm4
     Private Sub OnResultKeyDown(sender As Object, e As KeyEventArgs) Handles SearchListView.KeyDown
         If e.KeyCode = Keys.Delete Then RemoveSelectedFiles(sender, e)
     End Sub
-    Private Sub RemoveSelectedResult(sender As Object, e As EventArgs) Handles RemoveGroupButton.Click
+    Private Sub RemoveSelectedResult(sender As Object, e As EventArgs) Handles ClearMenuItem.Click
         ' Removing a group only drops the row; no files are touched.
         If PreviewListView.SelectedItems.Count = 1 Then
             Globals.ListViewHelper.RemoveSelectedItems(PreviewListView, 1)
@@ -260,50 +260,50 @@ Partial Public Class MainForm4
             End If
         End If
     End Sub
-    Private Sub OnDeleteFileClick(sender As Object, e As EventArgs) Handles DeleteFileMenuItem.Click
+    Private Sub OnDeleteFileClick(sender As Object, e As EventArgs) Handles MenuItem02.Click
         DeleteSelectedFile(sender, e)
     End Sub
-    Private Sub OnRenameClick(sender As Object, e As EventArgs) Handles RenameMenuItem.Click
+    Private Sub OnRenameClick(sender As Object, e As EventArgs) Handles MenuItem03.Click
         RenameSelectedFile(sender, e)
     End Sub
-    Private Sub RenameSelectedFile(sender As Object, e As EventArgs) Handles RenameButton.Click
+    Private Sub RenameSelectedFile(sender As Object, e As EventArgs) Handles ApplyButton2.Click
         Dim 当前播放位置 As Integer = AudioEngine.GetCurrentPos(1)
         ' Closed before renaming and reloaded afterwards from the renamed path in column 3.
         AudioEngine.CloseSound(1)
         Globals.ListViewHelper.RenameSelected(TrackListView, 3)
         LoadSelectedSound()
     End Sub
-    Private Sub OnClearAllClick(sender As Object, e As EventArgs) Handles ClearAllMenuItem.Click
+    Private Sub OnClearAllClick(sender As Object, e As EventArgs) Handles FifteenthMenuItem.Click
         ClearAllResults(sender, e)
     End Sub
-    Private Sub OnRemoveResultClick(sender As Object, e As EventArgs) Handles RemoveGroupMenuItem.Click
+    Private Sub OnRemoveResultClick(sender As Object, e As EventArgs) Handles SixteenthMenuItem.Click
         RemoveSelectedResult(sender, e)
     End Sub
-    Private Sub OnStartScanClick(sender As Object, e As EventArgs) Handles StartScanMenuItem.Click
-        StartFolderScan(sender, e)
+    Private Sub OnStartScanClick(sender As Object, e As EventArgs)
+        StartScanMenuItem_Click(sender, e)
     End Sub
-    Private Sub OnStopScanClick(sender As Object, e As EventArgs) Handles StopScanMenuItem.Click
-        StopFolderScan(sender, e)
+    Private Sub OnStopScanClick(sender As Object, e As EventArgs)
+        StartScanMenuItem_Click(sender, e)
     End Sub
-    Private Sub OnRemoveSelectedClick(sender As Object, e As EventArgs) Handles RemoveFoldersMenuItem.Click
+    Private Sub OnRemoveSelectedClick(sender As Object, e As EventArgs) Handles NineteenthMenuItem.Click
         RemoveSelectedFiles(sender, e)
     End Sub
-    Private Sub OnSecondaryActionClick(sender As Object, e As EventArgs) Handles SecondaryActionMenuItem.Click
-        RunSecondaryAction(sender, e)
+    Private Sub OnSecondaryActionClick(sender As Object, e As EventArgs) Handles ThirdMenuItem.Click
+        ActionButtonClick(sender, e)
     End Sub
-    Private Sub OnRewindButtonClick(sender As Object, e As EventArgs) Handles RewindToolButton.Click
+    Private Sub OnRewindButtonClick(sender As Object, e As EventArgs) Handles ToolsMenuItem.Click
         RewindPreview(sender, e)
     End Sub
-    Private Sub OnPlayButtonClick(sender As Object, e As EventArgs) Handles PlayToolButton.Click
+    Private Sub OnPlayButtonClick(sender As Object, e As EventArgs) Handles ViewMenuItem2.Click
         TogglePlayback(sender, e)
     End Sub
-    Private Sub OnDeleteButtonClick(sender As Object, e As EventArgs) Handles DeleteToolButton.Click
+    Private Sub OnDeleteButtonClick(sender As Object, e As EventArgs) Handles AboutMenuItem2.Click
         DeleteSelectedFile(sender, e)
     End Sub
-    Private Sub OnRenameButtonClick(sender As Object, e As EventArgs) Handles RenameToolButton.Click
+    Private Sub OnRenameButtonClick(sender As Object, e As EventArgs) Handles FirstMenuItem.Click
         RenameSelectedFile(sender, e)
     End Sub
-    Private Sub UpdateStatusDisplay(ByVal ss As Object, ByVal e As EventArgs) Handles StatusTimer.Tick
+    Private Sub UpdateStatusDisplay(ByVal ss As Object, ByVal e As EventArgs) Handles RefreshTimer.Tick
         If ImportWorker.IsBusy And StartButton.Text = UiText.IdleCaption Then StartButton.Text = UiText.BusyCaption
         If Not ImportWorker.IsBusy And StartButton.Text = UiText.BusyCaptionCheck Then StartButton.Text = UiText.IdleCaptionRestore
         ' A negative position means nothing is loaded on channel 1.
@@ -360,7 +360,7 @@ Partial Public Class MainForm4
     ''' <summary>
     ''' Drains one queued message per tick, so a burst of groups appears over several ticks.
     ''' </summary>
-    Private Sub RefreshProgressDisplay(ByVal sender As Object, ByVal e As EventArgs) Handles ProgressTimer.Tick
+    Private Sub RefreshProgressDisplay(ByVal sender As Object, ByVal e As EventArgs) Handles PlaybackTimer.Tick
         If _currentIndex >= 0 Then
             StatusLabel2.Text = UiText.FilesFoundPrefix & Format(_currentIndex, UiText.FilesFoundFormat)
         End If
@@ -404,12 +404,13 @@ Partial Public Class MainForm4
             End If
         End If
     End Sub
-    Private Sub OnSaveResultsClick(sender As Object, e As EventArgs) Handles SaveResultsButton.Click
+    Private Sub OnSaveResultsClick(sender As Object, e As EventArgs) Handles CancelButton.Click
         ToggleScanClick(sender, e)
     End Sub
     Private Sub ProcessPendingItems(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles LoadWorker.DoWork
         ' Records the batch size before dequeuing starts.
         _masterVolume = _matchQueue.Count
+        _crossfadeSeconds = _masterVolume
         _fileCountTotal = 0
         _errorCount = 0
         _directoryCount = 0
@@ -481,7 +482,7 @@ Partial Public Class MainForm4
         _currentPath = ""
         _lastBpm = -1
     End Sub
-    Private Sub OnExportClick(sender As Object, e As EventArgs) Handles ExportButton.Click
+    Private Sub OnExportClick(sender As Object, e As EventArgs) Handles ApplyButton.Click
         ActionButtonClick(sender, e)
     End Sub
     Private Sub RestoreSavedTargets()
@@ -515,6 +516,74 @@ Partial Public Class MainForm4
             Next
         End If
         ItemsListView.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
+    End Sub
+    Private Sub HandleLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Player 0 measures the lengths for the duplicate scan and player 1 previews the files.
+        If AudioEngine.InitSoundSystem(2, 0, 0, 0, 0) < 0 Then
+            Me.Close()
+            Return
+        End If
+        LoadSettings()
+        LoadFolders()
+        LoadTargetList()
+        LoadHistoryList()
+        ResizeControls()
+        RefreshTimer.Enabled = True
+        PlaybackTimer.Enabled = True
+    End Sub
+    Private Sub HandleResize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        ResizeControls()
+    End Sub
+    ''' <summary>
+    ''' Lists each history track once, with the number of times it was played, for the suggestions.
+    ''' </summary>
+    Private Sub LoadHistoryList()
+        Globals.RecentHistory.LoadHistory()
+        ResultListView.Items.Clear()
+        For i = 0 To Globals.HistoryCount - 1
+            Dim row As ListViewItem = Nothing
+            For Each item As ListViewItem In ResultListView.Items
+                If LCase(item.SubItems(2).Text) = LCase(Globals.HistoryEntries(i)) Then row = item
+            Next
+            If row Is Nothing Then
+                Globals.ListViewHelper.AddBlankRow(ResultListView)
+                row = ResultListView.Items(ResultListView.Items.Count - 1)
+                row.Text = Globals.Utility.GetPathPart(Globals.HistoryEntries(i), False, 0, True, False)
+                row.SubItems(2).Text = Globals.HistoryEntries(i)
+            End If
+            row.SubItems(1).Text = Val(row.SubItems(1).Text) + 1
+        Next
+        ResultListView.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
+    End Sub
+    Private Sub OnResultSelectionChanged(sender As Object, e As EventArgs) Handles ResultListView.SelectedIndexChanged
+        ShowFollowingTracks()
+    End Sub
+    ''' <summary>
+    ''' Length in whole seconds, as the duplicate scan compares it; 0 when the file cannot be read.
+    ''' </summary>
+    Private Function GetTrackLength(ByVal path As String) As Integer
+        Dim length As Integer = 0
+        If AudioEngine.LoadSound(0, path) = 0 Then length = AudioEngine.GetSoundDuration(0) \ 1000
+        AudioEngine.CloseSound(0)
+        Return length
+    End Function
+    Private Sub ActionButtonClick(sender As Object, e As EventArgs)
+        If LoadWorker.IsBusy Then Exit Sub
+        _matchQueue.Clear()
+        For Each item As ListViewItem In ItemsListView.Items
+            _matchQueue.Enqueue(item.Text)
+        Next
+        LoadWorker.RunWorkerAsync()
+    End Sub
+    Private Sub ToggleScanClick(sender As Object, e As EventArgs)
+        If LoadWorker.IsBusy Then LoadWorker.CancelAsync()
+    End Sub
+    Private Sub DeleteSelectedTracks(sender As Object, e As EventArgs)
+        Globals.ListViewHelper.RemoveSelectedItems(ItemsListView, -1)
+        SaveTargetList()
+    End Sub
+    Private Sub OnImportTargetsClick(sender As Object, e As EventArgs) Handles TwelfthMenuItem.Click, SeventhMenuItem.Click
+        RestoreSavedTargets()
     End Sub
 
 End Class
