@@ -2,9 +2,10 @@
 ' bindings string the key viewer searches (issue 5).
 Public Class KeyCodeTranslator
 
-    Private Const CtrlFlag As Integer = 1000, ShiftFlag As Integer = 2000, AltFlag As Integer = 4000
+    ' The factors of the stored default bindings (MainForm3.6: 379 = Ctrl+O, 1012 = Ctrl+Shift+F1).
+    Private Const CtrlFlag As Integer = 300, ShiftFlag As Integer = 600, AltFlag As Integer = 1200
 
-    ' At most 7255, so each code fits the four digits of UiText.KeyCodeFormat.
+    ' At most 2355, so each code fits the four digits of UiText.KeyCodeFormat.
     Friend Function ComposeKeyCode(ByVal key As Integer, ByVal ctrl As Boolean, ByVal shift As Boolean, ByVal alt As Boolean) As Integer
         Return (key And 255) + If(ctrl, CtrlFlag, 0) + If(shift, ShiftFlag, 0) + If(alt, AltFlag, 0)
     End Function

@@ -49,7 +49,8 @@ Partial Public Class MainForm3
     End Sub
 
     Private Sub QueueToDecksMenuItem_Click(sender As Object, e As EventArgs) Handles QueueToDecksMenuItem.Click
-        QueueSelectedToDecks(Globals.ScanCount)
+        ' With no current deck (ScanCount -1, both decks empty) the selection starts on the first deck.
+        QueueSelectedToDecks(Math.Max(Globals.ScanCount, 0))
     End Sub
 
     Private Sub RefreshInfoMenuItem_Click(sender As Object, e As EventArgs) Handles RefreshInfoMenuItem.Click
@@ -145,6 +146,7 @@ Partial Public Class MainForm3
 
         If Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).SelectedItems.Count > 0 Then
             renamed = Globals.ListViewHelper.RenameSelected(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex), 1)
+            SaveListToSetting(Globals.MainTabs.SelectedIndex)
             ' The count is read after RenameSelected, so the message gives renamed items out of
             ' the selection that remains at that point.
             Call QueueLogMessage(UiText.RenamedPrefix & renamed & UiText.RenamedOfText & Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).SelectedItems.Count & " " & Globals.Utility.Pluralise(UiText.RenameItemWord, Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).SelectedItems.Count))

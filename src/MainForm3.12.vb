@@ -294,6 +294,44 @@ Partial Public Class MainForm3
         End If
     End Sub
 
+    ''' <summary>
+    ''' The search StartFileSearch starts: the supported files under the recent folders whose names hold every
+    ''' search term, "|"-joined.
+    ''' </summary>
+    Private Sub ProgressWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles ProgressWorker.DoWork
+        Dim terms() As String = Globals.Utility.SplitSearchTerms(CStr(e.Argument))
+        Dim found As New System.Text.StringBuilder
+        Dim folders As New Queue(Of String)
+        For slot As Integer = 0 To CInt(Val(Globals.SettingsStore.ReadSetting(UiText.RecentFolderCountKey, -1, -1, -1))) - 1
+            folders.Enqueue(CStr(Globals.SettingsStore.ReadSetting(UiText.DropDownItemSettingKey, slot, -1, -1)))
+        Next
+        ' A folder that can't be read is skipped with everything under it.
+        Do While folders.Count > 0
+            If ProgressWorker.CancellationPending Then e.Cancel = True : Exit Sub
+            Dim folderPath As String = folders.Dequeue()
+            Try
+                For Each file As String In System.IO.Directory.GetFiles(folderPath, UiText.MediaFileFilter)
+                    Dim name As String = System.IO.Path.GetFileName(file)
+                    If Globals.FileUtils.IsSupportedFile(file) AndAlso terms.All(Function(t) name.IndexOf(t, StringComparison.OrdinalIgnoreCase) >= 0) Then found.Append(file & "|")
+                Next
+                ' Linked folders are left out: here a link can lead back up the tree (/proc/self/root).
+                For Each subFolder As String In System.IO.Directory.GetDirectories(folderPath)
+                    If (System.IO.File.GetAttributes(subFolder) And System.IO.FileAttributes.ReparsePoint) = 0 Then folders.Enqueue(subFolder)
+                Next
+            Catch ex As Exception
+            End Try
+        Loop
+        e.Result = found.ToString()
+    End Sub
+
+    Private Sub ProgressWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles ProgressWorker.RunWorkerCompleted
+        If e.Cancelled OrElse e.Error IsNot Nothing Then ᣉᙳ() : Exit Sub
+        AddFilesToList(CStr(e.Result), -1, Globals.NewItemPosition.Bottom, Globals.ItemCount, False, True)
+        SaveListToSetting(Globals.ItemCount)
+        Globals.MainTabs.SelectedIndex = Globals.ItemCount
+        ᣉᙳ()
+    End Sub
+
     Private Sub ClearSelectedList(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim answer As Microsoft.VisualBasic.MsgBoxResult
 

@@ -663,6 +663,22 @@ Partial Public Class MainForm3
     End Sub
 #End Region
 
+#Region "other windows"
+    ''' <summary>
+    ''' Key slots 0, 1 and 6 (F1, Ctrl+F1, Ctrl+Shift+F1 by default) and the Help menu open the About box,
+    ''' the key viewer and the track organiser. The first two hide when closed and show again.
+    ''' </summary>
+    Private Sub ShortcutCommand0(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutMenuItem6.Click
+        AboutForm.Show()
+    End Sub
+    Private Sub ShortcutCommand1(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpShortcutsMenuItem.Click
+        ButtonGridForm.Show()
+    End Sub
+    Private Sub ShortcutCommand6(ByVal sender As Object, ByVal e As System.EventArgs) Handles HistoryMenuItem3.Click
+        MainForm4.Show()
+    End Sub
+#End Region
+
 #Region "minimise"
     ''' <summary>
     ''' Hide after minimising removes the window from the taskbar. The size handlers' Show calls

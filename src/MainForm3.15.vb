@@ -290,7 +290,7 @@ Partial Public Class MainForm3
 
         End If
 
-        Dim list0_height As Integer = RetryAttempts
+        Dim list0_height As Integer = WarningCount
 
         If WarningCount > PendingUpdates Then
 
@@ -307,7 +307,7 @@ Partial Public Class MainForm3
 
         End If
 
-        ' Resizes when RetryAttempts moved this tick or still differs from WarningCount.
+        ' The volumes are applied when either value moved this tick, the last step back to 0 too.
         If Not list0_height = WarningCount Or Not desired_list0_height = RetryAttempts Then
             UpdatePlayerVolumes()
         End If
@@ -381,6 +381,8 @@ Partial Public Class MainForm3
     ''' </summary>
     Private Sub OnUpdateTick(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateTimer.Tick, MainTimer.Tick
 
+        ' Ticks since the last automatic crossfade or auto-next start, which wait for more than 10.
+        If LastFadeDuration <= 10 Then LastFadeDuration += 1
         UpdateDeckState()
         ProcessAppMessages()
 

@@ -541,11 +541,11 @@ Partial Public Class MainForm3
     Private Sub OnOutputDeviceFirstDeck(ByVal sender As Object, ByVal e As System.EventArgs)
         OutputDeviceButton1_Click(sender, e)
     End Sub
-    Private Sub OnClearReadyCount(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnClearReadyCount(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PlayerPanel.MouseDown, CounterButton1.MouseDown
         ' Zeroes the count that RepeatButton_MouseDown sets to 1.
         Globals.ReadyCount = 0
     End Sub
-    Private Sub RepeatButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RepeatButton.MouseDown
+    Private Sub RepeatButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RepeatButton.MouseDown, BrowseButton5.MouseDown
         ' MouseDown fires before Click, so OnRepeatClick runs with ReadyCount = 1 when the button
         ' is pressed with the mouse. Activating the button from the keyboard raises Click without
         ' MouseDown, which leaves ReadyCount as it was.
@@ -563,7 +563,7 @@ Partial Public Class MainForm3
     Private Sub OnJumpToEndFirstDeck(ByVal sender As Object, ByVal e As System.EventArgs)
         JumpToEndButton1_Click(sender, e)
     End Sub
-    Private Sub FirstLoadProgressBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub FirstLoadProgressBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles FirstLoadProgressBar.MouseDown
         If Not IsDeckLoaded(0) Then
             Return
         End If

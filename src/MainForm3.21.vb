@@ -542,9 +542,9 @@ Partial Public Class MainForm3
 
         OpenDialog.Title = UiText.OpenDialogTitle
         OpenDialog.Filter = Globals.AlternateExtensions
-        OpenDialog.ShowDialog()
-        ' The dialog result is not checked, so cancelling is recognised by an empty FileName. A
-        ' single name needs no "|", since Split returns it as the only element.
+        ' A cancelled dialog keeps the last FileName, so it is emptied then. A single name needs no
+        ' "|", since Split returns it as the only element.
+        If OpenDialog.ShowDialog() <> DialogResult.OK Then OpenDialog.FileName = ""
         If Len(OpenDialog.FileName) = 0 Or OpenDialog.FileName = Nothing Then
             QueueLogMessage(UiText.OpenCancelledText)
         Else
@@ -622,7 +622,7 @@ Partial Public Class MainForm3
         SelectNextOutputDevice()
     End Sub
 
-    Private Sub StatusLabel_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles StatusLabel.MouseDown
+    Private Sub StatusLabel_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles StatusLabel.MouseDown, CancelButton7.MouseDown
         Globals.ReadyCount = 2
     End Sub
 

@@ -38,6 +38,9 @@ Partial Class MainForm3
                             'check if the file exists
                             If Globals.FileUtils.FileExists(Globals.PlaylistViews(i).Items(p).SubItems(1).Text) = True Then
 
+                                ' As for the grid below: the entry whose file is back loses its
+                                ' missing mark.
+                                strFileName = ""
                                 blnRemoveFolderFiles = True
 
                             Else
@@ -233,8 +236,9 @@ Partial Class MainForm3
 
                     'get a list of all sub folders within the current folder
                     Dim SubFolders() As String = Directory.GetDirectories(strFolder)
+                    ' Linked folders are left out: here a link can lead back up the tree (/proc/self/root).
                     For Each FolderName As String In SubFolders
-                        arrClips.Add(Globals.Utility.EnsureTrailingSlash(FolderName))
+                        If (File.GetAttributes(FolderName) And FileAttributes.ReparsePoint) = 0 Then arrClips.Add(Globals.Utility.EnsureTrailingSlash(FolderName))
                     Next
 
                 End If

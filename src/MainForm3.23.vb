@@ -102,6 +102,10 @@ Partial Public Class MainForm3
         End Try
     End Sub
 
+    Private Sub UpdateCheckMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateCheckMenuItem.Click
+        If Not bwSaveState.IsBusy Then bwSaveState.RunWorkerAsync()
+    End Sub
+
     ''' <summary>
     ''' Resets the recorder, then applies the stored input device, its channel and the silence
     ''' setting.
@@ -341,6 +345,13 @@ Partial Public Class MainForm3
             Globals.SettingsStore.WriteSetting(UiText.TWEAK_BY_L1S, 0, -1, -1, -1)
             If Globals.ScanCount >= 0 Then SeekPlayer(Globals.ScanCount, Math.Max(0, Globals.ChannelTrims(Globals.ScanCount) + skip))
         End If
+        ' A pending volume preset (256 = normal) moves the current deck's volume slider once.
+        Dim level As Integer = CInt(Val(Globals.SettingsStore.ReadSetting(UiText.DSP_VOL1, -1, -1, -1)))
+        If level <> 0 Then
+            Globals.SettingsStore.WriteSetting(UiText.DSP_VOL1, 0, -1, -1, -1)
+            Dim bar As TrackBar = If(Globals.ScanCount = 0, VolumeTrackBar2, If(Globals.ScanCount = 1, PositionTrackBar, Nothing))
+            If bar IsNot Nothing Then bar.Value = Math.Min(bar.Maximum, level * 1000 \ 256)
+        End If
         Globals.IsFading = True
         Dim choice As Integer = CInt(Val(Globals.SettingsStore.ReadSetting(UiText.CFGREC_QUAL_SEL, -1, -1, -1)))
         If choice >= 0 And choice < ZoomComboBox.Items.Count Then
@@ -451,7 +462,7 @@ Partial Public Class MainForm3
         QueueLogMessage(UiText.DISMSG_Rec_Stopped)
     End Sub
 
-    Private Sub LabelRecordRecInfoOptions_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LabelRecordRecInfoOptions_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StatusLabel3.Click
         If ContentTextBox.Visible = True Then
             ContentTextBox.Visible = False
         Else

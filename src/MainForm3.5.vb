@@ -182,7 +182,6 @@ Partial Public Class MainForm3
             ''
             Globals.MainTabs.Appearance = TabAppearance.FlatButtons
             Globals.MainTabs.AllowDrop = True
-            AddHandler Globals.MainTabs.SelectedIndexChanged, AddressOf OnClearListClick
             AddHandler Globals.MainTabs.DragOver, AddressOf OnTabDragDrop
             AddHandler Globals.MainTabs.DragEnter, AddressOf OnListDragEnter
             AddHandler Globals.MainTabs.DragDrop, AddressOf OnListDragDropForwarder
@@ -226,6 +225,8 @@ Partial Public Class MainForm3
                 Call Globals.ListTabs(index).Controls.Add(Globals.PlaylistViews(index))
                 Call IncrementBusyCounter()
             Next index
+            ' Mono selects the first page as it is added; the stored tab must outlive that.
+            AddHandler Globals.MainTabs.SelectedIndexChanged, AddressOf OnClearListClick
 
             'ADD TITLE PLAYERS
             ''

@@ -33,7 +33,7 @@ Partial Public Class MainForm3
     Private SaveMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Private ExitMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private SettingsMenuItem4 As System.Windows.Forms.ToolStripMenuItem
-    Private AboutMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutMenuItem6 As System.Windows.Forms.ToolStripMenuItem
     Private LanguageMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private ViewMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private EffectsMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -55,7 +55,7 @@ Partial Public Class MainForm3
     Private PlaylistMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private QueueMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private Separator032 As System.Windows.Forms.ToolStripSeparator
-    Private HistoryMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HistoryMenuItem3 As System.Windows.Forms.ToolStripMenuItem
     Private FavoritesMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private VersionLabel As System.Windows.Forms.Label
     Private CopyrightLabel As System.Windows.Forms.Label
@@ -143,7 +143,7 @@ Partial Public Class MainForm3
     Private LanguageFrenchMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private LanguageGermanMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private Separator16 As System.Windows.Forms.ToolStripSeparator
-    Private UpdateCheckMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UpdateCheckMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private UpdateInstallMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private Separator17 As System.Windows.Forms.ToolStripSeparator
     Private WebsiteMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -326,7 +326,7 @@ Partial Public Class MainForm3
     Private Separator36 As System.Windows.Forms.ToolStripSeparator
     Private HelpSearchMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private Separator37 As System.Windows.Forms.ToolStripSeparator
-    Private HelpShortcutsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpShortcutsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private Separator38 As System.Windows.Forms.ToolStripSeparator
     Private HelpCheckUpdatesMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private Separator39 As System.Windows.Forms.ToolStripSeparator
@@ -1348,6 +1348,7 @@ Partial Public Class MainForm3
     Friend WithEvents CueMenuItem2 As ToolStripMenuItem
     Friend WithEvents PauseDeckMenuItem1 As ToolStripMenuItem
     Friend WithEvents StopDeckMenuItem1 As ToolStripMenuItem
+    Friend WithEvents FirstLoadProgressBar As ProgressBar
     Friend WithEvents RewindButton1 As Button
     Friend WithEvents CueButton1 As Button
     Friend WithEvents JumpToEndButton1 As Button
@@ -1660,7 +1661,6 @@ Partial Public Class MainForm3
     Friend WithEvents rs_open_mp3_filename As ToolStripStatusLabel
     Friend WithEvents FinishTimeLabel As Label
     Friend WithEvents PlayProgressBar As ProgressBar
-    Friend WithEvents FirstLoadProgressBar As ProgressBar
     Friend WithEvents MainToolTip As ToolTip
     Friend WithEvents DeckGroupBox As GroupBox
     Friend WithEvents CoverArtPicture As PictureBox
@@ -1890,6 +1890,10 @@ Partial Public Class MainForm3
         Me.RefreshSecondPresetItem = New ToolStripMenuItem()
         Me.LockItem = New ToolStripMenuItem()
         Me.ChangePasswordItem = New ToolStripMenuItem()
+        Me.AboutMenuItem6 = New ToolStripMenuItem()
+        Me.HelpShortcutsMenuItem = New ToolStripMenuItem()
+        Me.HistoryMenuItem3 = New ToolStripMenuItem()
+        Me.UpdateCheckMenuItem = New ToolStripMenuItem()
         Me.DisplayTimer = New Timer(Me._components)
         Me.MainTimer = New Timer(Me._components)
         Me.Panel01 = New Panel()
@@ -2199,6 +2203,7 @@ Partial Public Class MainForm3
         Me.CueMenuItem2 = New ToolStripMenuItem()
         Me.PauseDeckMenuItem1 = New ToolStripMenuItem()
         Me.StopDeckMenuItem1 = New ToolStripMenuItem()
+        Me.FirstLoadProgressBar = New ProgressBar()
         Me.RewindButton1 = New Button()
         Me.CueButton1 = New Button()
         Me.JumpToEndButton1 = New Button()
@@ -2498,7 +2503,6 @@ Partial Public Class MainForm3
         Me.rs_open_mp3_filename = New ToolStripStatusLabel()
         Me.FinishTimeLabel = New Label()
         Me.PlayProgressBar = New ProgressBar()
-        Me.FirstLoadProgressBar = New ProgressBar()
         Me.MainToolTip = New ToolTip(Me._components)
         Me.DeckGroupBox = New GroupBox()
         Me.CoverArtPicture = New PictureBox()
@@ -3093,6 +3097,10 @@ Partial Public Class MainForm3
         Me.RefreshSecondPresetItem.Text = "Refresh Second Preset"
         Me.LockItem.Text = "Lock"
         Me.ChangePasswordItem.Text = "Change Password"
+        Me.AboutMenuItem6.Text = "About"
+        Me.HelpShortcutsMenuItem.Text = "Key Viewer"
+        Me.HistoryMenuItem3.Text = "Track Organiser"
+        Me.UpdateCheckMenuItem.Text = "Check For Updates"
         Me.Panel01.Bounds = New Rectangle(3, 3, 18, 18)
         Me.Panel01.BorderStyle = BorderStyle.FixedSingle
         Me.Panel02.Bounds = New Rectangle(23, 3, 18, 18)
@@ -3657,44 +3665,45 @@ Partial Public Class MainForm3
         Me.CueMenuItem2.Text = "Cue 2"
         Me.PauseDeckMenuItem1.Text = "Pause Deck 1"
         Me.StopDeckMenuItem1.Text = "Stop Deck 1"
-        Me.RewindButton1.Bounds = New Rectangle(433, 46, 84, 23)
+        Me.FirstLoadProgressBar.Bounds = New Rectangle(433, 46, 146, 14)
+        Me.RewindButton1.Bounds = New Rectangle(3, 71, 84, 23)
         Me.RewindButton1.Text = "Rewind 1"
-        Me.CueButton1.Bounds = New Rectangle(3, 71, 84, 23)
+        Me.CueButton1.Bounds = New Rectangle(89, 71, 84, 23)
         Me.CueButton1.Text = "Cue 1"
-        Me.JumpToEndButton1.Bounds = New Rectangle(89, 71, 84, 23)
+        Me.JumpToEndButton1.Bounds = New Rectangle(175, 71, 84, 23)
         Me.JumpToEndButton1.Text = "Jump To End 1"
-        Me.PlayButton1.Bounds = New Rectangle(175, 71, 84, 23)
+        Me.PlayButton1.Bounds = New Rectangle(261, 71, 84, 23)
         Me.PlayButton1.Text = "Play 1"
-        Me.PauseButton1.Bounds = New Rectangle(261, 71, 84, 23)
+        Me.PauseButton1.Bounds = New Rectangle(347, 71, 84, 23)
         Me.PauseButton1.Text = "Pause 1"
-        Me.StopButton1.Bounds = New Rectangle(347, 71, 84, 23)
+        Me.StopButton1.Bounds = New Rectangle(433, 71, 84, 23)
         Me.StopButton1.Text = "Stop 1"
-        Me.ResetButton1.Bounds = New Rectangle(433, 71, 84, 23)
+        Me.ResetButton1.Bounds = New Rectangle(3, 96, 84, 23)
         Me.ResetButton1.Text = "Reset 1"
-        Me.OutputDeviceButton1.Bounds = New Rectangle(3, 96, 84, 23)
+        Me.OutputDeviceButton1.Bounds = New Rectangle(89, 96, 84, 23)
         Me.OutputDeviceButton1.Text = "Output Device 1"
         Me.RewindButton2.Bounds = New Rectangle(3, 71, 84, 23)
         Me.RewindButton2.Text = "Rewind 2"
         Me.CueButton2.Bounds = New Rectangle(89, 71, 84, 23)
         Me.CueButton2.Text = "Cue 2"
-        Me.PreviousButton1.Bounds = New Rectangle(89, 96, 84, 23)
+        Me.PreviousButton1.Bounds = New Rectangle(3, 364, 84, 23)
         Me.PreviousButton1.Text = "Previous 1"
-        Me.NextButton1.Bounds = New Rectangle(175, 96, 84, 23)
+        Me.NextButton1.Bounds = New Rectangle(89, 364, 84, 23)
         Me.NextButton1.Text = "Next 1"
-        Me.OpenFilesButton1.Bounds = New Rectangle(261, 96, 84, 23)
+        Me.OpenFilesButton1.Bounds = New Rectangle(175, 364, 84, 23)
         Me.OpenFilesButton1.Text = "Open Files 1"
-        Me.RepeatButton1.Bounds = New Rectangle(347, 96, 84, 23)
+        Me.RepeatButton1.Bounds = New Rectangle(261, 364, 84, 23)
         Me.RepeatButton1.Text = "Repeat 1"
         Me.PlaylistDropTarget00.Bounds = New Rectangle(175, 71, 36, 20)
         Me.PlaylistDropTarget00.Text = "00"
         Me.PlaylistDropTarget00.AllowDrop = True
-        Me.LibraryDropTarget01.Bounds = New Rectangle(433, 96, 36, 20)
+        Me.LibraryDropTarget01.Bounds = New Rectangle(519, 96, 36, 20)
         Me.LibraryDropTarget01.Text = "01"
         Me.LibraryDropTarget01.AllowDrop = True
-        Me.LibraryDropTarget04.Bounds = New Rectangle(471, 96, 36, 20)
+        Me.LibraryDropTarget04.Bounds = New Rectangle(557, 96, 36, 20)
         Me.LibraryDropTarget04.Text = "04"
         Me.LibraryDropTarget04.AllowDrop = True
-        Me.LibraryDropTarget05.Bounds = New Rectangle(509, 96, 36, 20)
+        Me.LibraryDropTarget05.Bounds = New Rectangle(3, 121, 36, 20)
         Me.LibraryDropTarget05.Text = "05"
         Me.LibraryDropTarget05.AllowDrop = True
         Me.PlaylistDropTarget01.Bounds = New Rectangle(213, 71, 36, 20)
@@ -3724,46 +3733,46 @@ Partial Public Class MainForm3
         Me.PlaylistDropTarget10.Bounds = New Rectangle(517, 71, 36, 20)
         Me.PlaylistDropTarget10.Text = "10"
         Me.PlaylistDropTarget10.AllowDrop = True
-        Me.LibraryDropTarget10.Bounds = New Rectangle(547, 96, 36, 20)
+        Me.LibraryDropTarget10.Bounds = New Rectangle(41, 121, 36, 20)
         Me.LibraryDropTarget10.Text = "10"
         Me.LibraryDropTarget10.AllowDrop = True
-        Me.LibraryDropTarget12.Bounds = New Rectangle(3, 121, 36, 20)
+        Me.LibraryDropTarget12.Bounds = New Rectangle(79, 121, 36, 20)
         Me.LibraryDropTarget12.Text = "12"
         Me.LibraryDropTarget12.AllowDrop = True
-        Me.LibraryDropTarget15.Bounds = New Rectangle(41, 121, 36, 20)
+        Me.LibraryDropTarget15.Bounds = New Rectangle(117, 121, 36, 20)
         Me.LibraryDropTarget15.Text = "15"
         Me.LibraryDropTarget15.AllowDrop = True
-        Me.LibraryDropTarget17.Bounds = New Rectangle(79, 121, 36, 20)
+        Me.LibraryDropTarget17.Bounds = New Rectangle(155, 121, 36, 20)
         Me.LibraryDropTarget17.Text = "17"
         Me.LibraryDropTarget17.AllowDrop = True
-        Me.LibraryDropTarget18.Bounds = New Rectangle(117, 121, 36, 20)
+        Me.LibraryDropTarget18.Bounds = New Rectangle(193, 121, 36, 20)
         Me.LibraryDropTarget18.Text = "18"
         Me.LibraryDropTarget18.AllowDrop = True
-        Me.LibraryDropTarget21.Bounds = New Rectangle(155, 121, 36, 20)
+        Me.LibraryDropTarget21.Bounds = New Rectangle(231, 121, 36, 20)
         Me.LibraryDropTarget21.Text = "21"
         Me.LibraryDropTarget21.AllowDrop = True
-        Me.LibraryDropTarget22.Bounds = New Rectangle(193, 121, 36, 20)
+        Me.LibraryDropTarget22.Bounds = New Rectangle(269, 121, 36, 20)
         Me.LibraryDropTarget22.Text = "22"
         Me.LibraryDropTarget22.AllowDrop = True
-        Me.LibraryDropTarget23.Bounds = New Rectangle(231, 121, 36, 20)
+        Me.LibraryDropTarget23.Bounds = New Rectangle(307, 121, 36, 20)
         Me.LibraryDropTarget23.Text = "23"
         Me.LibraryDropTarget23.AllowDrop = True
-        Me.LibraryDropTarget24.Bounds = New Rectangle(269, 121, 36, 20)
+        Me.LibraryDropTarget24.Bounds = New Rectangle(345, 121, 36, 20)
         Me.LibraryDropTarget24.Text = "24"
         Me.LibraryDropTarget24.AllowDrop = True
-        Me.LibraryDropTarget25.Bounds = New Rectangle(307, 121, 36, 20)
+        Me.LibraryDropTarget25.Bounds = New Rectangle(383, 121, 36, 20)
         Me.LibraryDropTarget25.Text = "25"
         Me.LibraryDropTarget25.AllowDrop = True
-        Me.LibraryDropTarget26.Bounds = New Rectangle(345, 121, 36, 20)
+        Me.LibraryDropTarget26.Bounds = New Rectangle(421, 121, 36, 20)
         Me.LibraryDropTarget26.Text = "26"
         Me.LibraryDropTarget26.AllowDrop = True
-        Me.LibraryDropTarget27.Bounds = New Rectangle(383, 121, 36, 20)
+        Me.LibraryDropTarget27.Bounds = New Rectangle(459, 121, 36, 20)
         Me.LibraryDropTarget27.Text = "27"
         Me.LibraryDropTarget27.AllowDrop = True
-        Me.LibraryDropTarget28.Bounds = New Rectangle(421, 121, 36, 20)
+        Me.LibraryDropTarget28.Bounds = New Rectangle(497, 121, 36, 20)
         Me.LibraryDropTarget28.Text = "28"
         Me.LibraryDropTarget28.AllowDrop = True
-        Me.LibraryDropTarget29.Bounds = New Rectangle(459, 121, 36, 20)
+        Me.LibraryDropTarget29.Bounds = New Rectangle(535, 121, 36, 20)
         Me.LibraryDropTarget29.Text = "29"
         Me.LibraryDropTarget29.AllowDrop = True
         Me.PlaylistDropTarget11.Bounds = New Rectangle(555, 71, 36, 20)
@@ -3825,36 +3834,36 @@ Partial Public Class MainForm3
         Me.DropPanel16.Bounds = New Rectangle(155, 118, 36, 20)
         Me.DropPanel16.AllowDrop = True
         Me.DropPanel16.BorderStyle = BorderStyle.FixedSingle
-        Me.LibraryDropPanel1.Bounds = New Rectangle(497, 121, 36, 20)
+        Me.LibraryDropPanel1.Bounds = New Rectangle(3, 143, 36, 20)
         Me.LibraryDropPanel1.AllowDrop = True
         Me.LibraryDropPanel1.BorderStyle = BorderStyle.FixedSingle
-        Me.LibraryDropPanel2.Bounds = New Rectangle(535, 121, 36, 20)
+        Me.LibraryDropPanel2.Bounds = New Rectangle(41, 143, 36, 20)
         Me.LibraryDropPanel2.AllowDrop = True
         Me.LibraryDropPanel2.BorderStyle = BorderStyle.FixedSingle
-        Me.LibraryDropPanel3.Bounds = New Rectangle(3, 143, 36, 20)
+        Me.LibraryDropPanel3.Bounds = New Rectangle(79, 143, 36, 20)
         Me.LibraryDropPanel3.AllowDrop = True
         Me.LibraryDropPanel3.BorderStyle = BorderStyle.FixedSingle
-        Me.LibraryDropPanel4.Bounds = New Rectangle(41, 143, 36, 20)
+        Me.LibraryDropPanel4.Bounds = New Rectangle(117, 143, 36, 20)
         Me.LibraryDropPanel4.AllowDrop = True
         Me.LibraryDropPanel4.BorderStyle = BorderStyle.FixedSingle
-        Me.LibraryDropPanel5.Bounds = New Rectangle(79, 143, 36, 20)
+        Me.LibraryDropPanel5.Bounds = New Rectangle(155, 143, 36, 20)
         Me.LibraryDropPanel5.AllowDrop = True
         Me.LibraryDropPanel5.BorderStyle = BorderStyle.FixedSingle
-        Me.DetectStart1Button.Bounds = New Rectangle(117, 143, 84, 23)
+        Me.DetectStart1Button.Bounds = New Rectangle(193, 143, 84, 23)
         Me.DetectStart1Button.Text = "Detect Start 1"
-        Me.SetStart1Button.Bounds = New Rectangle(203, 143, 84, 23)
+        Me.SetStart1Button.Bounds = New Rectangle(279, 143, 84, 23)
         Me.SetStart1Button.Text = "Set Start 1"
-        Me.ResetStart1Button.Bounds = New Rectangle(289, 143, 84, 23)
+        Me.ResetStart1Button.Bounds = New Rectangle(365, 143, 84, 23)
         Me.ResetStart1Button.Text = "Reset Start 1"
-        Me.SetEnd1Button.Bounds = New Rectangle(375, 143, 84, 23)
+        Me.SetEnd1Button.Bounds = New Rectangle(451, 143, 84, 23)
         Me.SetEnd1Button.Text = "Set End 1"
-        Me.ClearEnd1Button.Bounds = New Rectangle(461, 143, 84, 23)
+        Me.ClearEnd1Button.Bounds = New Rectangle(3, 168, 84, 23)
         Me.ClearEnd1Button.Text = "Clear End 1"
-        Me.DetectEnd1Button.Bounds = New Rectangle(3, 168, 84, 23)
+        Me.DetectEnd1Button.Bounds = New Rectangle(89, 168, 84, 23)
         Me.DetectEnd1Button.Text = "Detect End 1"
-        Me.SetFade1Button.Bounds = New Rectangle(89, 168, 84, 23)
+        Me.SetFade1Button.Bounds = New Rectangle(175, 168, 84, 23)
         Me.SetFade1Button.Text = "Set Fade 1"
-        Me.ResetFade1Button.Bounds = New Rectangle(175, 168, 84, 23)
+        Me.ResetFade1Button.Bounds = New Rectangle(261, 168, 84, 23)
         Me.ResetFade1Button.Text = "Reset Fade 1"
         Me.DetectStart2Button.Bounds = New Rectangle(193, 118, 84, 23)
         Me.DetectStart2Button.Text = "Detect Start 2"
@@ -3872,20 +3881,20 @@ Partial Public Class MainForm3
         Me.SetFade2Button.Text = "Set Fade 2"
         Me.ResetFade2Button.Bounds = New Rectangle(261, 143, 84, 23)
         Me.ResetFade2Button.Text = "Reset Fade 2"
-        Me.TrackInfo1Button.Bounds = New Rectangle(261, 168, 84, 23)
+        Me.TrackInfo1Button.Bounds = New Rectangle(347, 168, 84, 23)
         Me.TrackInfo1Button.Text = "Track Info 1"
         Me.TrackInfo2Button.Bounds = New Rectangle(347, 143, 84, 23)
         Me.TrackInfo2Button.Text = "Track Info 2"
         Me.TrackInfo1MenuItem.Text = "Track Info 1"
-        Me.ClearStart1Button.Bounds = New Rectangle(347, 168, 84, 23)
+        Me.ClearStart1Button.Bounds = New Rectangle(433, 168, 84, 23)
         Me.ClearStart1Button.Text = "Clear Start 1"
-        Me.ClearFade1Button.Bounds = New Rectangle(433, 168, 84, 23)
+        Me.ClearFade1Button.Bounds = New Rectangle(3, 193, 84, 23)
         Me.ClearFade1Button.Text = "Clear Fade 1"
         Me.ClearStart2Button.Bounds = New Rectangle(433, 143, 84, 23)
         Me.ClearStart2Button.Text = "Clear Start 2"
         Me.ClearFade2Button.Bounds = New Rectangle(3, 168, 84, 23)
         Me.ClearFade2Button.Text = "Clear Fade 2"
-        Me.DetectBoth1Button.Bounds = New Rectangle(3, 193, 84, 23)
+        Me.DetectBoth1Button.Bounds = New Rectangle(89, 193, 84, 23)
         Me.DetectBoth1Button.Text = "Detect Both 1"
         Me.DetectBoth2Button.Bounds = New Rectangle(89, 168, 84, 23)
         Me.DetectBoth2Button.Text = "Detect Both 2"
@@ -4077,26 +4086,26 @@ Partial Public Class MainForm3
         Me.ConfirmLevel70MenuItem.Text = "Confirm Level 70"
         Me.ConfirmLevel80MenuItem.Text = "Confirm Level 80"
         Me.ConfirmLevel90MenuItem.Text = "Confirm Level 90"
-        Me.Deck1ProgressBar.Bounds = New Rectangle(89, 193, 146, 14)
-        Me.Deck1ScrollLabel.Bounds = New Rectangle(237, 193, 96, 18)
+        Me.Deck1ProgressBar.Bounds = New Rectangle(175, 193, 146, 14)
+        Me.Deck1ScrollLabel.Bounds = New Rectangle(323, 193, 96, 18)
         Me.Deck1ScrollLabel.Text = "Deck 1 Scroll"
-        Me.Deck1StatusLabel.Bounds = New Rectangle(335, 193, 96, 18)
+        Me.Deck1StatusLabel.Bounds = New Rectangle(421, 193, 96, 18)
         Me.Deck1StatusLabel.Text = "Deck 1 Status"
-        Me.Deck1TimeLeftLabel.Bounds = New Rectangle(433, 193, 96, 18)
+        Me.Deck1TimeLeftLabel.Bounds = New Rectangle(3, 218, 96, 18)
         Me.Deck1TimeLeftLabel.Text = "Deck 1 Time Left"
-        Me.Deck1RemainingLabel.Bounds = New Rectangle(3, 218, 96, 18)
+        Me.Deck1RemainingLabel.Bounds = New Rectangle(101, 218, 96, 18)
         Me.Deck1RemainingLabel.Text = "Deck 1 Remaining"
-        Me.Deck1PercentLabel.Bounds = New Rectangle(101, 218, 96, 18)
+        Me.Deck1PercentLabel.Bounds = New Rectangle(199, 218, 96, 18)
         Me.Deck1PercentLabel.Text = "Deck 1 Percent"
-        Me.Deck1PositionLabel.Bounds = New Rectangle(199, 218, 96, 18)
+        Me.Deck1PositionLabel.Bounds = New Rectangle(297, 218, 96, 18)
         Me.Deck1PositionLabel.Text = "Deck 1 Position"
-        Me.Deck1PlayButton.Bounds = New Rectangle(297, 218, 84, 23)
+        Me.Deck1PlayButton.Bounds = New Rectangle(395, 218, 84, 23)
         Me.Deck1PlayButton.Text = "Deck 1 Play"
-        Me.Deck1StartFadeButton.Bounds = New Rectangle(383, 218, 84, 23)
+        Me.Deck1StartFadeButton.Bounds = New Rectangle(481, 218, 84, 23)
         Me.Deck1StartFadeButton.Text = "Deck 1 Start Fade"
-        Me.Deck1EndButton.Bounds = New Rectangle(469, 218, 84, 23)
+        Me.Deck1EndButton.Bounds = New Rectangle(3, 243, 84, 23)
         Me.Deck1EndButton.Text = "Deck 1 End"
-        Me.Deck1CueButton.Bounds = New Rectangle(3, 243, 84, 23)
+        Me.Deck1CueButton.Bounds = New Rectangle(89, 243, 84, 23)
         Me.Deck1CueButton.Text = "Deck 1 Cue"
         Me.OptionCheckBox.Bounds = New Rectangle(6, 90, 74, 20)
         Me.OptionCheckBox.Text = "Option"
@@ -4116,31 +4125,30 @@ Partial Public Class MainForm3
         Me.chkPlayPrev.Text = "chk Play Prev"
         Me.ADCopyTextCommand.Bounds = New Rectangle(158, 134, 74, 20)
         Me.ADCopyTextCommand.Text = "ADCopy Text Command"
-        Me.PositionButton.Bounds = New Rectangle(89, 243, 84, 23)
+        Me.PositionButton.Bounds = New Rectangle(175, 243, 84, 23)
         Me.PositionButton.Text = "Position"
-        Me.IndexButton.Bounds = New Rectangle(175, 243, 84, 23)
+        Me.IndexButton.Bounds = New Rectangle(261, 243, 84, 23)
         Me.IndexButton.Text = "Index"
-        Me.CounterButton1.Bounds = New Rectangle(261, 243, 84, 23)
+        Me.CounterButton1.Bounds = New Rectangle(347, 243, 84, 23)
         Me.CounterButton1.Text = "Counter 1"
         Me.rs_open_mp3_filename.Text = "rs open mp 3 filename"
         Me.FinishTimeLabel.Bounds = New Rectangle(6, 156, 96, 18)
         Me.FinishTimeLabel.Text = "Finish Time"
-        Me.PlayProgressBar.Bounds = New Rectangle(347, 243, 146, 14)
-        Me.FirstLoadProgressBar.Bounds = New Rectangle(3, 268, 146, 14)
+        Me.PlayProgressBar.Bounds = New Rectangle(433, 243, 146, 14)
         Me.DeckGroupBox.Bounds = New Rectangle(634, 358, 626, 230)
         Me.DeckGroupBox.Text = "Button grid"
         Me.CoverArtPicture.Bounds = New Rectangle(104, 156, 24, 24)
         Me.PlayerPanel.Dock = DockStyle.Fill
         Me.PlayerPanel.AutoScroll = True
-        Me.PlayerPanel.Controls.AddRange(New Control() {Me.MiniPlayerButton1, Me.FirstSlotForwardButton, Me.FirstSlotBackButton, Me.DetailsButton1, Me.BrowseButton1, Me.RewindButton1, Me.CueButton1, Me.JumpToEndButton1, _
-            Me.PlayButton1, Me.PauseButton1, Me.StopButton1, Me.ResetButton1, Me.OutputDeviceButton1, Me.PreviousButton1, Me.NextButton1, Me.OpenFilesButton1, _
-            Me.RepeatButton1, Me.LibraryDropTarget01, Me.LibraryDropTarget04, Me.LibraryDropTarget05, Me.LibraryDropTarget10, Me.LibraryDropTarget12, Me.LibraryDropTarget15, Me.LibraryDropTarget17, _
-            Me.LibraryDropTarget18, Me.LibraryDropTarget21, Me.LibraryDropTarget22, Me.LibraryDropTarget23, Me.LibraryDropTarget24, Me.LibraryDropTarget25, Me.LibraryDropTarget26, Me.LibraryDropTarget27, _
-            Me.LibraryDropTarget28, Me.LibraryDropTarget29, Me.LibraryDropPanel1, Me.LibraryDropPanel2, Me.LibraryDropPanel3, Me.LibraryDropPanel4, Me.LibraryDropPanel5, Me.DetectStart1Button, _
-            Me.SetStart1Button, Me.ResetStart1Button, Me.SetEnd1Button, Me.ClearEnd1Button, Me.DetectEnd1Button, Me.SetFade1Button, Me.ResetFade1Button, Me.TrackInfo1Button, _
-            Me.ClearStart1Button, Me.ClearFade1Button, Me.DetectBoth1Button, Me.Deck1ProgressBar, Me.Deck1ScrollLabel, Me.Deck1StatusLabel, Me.Deck1TimeLeftLabel, Me.Deck1RemainingLabel, _
-            Me.Deck1PercentLabel, Me.Deck1PositionLabel, Me.Deck1PlayButton, Me.Deck1StartFadeButton, Me.Deck1EndButton, Me.Deck1CueButton, Me.PositionButton, Me.IndexButton, _
-            Me.CounterButton1, Me.PlayProgressBar, Me.FirstLoadProgressBar, Me.VolumeTrackBar2, Me.FirstCheckBox, Me.ThirdCheckBox, Me.SecondCheckBox, Me.FirstTrackBar, _
+        Me.PlayerPanel.Controls.AddRange(New Control() {Me.MiniPlayerButton1, Me.FirstSlotForwardButton, Me.FirstSlotBackButton, Me.DetailsButton1, Me.BrowseButton1, Me.FirstLoadProgressBar, Me.RewindButton1, Me.CueButton1, _
+            Me.JumpToEndButton1, Me.PlayButton1, Me.PauseButton1, Me.StopButton1, Me.ResetButton1, Me.OutputDeviceButton1, _
+            Me.LibraryDropTarget01, Me.LibraryDropTarget04, Me.LibraryDropTarget05, Me.LibraryDropTarget10, Me.LibraryDropTarget12, Me.LibraryDropTarget15, _
+            Me.LibraryDropTarget17, Me.LibraryDropTarget18, Me.LibraryDropTarget21, Me.LibraryDropTarget22, Me.LibraryDropTarget23, Me.LibraryDropTarget24, Me.LibraryDropTarget25, Me.LibraryDropTarget26, _
+            Me.LibraryDropTarget27, Me.LibraryDropTarget28, Me.LibraryDropTarget29, Me.LibraryDropPanel1, Me.LibraryDropPanel2, Me.LibraryDropPanel3, Me.LibraryDropPanel4, Me.LibraryDropPanel5, _
+            Me.DetectStart1Button, Me.SetStart1Button, Me.ResetStart1Button, Me.SetEnd1Button, Me.ClearEnd1Button, Me.DetectEnd1Button, Me.SetFade1Button, Me.ResetFade1Button, _
+            Me.TrackInfo1Button, Me.ClearStart1Button, Me.ClearFade1Button, Me.DetectBoth1Button, Me.Deck1ProgressBar, Me.Deck1ScrollLabel, Me.Deck1StatusLabel, Me.Deck1TimeLeftLabel, _
+            Me.Deck1RemainingLabel, Me.Deck1PercentLabel, Me.Deck1PositionLabel, Me.Deck1PlayButton, Me.Deck1StartFadeButton, Me.Deck1EndButton, Me.Deck1CueButton, Me.PositionButton, _
+            Me.IndexButton, Me.CounterButton1, Me.PlayProgressBar, Me.VolumeTrackBar2, Me.FirstCheckBox, Me.ThirdCheckBox, Me.SecondCheckBox, Me.FirstTrackBar, _
             Me.DropZoneButton, Me.BrowseButton, Me.DropZoneButton2, Me.BrowseButton3, Me.MainPanel2, Me.DragButton1, Me.DragLabel1})
         Me.LockableGroupBox1.Bounds = New Rectangle(4, 26, 626, 330)
         Me.LockableGroupBox1.Text = "Deck 1"
@@ -4256,7 +4264,7 @@ Partial Public Class MainForm3
         Me.PreviousButton.Text = "Previous"
         Me.StopButton.Bounds = New Rectangle(89, 193, 84, 23)
         Me.StopButton.Text = "Stop"
-        Me.VolumeTrackBar2.Bounds = New Rectangle(151, 268, 146, 45)
+        Me.VolumeTrackBar2.Bounds = New Rectangle(3, 268, 146, 45)
         Me.VolumeTrackBar2.Maximum = 1000
         Me.VolumeTrackBar2.TickFrequency = 100
         Me.VolumeTrackBar2.LargeChange = 100
@@ -4264,11 +4272,11 @@ Partial Public Class MainForm3
         Me.PositionTrackBar.Maximum = 1000
         Me.PositionTrackBar.TickFrequency = 100
         Me.PositionTrackBar.LargeChange = 100
-        Me.FirstCheckBox.Bounds = New Rectangle(299, 268, 74, 20)
+        Me.FirstCheckBox.Bounds = New Rectangle(151, 268, 74, 20)
         Me.FirstCheckBox.Text = "First"
-        Me.ThirdCheckBox.Bounds = New Rectangle(375, 268, 74, 20)
+        Me.ThirdCheckBox.Bounds = New Rectangle(227, 268, 74, 20)
         Me.ThirdCheckBox.Text = "Third"
-        Me.SecondCheckBox.Bounds = New Rectangle(451, 268, 74, 20)
+        Me.SecondCheckBox.Bounds = New Rectangle(303, 268, 74, 20)
         Me.SecondCheckBox.Text = "Second"
         Me.SixthCheckBox.Bounds = New Rectangle(323, 193, 74, 20)
         Me.SixthCheckBox.Text = "Sixth"
@@ -4276,7 +4284,7 @@ Partial Public Class MainForm3
         Me.FifthCheckBox.Text = "Fifth"
         Me.FourthCheckBox.Bounds = New Rectangle(475, 193, 74, 20)
         Me.FourthCheckBox.Text = "Fourth"
-        Me.FirstTrackBar.Bounds = New Rectangle(3, 315, 146, 45)
+        Me.FirstTrackBar.Bounds = New Rectangle(379, 268, 146, 45)
         Me.FirstTrackBar.Minimum = -1000
         Me.FirstTrackBar.Maximum = 1000
         Me.FirstTrackBar.TickFrequency = 100
@@ -4293,6 +4301,9 @@ Partial Public Class MainForm3
         Me.UndoMenuItem5.Text = "Undo 5"
         Me.SaveMenuItem.Text = "Save"
         Me.PlayMenuItem2.Text = "Play 2"
+        Me.ZoomComboBox.Items.AddRange(New Object() {"64", "128", "192", "256", "320"})
+        Me.FilterComboBox.Items.AddRange(New Object() {"WAV", "MP3", "WMA", "OGG"})
+        Me.ProfileComboBox.Items.AddRange(New Object() {"Stereo", "Mono"})
         Me.WindowMenuItem.Text = "Window"
         Me.ContentTextBox.Bounds = New Rectangle(6, 222, 298, 100)
         Me.VolumeTrackBar3.Bounds = New Rectangle(6, 182, 146, 45)
@@ -4354,9 +4365,9 @@ Partial Public Class MainForm3
         Me.HintLabel3.Text = "Hint 3"
         Me.InfoLabel.Bounds = New Rectangle(156, 229, 96, 18)
         Me.InfoLabel.Text = "Info"
-        Me.DropZoneButton.Bounds = New Rectangle(151, 315, 84, 23)
+        Me.DropZoneButton.Bounds = New Rectangle(3, 315, 84, 23)
         Me.DropZoneButton.Text = "Drop Zone"
-        Me.BrowseButton.Bounds = New Rectangle(237, 315, 84, 23)
+        Me.BrowseButton.Bounds = New Rectangle(89, 315, 84, 23)
         Me.BrowseButton.Text = "Browse"
         Me.ApplyButton3.Bounds = New Rectangle(421, 240, 84, 23)
         Me.ApplyButton3.Text = "Apply 3"
@@ -4384,7 +4395,7 @@ Partial Public Class MainForm3
         Me.ApplyButton2.Text = "Apply 2"
         Me.CancelButton.Bounds = New Rectangle(225, 261, 71, 25)
         Me.CancelButton.Text = "Cancel"
-        Me.DropZoneButton2.Bounds = New Rectangle(323, 315, 84, 23)
+        Me.DropZoneButton2.Bounds = New Rectangle(175, 315, 84, 23)
         Me.DropZoneButton2.Text = "2"
         Me.SecondDropZoneButton.Bounds = New Rectangle(89, 287, 84, 23)
         Me.SecondDropZoneButton.Text = "Second Drop Zone"
@@ -4395,9 +4406,9 @@ Partial Public Class MainForm3
         Me.ActionButton.Bounds = New Rectangle(152, 288, 71, 25)
         Me.ActionButton.Text = "Action"
         Me.HelpMenuItem4.Text = "Help"
-        Me.HelpMenuItem4.DropDownItems.AddRange(New ToolStripItem() {Me.ChangePasswordItem})
+        Me.HelpMenuItem4.DropDownItems.AddRange(New ToolStripItem() {Me.ChangePasswordItem, Me.AboutMenuItem6, Me.HelpShortcutsMenuItem, Me.HistoryMenuItem3, Me.UpdateCheckMenuItem})
         Me.CopyMenuItem5.Text = "Copy 5"
-        Me.BrowseButton3.Bounds = New Rectangle(409, 315, 84, 23)
+        Me.BrowseButton3.Bounds = New Rectangle(261, 315, 84, 23)
         Me.BrowseButton3.Text = "Browse 3"
         Me.CancelButton2.Bounds = New Rectangle(175, 287, 84, 23)
         Me.CancelButton2.Text = "Cancel 2"
@@ -4459,11 +4470,11 @@ Partial Public Class MainForm3
         Me.ZoomTrackBar.Bounds = New Rectangle(6, 277, 146, 45)
         Me.ZoomTrackBar.Maximum = 100
         Me.ZoomTrackBar.TickFrequency = 10
-        Me.DragButton1.Bounds = New Rectangle(495, 315, 84, 23)
+        Me.DragButton1.Bounds = New Rectangle(347, 315, 84, 23)
         Me.DragButton1.Text = "Drag 1"
         Me.DragButton2.Bounds = New Rectangle(297, 337, 84, 23)
         Me.DragButton2.Text = "Drag 2"
-        Me.DragLabel1.Bounds = New Rectangle(3, 362, 96, 18)
+        Me.DragLabel1.Bounds = New Rectangle(433, 315, 96, 18)
         Me.DragLabel1.Text = "Drag 1"
         Me.DragLabel2.Bounds = New Rectangle(383, 337, 96, 18)
         Me.DragLabel2.Text = "Drag 2"
@@ -4474,7 +4485,7 @@ Partial Public Class MainForm3
             Me.LockableMenuItem9, Me.LockableMenuItem10, Me.HelpMenuItem4, Me.LockItem})
         Me.DeckPanel2.Dock = DockStyle.Fill
         Me.DeckPanel2.AutoScroll = True
-        Me.DeckPanel2.Controls.AddRange(New Control() {Me.MiniPlayerButton2, Me.SecondSlotForwardButton, Me.SecondSlotBackButton, Me.DetailsButton2, Me.RepeatButton, Me.OpenFilesButton, Me.RewindButton2, Me.CueButton2, _
+        Me.DeckPanel2.Controls.AddRange(New Control() {Me.PreviousButton1, Me.NextButton1, Me.OpenFilesButton1, Me.RepeatButton1, Me.MiniPlayerButton2, Me.SecondSlotForwardButton, Me.SecondSlotBackButton, Me.DetailsButton2, Me.RepeatButton, Me.OpenFilesButton, Me.RewindButton2, Me.CueButton2, _
             Me.PlaylistDropTarget00, Me.PlaylistDropTarget01, Me.PlaylistDropTarget02, Me.PlaylistDropTarget03, Me.PlaylistDropTarget04, Me.PlaylistDropTarget05, Me.PlaylistDropTarget06, Me.PlaylistDropTarget08, _
             Me.PlaylistDropTarget09, Me.PlaylistDropTarget10, Me.PlaylistDropTarget11, Me.PlaylistDropTarget12, Me.PlaylistDropTarget13, Me.QueueDropList, Me.DropPanel1, Me.DropPanel2, _
             Me.DropPanel3, Me.DropPanel4, Me.DropPanel5, Me.DropPanel6, Me.DropPanel7, Me.DropPanel8, Me.DropPanel9, Me.DropPanel10, _

@@ -44,8 +44,11 @@ Partial Public Class MainForm3
             ' table, so a key stored in them does nothing here. At most one line runs, because
             ' index does not change below. For example, a combination found at slot 12 calls only
             ' OnRepeatEnable.
+            If index = 0 Then ShortcutCommand0(sender, e)
+            If index = 1 Then ShortcutCommand1(sender, e)
             If index = 4 Then ChangePassword(sender, e)
             If index = 5 Then MinimizeToTray(sender, e)
+            If index = 6 Then ShortcutCommand6(sender, e)
             If index = 9 Then OnPrimaryModeClick(sender, e)
             If index = 10 Then OnSecondaryModeClick(sender, e)
             If index = 11 Then OnFlagButtonClick(sender, e)

@@ -2,7 +2,7 @@
 Public Class UtilityFunctions
 
     Private ReadOnly designFontSizes As New Dictionary(Of Control, Single)
-    Private instanceMutex As Threading.Mutex
+    Private instanceLock As IO.FileStream
 
     ' Path parts: (False, 0, True, False) name, (False, 0, True, True) name.ext, (False, 0, False, True) ext,
     ' (True, -1, False, False) folder with its slash, (True, -1, True, True) the whole path, (True, 0, ..) the root,
@@ -181,8 +181,9 @@ Public Class UtilityFunctions
         Return candidates(New Random().Next(candidates.Count))
     End Function
 
+    ' The stored media folders (the recent folders; with none stored, RebuildRecentMenu adds the drive roots).
     Friend Function GetMediaFolders() As ArrayList
-        Return Globals.FileUtils.GetDriveRoots()
+        Return New ArrayList(Enumerable.Range(0, CInt(Val(Globals.SettingsStore.ReadSetting(UiText.MediaFolderCountKey, -1, -1, -1)))).Select(Function(i) CStr(Globals.SettingsStore.ReadSetting(UiText.DropDownItemSettingKey, i, -1, -1))).ToArray())
     End Function
 
     Friend Function GetProductName() As String
@@ -194,15 +195,25 @@ Public Class UtilityFunctions
         Return v.Major & "." & v.Minor & "." & v.Build
     End Function
 
+    ' In the update check's form, each part padded to a fixed width, so that the codes compare as strings.
     Friend Function GetVersionCode() As String
-        Return Reflection.Assembly.GetExecutingAssembly().GetName().Version.ToString()
+        Dim v As Version = Reflection.Assembly.GetExecutingAssembly().GetName().Version
+        Return Format(v.Major, UiText.FMT_VER_MAJOR) & Format(v.Minor, UiText.FMT_VER_MINOR) & Format(v.Build, UiText.FMT_VER_REV)
     End Function
 
     ' True when another instance holds the program's mutex; the first one keeps it while it runs.
     Friend Function IsAlreadyRunning() As Boolean
-        Dim createdNew As Boolean
-        If instanceMutex Is Nothing Then instanceMutex = New Threading.Mutex(True, "DJ-" & Application.ProductName, createdNew) Else createdNew = True
-        Return Not createdNew
+        ' A lock on a per-user file, held for the process's life: Mono shares no named mutex between processes.
+        If instanceLock IsNot Nothing Then Return False
+        Dim lockFile As New IO.FileStream(IO.Path.Combine(IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)).FullName, "DJ-" & Application.ProductName & ".lock"), IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
+        Try
+            lockFile.Lock(0, 1)
+        Catch ex As IO.IOException
+            lockFile.Dispose()
+            Return True
+        End Try
+        instanceLock = lockFile
+        Return False
     End Function
 
     Friend Sub OpenUrl(ByVal url As String)

@@ -1,6 +1,7 @@
 ' Stand-in for the recorder component (AudioSoundRecorder), which can't be had here. There is no
 ' input device, so what it records is silence: RecorderStop writes a silent PCM WAV (44.1 kHz,
-' 16-bit stereo, whatever encoder is set) as long as the time spent recording.
+' 16-bit stereo, whatever encoder is set) as long as the time spent recording, or an empty file when
+' silence is discarded.
 Imports System.IO
 
 Namespace AudioSoundRecorder
@@ -108,7 +109,7 @@ Namespace AudioSoundRecorder
             Return 0
         End Function
 
-        ''' <summary>Writes what was recorded: silence as long as the recording ran, none of it when
+        ''' <summary>Writes what was recorded: silence as long as the recording ran, or an empty file when
         ''' DiscardSilence is set.</summary>
         Public Function RecorderStop() As Integer
             If _Status = enumRecorderStates.Stopped Then Return ErrInvalidCall
@@ -134,6 +135,8 @@ Namespace AudioSoundRecorder
                     dataLength -= silence.Length
                 Loop
             End Using
+            ' The input is silent, so with silence discarded nothing is left: an empty file.
+            If DiscardSilence Then File.WriteAllBytes(outputPath, New Byte() {})
             RaiseEvent RecordingStopped(Me, New RecordingStoppedEventArgs())
             Return 0
         End Function

@@ -42,6 +42,17 @@ Friend Module FormInput
         Return texts
     End Function
 
+    ' Escape and closing only hide the window: the program shows the same instance again.
+    Friend Sub AssertEscapeAndClosingHide(ByVal window As Form)
+        window.Show()
+        Raise(window, "OnKeyDown", New KeyEventArgs(Keys.Escape))
+        Assert.False(window.Visible)
+        window.Show()
+        window.Close()
+        Assert.False(window.Visible)
+        Assert.False(window.IsDisposed)
+    End Sub
+
     Friend Function AllControls(ByVal parent As Control) As List(Of Control)
         Dim found As New List(Of Control)
         For Each child As Control In parent.Controls
@@ -221,13 +232,7 @@ Public Class ButtonGridFormTests
         Using viewer = OpenViewer()
             viewer.CloseMenuItem.PerformClick()
             Assert.False(viewer.Visible)
-            viewer.Show()
-            Raise(viewer, "OnKeyDown", New KeyEventArgs(Keys.Escape))
-            Assert.False(viewer.Visible)
-            viewer.Show()
-            viewer.Close()
-            Assert.False(viewer.Visible)
-            Assert.False(viewer.IsDisposed)
+            AssertEscapeAndClosingHide(viewer)
         End Using
     End Sub
 

@@ -1,0 +1,384 @@
+Imports System.Reflection
+Imports AudioDjStudio
+
+' The main window's two decks, driven through their own buttons, menus, sliders and drop zones, on a window started
+' as the program starts it (Show runs its Load handler; the first-run questions are answered).
+Public Class MainForm3DecksTests
+    Implements IClassFixture(Of MainForm3DecksTests.Cleanup)
+
+    ' After the class: the window is hidden and its timers stopped, and the device notices no mini player took are dropped.
+    Public Class Cleanup
+        Implements IDisposable
+        Public Sub Dispose() Implements IDisposable.Dispose
+            If window Is Nothing Then Return
+            StopTimers()
+            window.Hide()
+            For Each queue As Queue In Globals.MiniPlayerCommandQueues
+                queue.Clear()
+            Next
+        End Sub
+    End Class
+
+    Private Shared window As MainForm3
+    Private Shared ReadOnly folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "decks" & Guid.NewGuid().ToString("N"))).FullName
+
+    ' An 8 kHz mono PCM WAV of ms milliseconds: a tone with quiet ms of silence at each end.
+    Private Shared Function Wav(ByVal name As String, ByVal ms As Integer, Optional ByVal quiet As Integer = 300) As String
+        Dim file As String = Path.Combine(folder, name & ".wav")
+        Dim count As Integer = ms * 8
+        Using w As New BinaryWriter(IO.File.Create(file))
+            w.Write("RIFF".ToCharArray()) : w.Write(36 + count * 2) : w.Write("WAVEfmt ".ToCharArray())
+            w.Write(16) : w.Write(1S) : w.Write(1S) : w.Write(8000) : w.Write(16000) : w.Write(2S) : w.Write(16S)
+            w.Write("data".ToCharArray()) : w.Write(count * 2)
+            For i As Integer = 0 To count - 1
+                w.Write(If(i >= quiet * 8 AndAlso i < count - quiet * 8, CShort(8000 * Math.Sin(i / 4.0)), 0S))
+            Next
+        End Using
+        Return file
+    End Function
+
+    ' Runs the action, answering every modal box or dialog it opens; returns their captions.
+    Private Shared Function Answering(ByVal result As DialogResult, ByVal action As Action) As List(Of String)
+        Dim captions As New List(Of String)
+        Dim answered As New List(Of Form)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible AndAlso Not answered.Contains(f)).ToArray()
+                                   answered.Add(box)
+                                   AddHandler box.VisibleChanged, Sub() answered.Remove(box)
+                                   captions.Add(box.Text)
+                                   If result = DialogResult.OK AndAlso box.AcceptButton IsNot Nothing Then box.AcceptButton.PerformClick() Else box.DialogResult = result
+                               Next
+                           End Sub
+        t.Start()
+        action()
+        t.Dispose()
+        Return captions
+    End Function
+
+    ' The window, started once; each test begins with both decks empty and stopped.
+    Private Shared Function Main() As MainForm3
+        If window Is Nothing Then
+            Globals.RegistryBase = "Software\DJTest\" & Guid.NewGuid().ToString("N")
+            ' The settings stay under CurrentUser at every start (the first-run question's answer, given beforehand).
+            Globals.Registry.SetRegistryValue(Globals.Registry.CurrentUserKey, Globals.RegistryBase, UiText.ᠲᙍ, UiText.ᡄᙍ)
+            Start()
+        End If
+        Globals.CurrentFadeMode = Globals.FadeMode.NoFade
+        window.chkPlayPrev.Checked = False
+        window.AutoNextCheckBox.Checked = False
+        For deck As Integer = 0 To 1
+            Globals.ChannelsEnabled(deck) = False
+            Run("UnloadPlayer", deck, True, False)
+        Next
+        Globals.PendingMiniPlayerQueue.Clear()
+        Return window
+    End Function
+
+    Private Shared Sub Start()
+        window = New MainForm3
+        Answering(DialogResult.Yes, Sub() window.Show())
+    End Sub
+
+    Private Shared Sub StopTimers()
+        For Each timer As Timer In GetType(MainForm3).GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Where(Function(f) f.FieldType Is GetType(Timer)).Select(Function(f) f.GetValue(window)).OfType(Of Timer)()
+            timer.Stop()
+        Next
+    End Sub
+
+    Private Shared Function Run(ByVal name As String, ParamArray args() As Object) As Object
+        Return GetType(MainForm3).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(window, args)
+    End Function
+
+    ' Raises a control's event the way a user's click or drag does (OnMouseUp, OnDragDrop, ...).
+    Private Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal args As EventArgs)
+        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
+    End Sub
+
+    Private Shared Sub Click(ByVal target As Control, Optional ByVal button As MouseButtons = MouseButtons.Left, Optional ByVal x As Integer = 1)
+        Raise(target, "OnMouseDown", New MouseEventArgs(button, 1, x, 1, 0))
+        Raise(target, "OnMouseUp", New MouseEventArgs(button, 1, x, 1, 0))
+    End Sub
+
+    ' Lets the window's timers and the engine run until done() holds (3 s at most).
+    Private Shared Sub Pump(ByVal done As Func(Of Boolean))
+        Dim clock As Stopwatch = Stopwatch.StartNew()
+        Do Until done() OrElse clock.ElapsedMilliseconds > 3000
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
+    Private Shared Function Status(ByVal deck As Integer) As enumPlayerStatus
+        Return window.ActivePlayer.GetPlayerStatus(CShort(deck))
+    End Function
+
+    Private Shared Function Logged(ByVal text As String) As Boolean
+        Return Globals.PendingMiniPlayerQueue.Cast(Of String)().Any(Function(m) m.Contains(text))
+    End Function
+
+    ' Puts the files into the current playlist and selects them.
+    Private Shared Sub Put(ByVal ParamArray files() As String)
+        Dim view As ListView = Globals.PlaylistViews(Globals.MainTabs.SelectedIndex)
+        view.Items.Clear()
+        For Each file As String In files
+            view.Items.Add(New ListViewItem({IO.Path.GetFileName(file), file})).Selected = True
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub BrowseLoadsADeckThatTheNextStartRestoresAndAMissingFileIsRefused()
+        Main()
+        Dim track As String = Wav("browse", 2000)
+        window.OpenDeckFileDialog.FileName = track
+        Answering(DialogResult.OK, Sub() window.BrowseButton2.PerformClick())
+        Assert.Equal(track, Globals.ChannelNames(1))
+        Assert.Equal(2000, Globals.ChannelPitches(1))
+
+        Put(Path.Combine(folder, "gone.wav"))
+        window.QueueToDeckAMenuItem.PerformClick()
+        Assert.False(CBool(Run("IsDeckLoaded", 0)))
+        Assert.True(Logged(UiText.FileNotFound))
+
+        ' The next start loads deck 2's track again.
+        ' (the old window is only hidden and its timers stopped: its controls stay in Globals until the new start replaces them)
+        StopTimers()
+        window.Hide()
+        Globals.ChannelNames(1) = ""
+        Start()
+        Assert.Equal(track, Globals.ChannelNames(1))
+
+    End Sub
+
+    <Fact>
+    Public Sub DeckTwoTransportPlaysStopsOnlyWhenConfirmedAndSeeksWhereTheBarIsClicked()
+        Main()
+        Dim first As String = Wav("first", 3000), second As String = Wav("second", 3000)
+        Put(first, second)
+        window.QueueToDeckBMenuItem.PerformClick()
+        Assert.Equal(first, Globals.ChannelNames(1))
+        Assert.Equal(second, Globals.ChannelNames(0))
+        window.PreviousButton1.PerformClick()
+        Assert.Equal(enumPlayerStatus.SOUND_PLAYING, Status(1))
+        Pump(Function() window.StatusLabel5.Text <> Globals.Utility.FormatDuration(3000, Globals.HoursDisplayMode.Never, True))
+        Assert.Equal(UiText.Deck2Playing, window.NameLabel.Text)
+        Assert.NotEqual(Globals.Utility.FormatDuration(3000, Globals.HoursDisplayMode.Never, True), window.StatusLabel5.Text)
+
+        Assert.Contains(UiText.StopPlayingTitle, Answering(DialogResult.No, Sub() window.StopButton.PerformClick()))
+        Assert.Equal(enumPlayerStatus.SOUND_PLAYING, Status(1))
+        Answering(DialogResult.Yes, Sub() window.StopButton.PerformClick())
+        Assert.Equal(enumPlayerStatus.SOUND_PAUSED, Status(1))
+
+        Click(window.LoadProgressBar, x:=window.LoadProgressBar.Width \ 2)
+        Assert.Equal(1500, window.ActivePlayer.GetCurrentPos(1))
+        window.RewindButton2.PerformClick()
+        Assert.Equal(0, window.ActivePlayer.GetCurrentPos(1))
+    End Sub
+
+    <Fact>
+    Public Sub AtTheEndOfATrackItIsKeptInTheHistoryAndAutoNextStartsTheOtherDeck()
+        Main()
+        Dim ending As String = Wav("ending", 1500), waiting As String = Wav("waiting", 3000)
+        Run("LoadPlayer", 0, ending, 0, False)
+        Run("LoadPlayer", 1, waiting, 0, False)
+        window.AutoNextCheckBox.Checked = True
+        ' Automatic starts wait more than 10 ticks after the last one.
+        Pump(Function() Globals.LastFadeDuration > 10)
+        window.PlayButton1.PerformClick()
+        Pump(Function() Status(1) = enumPlayerStatus.SOUND_PLAYING)
+        Assert.Equal(enumPlayerStatus.SOUND_PLAYING, Status(1))
+        Assert.Equal("", Globals.ChannelNames(0))
+        Globals.RecentHistory.LoadHistory()
+        Assert.Equal(ending, Globals.HistoryEntries.Last())
+        Assert.Equal(1, Globals.PlayStats.GetPlayCount(ending))
+    End Sub
+
+    <Fact>
+    Public Sub TempoPitchAndRateExcludeEachOtherAndTheAmountFollowsSliderAndRange()
+        Main()
+        Run("LoadPlayer", 0, Wav("adjust", 1000), 0, False)
+        window.FirstCheckBox.Checked = True
+        Click(window.FirstCheckBox)
+        Assert.Equal(Globals.AdjustmentKind.Tempo, Globals.ChannelAdjustments(0))
+        window.SecondCheckBox.Checked = True
+        Click(window.SecondCheckBox)
+        Assert.Equal(Globals.AdjustmentKind.Rate, Globals.ChannelAdjustments(0))
+        Assert.False(window.FirstCheckBox.Checked)
+        window.FirstPreset8Item.PerformClick()
+        window.ProgressMaximumItem.PerformClick()
+        Assert.Equal(8.0, Globals.ChannelPercentages(0))
+        window.ResetCommandItem.PerformClick()
+        Assert.Equal(Globals.AdjustmentKind.None, Globals.ChannelAdjustments(0))
+        Assert.Equal(0, window.FirstTrackBar.Value)
+        Assert.Equal(0.0, Globals.ChannelPercentages(0))
+
+        window.VolumeDownMenuItem.PerformClick()
+        Assert.Equal(window.VolumeTrackBar2.Maximum - 10, Globals.ChannelSampleCounts(0))
+        window.DJ_MIXER1_TRACKBARZERO.PerformClick()
+        Assert.Equal(window.VolumeTrackBar3.Minimum, window.VolumeTrackBar3.Value)
+        window.DJ_MIXER1_TRACKBARTENDOWN.PerformClick()
+        Assert.Equal(window.VolumeTrackBar3.Minimum, window.VolumeTrackBar3.Value)
+        window.DJ_MIXER1_TRACKBARMAXIMUM.PerformClick()
+        Assert.Equal(window.VolumeTrackBar3.Maximum, window.VolumeTrackBar3.Value)
+    End Sub
+
+    <Fact>
+    Public Sub CuePointsAreDetectedSetWithTheirRulesAndKeptPerTrack()
+        Main()
+        Dim track As String = Wav("cues", 3000)
+        Put(track)
+        window.QueueToDeckAMenuItem.PerformClick()
+        window.DetectBoth1Button.PerformClick()
+        Assert.InRange(Globals.ChannelIndexes(0), 250, 350)
+        Assert.InRange(Globals.ChannelPlayPositions(0), 250, 350)
+
+        Click(window.FirstLoadProgressBar, x:=window.FirstLoadProgressBar.Width * 4 \ 5)
+        Pump(Function() Globals.ChannelTrims(0) = window.ActivePlayer.GetCurrentPos(0))
+        window.SetFade1Button.PerformClick()
+        Assert.Equal(3000 - window.ActivePlayer.GetCurrentPos(0), Globals.ChannelPlayPositions(0))
+        Dim start As Integer = Globals.ChannelIndexes(0)
+        Click(window.FirstLoadProgressBar, x:=window.FirstLoadProgressBar.Width - 1)
+        Pump(Function() Globals.ChannelTrims(0) = window.ActivePlayer.GetCurrentPos(0))
+        window.SetStart1Button.PerformClick()
+        Assert.True(Logged(UiText.StartAfterFadeMessage))
+        Assert.Equal(start, Globals.ChannelIndexes(0))
+        window.ClearStart1Button.PerformClick()
+        Assert.Equal(-1, Globals.ChannelIndexes(0))
+        Assert.Equal({UiText.TrackInfoTitle & "1"}, Answering(DialogResult.OK, Sub() window.TrackInfo1Button.PerformClick()))
+        Dim fade As Integer = Globals.ChannelPlayPositions(0)
+
+        window.ResetButton1.PerformClick()
+        Put(track)
+        window.QueueToDeckAMenuItem.PerformClick()
+        Assert.Equal(-1, Globals.ChannelIndexes(0))
+        Assert.Equal(fade, Globals.ChannelPlayPositions(0))
+    End Sub
+
+    <Fact>
+    Public Sub AtTheFadePointTheOtherDeckCrossfadesInAndJogNudgesTheCursor()
+        Main()
+        Run("LoadPlayer", 0, Wav("out", 5000), 0, False)
+        Run("LoadPlayer", 1, Wav("in", 3000), 0, False)
+        Globals.ChannelPlayPositions(0) = 2000
+        window.chkPlayPrev.Checked = True
+        Pump(Function() Globals.LastFadeDuration > 10)
+        window.PlayButton1.PerformClick()
+        Click(window.FirstLoadProgressBar, x:=window.FirstLoadProgressBar.Width * 7 \ 10)
+        Pump(Function() Status(1) = enumPlayerStatus.SOUND_PLAYING)
+        Assert.Equal(enumPlayerStatus.SOUND_PLAYING, Status(1))
+        Assert.Equal(Globals.FadeMode.Crossfade, Globals.CurrentFadeMode)
+
+        window.PauseButton.PerformClick()
+        Assert.Contains(UiText.ConfirmDeckTitle, Answering(DialogResult.Yes, Sub() window.ToggleSecondSlotItem.PerformClick()))
+        Assert.True(Globals.ChannelsEnabled(1))
+        Dim cursor As Integer = Globals.ChannelDurations(1)
+        Click(window.SecondSlotForwardButton, MouseButtons.Right)
+        Assert.Equal(cursor + Globals.VolumeStep, Globals.ChannelDurations(1))
+        Assert.Equal(cursor + Globals.VolumeStep, window.ActivePlayer.GetCurrentPos(1))
+    End Sub
+
+    <Fact>
+    Public Sub OutputDevicesAreSwitchedFromTheMenusAndKept()
+        Main()
+        Run("LoadPlayer", 0, Wav("device", 1000), 0, False)
+        Dim enabled As Boolean = CBool(Globals.SettingsStore.ReadSetting(UiText.OutputDeviceEnabledKey, 1, -1, -1))
+        window.DJ_MIXER2.PerformClick()
+        Assert.NotEqual(enabled, CBool(Globals.SettingsStore.ReadSetting(UiText.OutputDeviceEnabledKey, 1, -1, -1)))
+        Assert.Equal(Not enabled, Globals.PlaylistContextMenu.Items(1).Visible)
+        If enabled Then window.DJ_MIXER2.PerformClick()
+
+        Dim device As Integer = CInt(Globals.SettingsStore.ReadSetting(UiText.OutputDeviceKey, 0, -1, -1))
+        window.OutputDeviceButton1.PerformClick()
+        Assert.Equal(1 - device, CInt(Globals.SettingsStore.ReadSetting(UiText.OutputDeviceKey, 0, -1, -1)))
+
+        ' A right click on the control showing a deck's (or the clip players') device opens the device menu for it.
+        Dim device2 As Integer = 1 - CInt(Globals.SettingsStore.ReadSetting(UiText.OutputDeviceKey, 1, -1, -1))
+        Raise(window.BrowseButton5, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0))
+        Globals.PlaylistContextMenu.Items(device2).PerformClick()
+        Dim device1 As Integer = device
+        Raise(window.CounterButton1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0))
+        Globals.PlaylistContextMenu.Items(device1).PerformClick()
+        Raise(window.CancelButton7, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0))
+        Globals.PlaylistContextMenu.Items(1).PerformClick()
+        Assert.Equal(device2, CInt(Globals.SettingsStore.ReadSetting(UiText.OutputDeviceKey, 1, -1, -1)))
+        Assert.Equal(device1, CInt(Globals.SettingsStore.ReadSetting(UiText.OutputDeviceKey, 0, -1, -1)))
+        Assert.Equal(1, CInt(Globals.SettingsStore.ReadSetting(UiText.OutputDeviceKey, 2, -1, -1)))
+    End Sub
+
+    <Fact>
+    Public Sub APlaylistRowOrAFileDroppedOnADeckPanelLoadsThatDeck()
+        Main()
+        Dim row As String = Wav("row", 1000), other As String = Wav("other", 1000), dropped As String = Wav("dropped", 1000)
+        Put(row, other)
+        Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items(1).Selected = False
+        ' What dragging the selected row out of the list hands over (OnItemDrag).
+        Globals.PendingCount = Globals.MainTabs.SelectedIndex
+        Globals.ActiveList = Globals.PlaylistKind.Main
+        Raise(window.DropPanel1, "OnDragDrop", New DragEventArgs(New DataObject(row & "|"), 0, 0, 0, DragDropEffects.All, DragDropEffects.Move))
+        Assert.Equal(row, Globals.ChannelNames(1))
+        Assert.Equal({other}, Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items.Cast(Of ListViewItem).Select(Function(r) r.SubItems(1).Text))
+
+        Dim files As New DataObject(DataFormats.FileDrop, New String() {dropped})
+        Raise(window.LibraryDropTarget01, "OnDragDrop", New DragEventArgs(files, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Assert.Equal(dropped, Globals.ChannelNames(0))
+    End Sub
+
+    <Fact>
+    Public Sub AtTheJogCursorAnEndBeforeTheStartAndAFadeBeforeTheEndAreRefused()
+        Main()
+        Run("LoadPlayer", 1, Wav("jog", 3000), 0, False)
+        Answering(DialogResult.Yes, Sub() window.ToggleSecondSlotItem.PerformClick())
+        Dim nudge = Sub(button As Control, times As Integer)
+                        For i As Integer = 1 To times
+                            Click(button, MouseButtons.Right)
+                        Next
+                    End Sub
+        nudge(window.SecondSlotForwardButton, 10)
+        window.SetStart2Button.PerformClick()
+        Assert.Equal(1000, Globals.ChannelIndexes(1))
+        nudge(window.SecondSlotBackButton, 5)
+        window.SetEnd2Button.PerformClick()
+        Assert.True(Logged(UiText.EndBeforeStartMessage))
+        Assert.Equal(-1, Globals.ChannelStates(1))
+        nudge(window.SecondSlotForwardButton, 15)
+        window.SetEnd2Button.PerformClick()
+        Assert.Equal(2000, Globals.ChannelStates(1))
+        nudge(window.SecondSlotBackButton, 5)
+        window.SetFade2Button.PerformClick()
+        Assert.True(Logged(UiText.FadeBeforeEndMessage))
+        Assert.Equal(-1, Globals.ChannelPlayPositions(1))
+        window.ResetFade2Button.PerformClick()
+        Assert.Equal(0, Globals.ChannelPlayPositions(1))
+        ' The cursor stops at the end of the track.
+        nudge(window.SecondSlotForwardButton, 40)
+        Assert.Equal(2999, Globals.ChannelDurations(1))
+    End Sub
+
+    <Fact>
+    Public Sub JumpToEndAsksWhileTheDeckPlaysAndCueReturnsToTheStart()
+        Main()
+        Run("LoadPlayer", 0, Wav("jump", 4000), 0, False)
+        window.ResetStart1Button.PerformClick()
+        window.ResetFade1Button.PerformClick()
+        window.PlayButton1.PerformClick()
+        Assert.Contains(UiText.ConfirmTitle, Answering(DialogResult.No, Sub() window.JumpToEndButton1.PerformClick()))
+        Assert.InRange(window.ActivePlayer.GetCurrentPos(0), 0, 1000)
+        window.PauseButton1.PerformClick()
+        window.JumpToEndButton1.PerformClick()
+        Assert.Equal(4000, window.ActivePlayer.GetCurrentPos(0))
+        window.CueButton1.PerformClick()
+        Assert.Equal(0, window.ActivePlayer.GetCurrentPos(0))
+    End Sub
+
+    <Fact>
+    Public Sub QueueingToBothDecksBeforeAnyDeckIsCurrentFillsTheFirstDeckFirst()
+        Main()
+        Globals.ScanCount = -1
+        Dim a As String = Wav("qa", 1000), b As String = Wav("qb", 1000)
+        Put(a, b)
+        window.QueueToDecksMenuItem.PerformClick()
+        Assert.Equal({a, b}, Globals.ChannelNames.Take(2))
+        Assert.Empty(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items)
+    End Sub
+
+End Class
