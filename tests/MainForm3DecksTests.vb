@@ -4,20 +4,6 @@ Imports AudioDjStudio
 ' The main window's two decks, driven through their own buttons, menus, sliders and drop zones, on a window started
 ' as the program starts it (Show runs its Load handler; the first-run questions are answered).
 Public Class MainForm3DecksTests
-    Implements IClassFixture(Of MainForm3DecksTests.Cleanup)
-
-    ' After the class: the window is hidden and its timers stopped, and the device notices no mini player took are dropped.
-    Public Class Cleanup
-        Implements IDisposable
-        Public Sub Dispose() Implements IDisposable.Dispose
-            If window Is Nothing Then Return
-            StopTimers()
-            window.Hide()
-            For Each queue As Queue In Globals.MiniPlayerCommandQueues
-                queue.Clear()
-            Next
-        End Sub
-    End Class
 
     Private Shared window As MainForm3
     Private Shared ReadOnly folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "decks" & Guid.NewGuid().ToString("N"))).FullName

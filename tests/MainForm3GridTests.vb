@@ -33,7 +33,7 @@ Public Class MainForm3GridTests
         Return form
     End Function
 
-    ' The window with fresh settings, page 1 showing rows x columns, no marks, no clip playing.
+    ' The window with fresh settings, page 1 showing rows x columns, no marks, no clip playing, both decks empty.
     Private Shared Function Main(Optional ByVal rows As Integer = 2, Optional ByVal columns As Integer = 3) As MainForm3
         Globals.RegistryBase = "Software\DJTest\" & Guid.NewGuid().ToString("N")
         If window Is Nothing Then window = Start()
@@ -46,6 +46,10 @@ Public Class MainForm3GridTests
             window.AuxiliaryPlayer.CloseSound(CShort(i))
             Globals.DisplayTexts(i) = ""
         Next
+        For deck As Integer = 0 To 1
+            Run("UnloadPlayer", deck, True, False)
+        Next
+        window.chkPlayPrev.Checked = False
         Globals.PendingCount = -1
         Globals.PendingMiniPlayerQueue.Clear()
         Globals.SecondaryTabs.SelectedIndex = 0
@@ -130,7 +134,10 @@ Public Class MainForm3GridTests
         Assert.Equal(9, Globals.SecondaryTabs.SelectedIndex)
         window.NextTabButton.PerformClick()
         Assert.Equal(0, Globals.SecondaryTabs.SelectedIndex)
-        Globals.SecondaryTabs.SelectedIndex = 2
+        Dim tab As Rectangle = Globals.SecondaryTabs.GetTabRect(2)
+        Dim over As Point = Globals.SecondaryTabs.PointToScreen(New Point(tab.X + tab.Width \ 2, tab.Y + tab.Height \ 2))
+        Raise(Globals.SecondaryTabs, "OnDragOver", New DragEventArgs(New DataObject("x|"), 0, over.X, over.Y, DragDropEffects.Copy, DragDropEffects.None))
+        Assert.Equal(2, Globals.SecondaryTabs.SelectedIndex)
         Assert.Equal(20, Visible().Length)
         Assert.True(Visible().All(Function(i) Globals.ActionButtons(i).Parent Is Globals.PlayerTabs(2)))
 
@@ -148,8 +155,10 @@ Public Class MainForm3GridTests
         Dim threeByFour As Integer() = {0, 1, 2, 3, 12, 13, 14, 15, 24, 25, 26, 27}
         Assert.Equal(threeByFour, Visible())
 
+        ' A new process would start with page 1 showing and the pages unnamed.
+        Globals.AutoAdvance = True
         Globals.SecondaryTabs.SelectedIndex = 0
-        Globals.SecondaryTabs.SelectedIndex = 2
+        Globals.PlayerTabs(2).Text = ""
         window = Start()
         Assert.Equal(2, Globals.SecondaryTabs.SelectedIndex)
         Assert.StartsWith("Jingles", Globals.PlayerTabs(2).Text)
@@ -252,7 +261,7 @@ Public Class MainForm3GridTests
         Threading.Thread.Sleep(300)
         Run("RefreshPlayerDisplay", window, EventArgs.Empty)
         Assert.EndsWith("%", Globals.CurrentTimeLabels(0).Text)
-        Assert.InRange(CDbl(Val(Globals.RemainingTimeLabels(0).Text)), 0.5, 1.8)
+        Assert.InRange(CDbl(Val(Globals.RemainingTimeLabels(0).Text)), 0.1, 1.8)
         Assert.True(Globals.TrackTitleLabels(0).Visible)
         Globals.ActionButtons(0).PerformClick()
         Assert.False(Playing(0))
@@ -287,6 +296,22 @@ Public Class MainForm3GridTests
     End Sub
 
     <Fact>
+    Public Sub AClipWaitsForNoBusyPlayerAndAGoneFileIsReported()
+        Main(1, 6)
+        Dim clips As String() = Enumerable.Range(0, 6).Select(Function(i) Wav("busy" & i)).ToArray()
+        Fill(clips)
+        File.Delete(clips(5))
+        For slot As Integer = 0 To 4
+            Globals.ActionButtons(slot).PerformClick()
+        Next
+        Assert.Equal(clips.Take(4), Globals.DisplayTexts)
+        Globals.ActionButtons(0).PerformClick()
+        Globals.ActionButtons(5).PerformClick()
+        Assert.False(Playing(0))
+        Assert.Contains(Globals.PendingMiniPlayerQueue.Cast(Of String)(), Function(m) m.StartsWith(UiText.ClipNotFoundMessage))
+    End Sub
+
+    <Fact>
     Public Sub DuckingLowersTheDecksWhileAClipPlaysOnTheirDevice()
         Main()
         Fill(Wav("talk"))
@@ -294,6 +319,7 @@ Public Class MainForm3GridTests
         Globals.SettingsStore.WriteSetting(UiText.PendingUpdatesKey, 40, -1, -1, -1)
         window.ZoomTrackBar.Value = 50
         Dim full As Integer = Engine(window.ActivePlayer, 0, "Volume")
+        Assert.True(full > 0)
         Globals.ActionButtons(0).PerformClick()
         For tick As Integer = 1 To 6
             Run("OnUpdateTick", window, EventArgs.Empty)

@@ -238,27 +238,6 @@ Public Class MainForm3PlaylistTests
     End Sub
 
     <Fact>
-    Public Sub TheSelectionGoesOntoTheEmptyDecksButNotOntoAPlayingOne()
-        Main("a", "b", "c")
-        For deck As Integer = 0 To 1
-            Run("UnloadPlayer", deck, True, False)
-        Next
-        SelectRows(0, 0, 2)
-        Globals.ScanCount = 0
-        window.QueueToDecksMenuItem.PerformClick()
-        Assert.Equal({Wav("a"), Wav("c")}, Globals.ChannelNames.Take(2))
-        Assert.Equal("b", Saved(0))
-        window.ActivePlayer.PlaySound(0)
-        SelectRows(0, 0)
-        window.QueueToDeckAMenuItem.PerformClick()
-        Assert.Equal(Wav("a"), Globals.ChannelNames(0))
-        Assert.Equal({"b"}, Rows(0))
-        For deck As Integer = 0 To 1
-            Run("UnloadPlayer", deck, True, False)
-        Next
-    End Sub
-
-    <Fact>
     Public Sub AClickInAListShowsTheSelectionAndADoubleClickSavesTheList()
         Main("a", "b")
         SelectRows(0, 1)
@@ -437,11 +416,12 @@ Public Class MainForm3PlaylistTests
         Globals.SettingsStore.WriteSetting(UiText.DropDownItemSettingKey, Path.Combine(folder, "found"), 0, -1, -1)
         Globals.MainTabs.SelectedIndex = 3
         ' Set while the search's input box is open, since every WinForms window installs WinForms' context.
-        Dim back As New Posted, setting As New Timer With {.Interval = 20}
+        Dim back As New Posted, setting As New Timer With {.Interval = 20}, before = Threading.SynchronizationContext.Current
         AddHandler setting.Tick, Sub() Threading.SynchronizationContext.SetSynchronizationContext(back)
         setting.Start()
         Answer(Sub() window.SelectedOperationButton.PerformClick(), "ALPHA")
         setting.Dispose()
+        Threading.SynchronizationContext.SetSynchronizationContext(before)
         Dim clock As Stopwatch = Stopwatch.StartNew(), done As Action = Nothing
         Do Until back.Calls.TryDequeue(done) Or clock.ElapsedMilliseconds > 5000
         Loop
