@@ -1,9 +1,5 @@
-''' <summary>
-''' The CDG (karaoke graphics) window of one channel (Globals.ChannelForms). The CDG library is not
-''' to be had here, so the window draws no graphics: it follows the channel's commands from
-''' Globals.CdgCommandQueues (load, play, pause, close) and shows the loaded track and its state.
-''' Closing it only hides it, since each channel's window is created once at start-up.
-''' </summary>
+' The CDG window of one channel (Globals.ChannelForms). With no CDG library it draws no graphics: it follows
+' the channel's commands in Globals.CdgCommandQueues and shows the track and its state. Closing only hides it.
 Public Class CdgPlayerForm
     Inherits Form
 

@@ -1,4 +1,4 @@
-' Protected copies of recordings: a marker followed by the scrambled bytes of the file (issue 5).
+' Protected copies of recordings: a marker followed by the scrambled bytes of the file.
 Public Class FileProtector
 
     Private Shared ReadOnly Marker() As Byte = System.Text.Encoding.ASCII.GetBytes("DJPROT1")

@@ -1,4 +1,4 @@
-' File-system helpers: existence, extensions, supported audio, CDG companions, drives (issue 5).
+' File-system helpers: existence, extensions, supported audio, CDG companions, drives.
 Public Class FileTools
 
     Private Shared ReadOnly AudioExtensions() As String = {".mp3", ".wav", ".ogg", ".wma", ".flac", ".m4a", ".aac", ".aif", ".aiff"}

@@ -1,4 +1,4 @@
-' Shared state of all windows and the helper objects they call (issue 5).
+' Shared state of all windows and the helper objects they call.
 Module Globals
 
     Friend Enum AppCommand

@@ -1,8 +1,5 @@
-''' <summary>
-''' The key-capture window that MainForm3 shows as SessionHistory2 when a command's control is
-''' right-clicked: the next key pressed (with Ctrl, Shift, Alt) becomes Globals.SelectedKeyIndex,
-''' Clear sets it to 0 (no key), Escape leaves it alone. UpdateDeckState stores it.
-''' </summary>
+' MainForm3's key-capture window (SessionHistory2): the next key pressed (with Ctrl, Shift, Alt) becomes
+' Globals.SelectedKeyIndex, Clear sets it to 0 (no key), Escape leaves it alone. UpdateDeckState stores it.
 Public Class KeyCaptureForm
     Inherits Form
 

@@ -1,5 +1,5 @@
 ' Key shortcuts: a key (0-255) with Ctrl/Shift/Alt as one stored number, its text, and the
-' bindings string the key viewer searches (issue 5).
+' bindings string the key viewer searches.
 Public Class KeyCodeTranslator
 
     ' The factors of the stored default bindings (MainForm3.6: 379 = Ctrl+O, 1012 = Ctrl+Shift+F1).

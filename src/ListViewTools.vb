@@ -1,4 +1,4 @@
-' Selection, ordering and text helpers for the program's ListViews (issue 5).
+' Selection, ordering and text helpers for the program's ListViews.
 Public Class ListViewTools
 
     Private ReadOnly random As New Random

@@ -1,4 +1,4 @@
-' Debug log: timestamped lines to the trace listeners (issue 5).
+' Debug log: timestamped lines to the trace listeners.
 Public Class LogWriter
 
     Friend Sub WriteLog(ByVal text As String)

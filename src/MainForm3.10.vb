@@ -425,6 +425,7 @@ Partial Public Class MainForm3
         SaveListToSetting(Globals.MainTabs.SelectedIndex)
 
         UpdateSelectionSummary()
+        TabCheck()
         PlayList_ResizeColumns()
 
         Globals.IsScanning = False

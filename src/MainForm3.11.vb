@@ -104,6 +104,7 @@ Partial Public Class MainForm3
             Globals.ListViewHelper.RemoveSelectedItems(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex), -1)
             SaveListToSetting(targetList)
             SaveListToSetting(Globals.MainTabs.SelectedIndex)
+            TabCheck()
         End If
     End Sub
 
@@ -117,6 +118,7 @@ Partial Public Class MainForm3
         result = DeleteFiles(files, 0)
         Globals.ListViewHelper.RemoveSelectedItems(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex), result)
         SaveListToSetting(Globals.MainTabs.SelectedIndex)
+        TabCheck()
     End Sub
 
     Private Sub QueueToDeckAMenuItem_Click(sender As Object, e As EventArgs) Handles QueueToDeckAMenuItem.Click

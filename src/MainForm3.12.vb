@@ -301,10 +301,7 @@ Partial Public Class MainForm3
     Private Sub ProgressWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles ProgressWorker.DoWork
         Dim terms() As String = Globals.Utility.SplitSearchTerms(CStr(e.Argument))
         Dim found As New System.Text.StringBuilder
-        Dim folders As New Queue(Of String)
-        For slot As Integer = 0 To CInt(Val(Globals.SettingsStore.ReadSetting(UiText.RecentFolderCountKey, -1, -1, -1))) - 1
-            folders.Enqueue(CStr(Globals.SettingsStore.ReadSetting(UiText.DropDownItemSettingKey, slot, -1, -1)))
-        Next
+        Dim folders As New Queue(Of String)(Globals.Utility.GetMediaFolders().Cast(Of String)())
         ' A folder that can't be read is skipped with everything under it.
         Do While folders.Count > 0
             If ProgressWorker.CancellationPending Then e.Cancel = True : Exit Sub

@@ -99,14 +99,14 @@ Partial Public Class MainForm3
                     stream = New FileStream(fileName, FileMode.Create, FileAccess.Write)
                     writer = New StreamWriter(stream)
                     For x = 0 To Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items.Count - 1
-                        line = ""
+                        line = Nothing
                         For y = 0 To Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Columns.Count - 1
                             ' Columns with a width of zero or less are skipped, so the export
                             ' follows the columns the view shows.
                             If Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Columns(y).Width > 0 Then
                                 ' The first shown column starts the line and every later one is
                                 ' joined with the separator.
-                                If line = "" Then
+                                If line Is Nothing Then
                                     line = Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items(x).SubItems(y).Text
                                 Else
                                     line = line & UiText.ColumnSeparator & Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items(x).SubItems(y).Text
@@ -121,10 +121,10 @@ Partial Public Class MainForm3
                     stream = New FileStream(fileName, FileMode.Create, FileAccess.Write)
                     writer = New StreamWriter(stream)
                     For x = 0 To Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items.Count - 1
-                        line = ""
+                        line = Nothing
                         For y = 0 To Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Columns.Count - 1
                             If Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Columns(y).Width > 0 Then
-                                If line = "" Then
+                                If line Is Nothing Then
                                     line = Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items(x).SubItems(y).Text
                                 Else
                                     line = line & "," & Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items(x).SubItems(y).Text

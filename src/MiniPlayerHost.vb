@@ -1,4 +1,4 @@
-' Opens the mini-player windows kept in Globals.MiniPlayers (issue 5).
+' Opens the mini-player windows kept in Globals.MiniPlayers.
 Public Class MiniPlayerHost
 
     ' The first player that is not open, or -1.

@@ -1,4 +1,4 @@
-' Reversible encoding of the lock password kept in the settings (issue 5).
+' Reversible encoding of the lock password kept in the settings.
 Public Class PasswordCipher
 
     Private Shared ReadOnly Key() As Byte = System.Text.Encoding.UTF8.GetBytes("DJ-lock")

@@ -1,4 +1,4 @@
-' The order in which tracks were played, kept in the registry (issue 5).
+' The order in which tracks were played, kept in the registry.
 Public Class PlayHistory
 
     Private Shared ReadOnly Property HistoryKey As String

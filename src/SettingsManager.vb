@@ -1,4 +1,4 @@
-' Settings kept as registry values under Globals.RegistryRootKey\Globals.RegistryBase (issue 5).
+' Settings kept as registry values under Globals.RegistryRootKey\Globals.RegistryBase.
 ' Index arguments of -1 are unused; the others become part of the value name.
 Public Class SettingsManager
 

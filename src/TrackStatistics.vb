@@ -1,5 +1,5 @@
 ' Per-track figures kept in the registry, one value per track (the path) under a subkey of
-' Globals.RegistryRootKey per figure; positions and durations in ms, -1 = none (issue 5).
+' Globals.RegistryRootKey per figure; positions and durations in ms, -1 = none.
 Public Class TrackStatistics
 
     Private Shared Function FigureKey(ByVal figure As String) As String

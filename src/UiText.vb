@@ -1265,7 +1265,7 @@ Module UiText
     Friend Const IconImageListStreamKey As String = "IconImageList.ImageStream"
     Friend Const IdleCaption As String = "Start scan"
     Friend Const IdleCaptionRestore As String = "Start scan"
-    Friend Const IdleReloadIntervalSetting As String = "IdleReloadIntervalSetting"
+    Friend Const IdleReloadIntervalSetting As String = "Mode0Key"
     Friend Const IdleReloadMessage As String = "Lists reloaded while idle"
     Friend Const ImportMenuItemName As String = "ImportMenuItem"
     Friend Const ImportMenuItemText As String = "Import"

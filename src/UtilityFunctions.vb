@@ -1,4 +1,4 @@
-' General helpers of all windows: paths, formats, fonts and layout, version, web (issue 5).
+' General helpers of all windows: paths, formats, fonts and layout, version, web.
 Public Class UtilityFunctions
 
     Private ReadOnly designFontSizes As New Dictionary(Of Control, Single)
@@ -57,20 +57,24 @@ Public Class UtilityFunctions
     End Function
 
     ' Sortable stamp, also used in file names; ParseTimestamp and FormatTimestampDisplay read it back.
+    Private Const TimestampFormat As String = "yyyyMMddHHmmss"
+
     Friend Function FormatTimestamp(ByVal moment As Date) As String
-        Return moment.ToString("yyyyMMddHHmmss")
+        Return moment.ToString(TimestampFormat)
     End Function
 
     Friend Function ParseTimestamp(ByVal stamp As String) As Date
         Dim moment As Date
-        If Date.TryParseExact(stamp, "yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, moment) Then Return moment
-        Return Today
+        Return If(TryParseTimestamp(stamp, moment), moment, Today)
     End Function
 
     Friend Function FormatTimestampDisplay(ByVal stamp As String) As String
         Dim moment As Date
-        If Not Date.TryParseExact(stamp, "yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, moment) Then Return ""
-        Return moment.ToString("yyyy-MM-dd HH:mm")
+        Return If(TryParseTimestamp(stamp, moment), moment.ToString("yyyy-MM-dd HH:mm"), "")
+    End Function
+
+    Private Shared Function TryParseTimestamp(ByVal stamp As String, ByRef moment As Date) As Boolean
+        Return Date.TryParseExact(stamp, TimestampFormat, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, moment)
     End Function
 
     Friend Function FormatThousands(ByVal value As Object) As String
@@ -143,7 +147,6 @@ Public Class UtilityFunctions
             Case Globals.WindowKind.KeyViewer_DJ : design = New Size(942, 593)
             Case Globals.WindowKind.MiniPlayer_DJ : design = New Size(653, 358)
             Case Globals.WindowKind.TrackOrganiser_DJ : design = New Size(1020, 773)
-            Case Else : design = New Size(1024, 768)
         End Select
         Dim sx As Double = formSize.Width / design.Width
         Dim sy As Double = formSize.Height / design.Height
@@ -190,20 +193,20 @@ Public Class UtilityFunctions
         Return Application.ProductName
     End Function
 
+    Private Shared ReadOnly AppVersion As Version = Reflection.Assembly.GetExecutingAssembly().GetName().Version
+
     Friend Function GetVersionText() As String
-        Dim v As Version = Reflection.Assembly.GetExecutingAssembly().GetName().Version
-        Return v.Major & "." & v.Minor & "." & v.Build
+        Return AppVersion.Major & "." & AppVersion.Minor & "." & AppVersion.Build
     End Function
 
     ' In the update check's form, each part padded to a fixed width, so that the codes compare as strings.
     Friend Function GetVersionCode() As String
-        Dim v As Version = Reflection.Assembly.GetExecutingAssembly().GetName().Version
-        Return Format(v.Major, UiText.FMT_VER_MAJOR) & Format(v.Minor, UiText.FMT_VER_MINOR) & Format(v.Build, UiText.FMT_VER_REV)
+        Return Format(AppVersion.Major, UiText.FMT_VER_MAJOR) & Format(AppVersion.Minor, UiText.FMT_VER_MINOR) & Format(AppVersion.Build, UiText.FMT_VER_REV)
     End Function
 
-    ' True when another instance holds the program's mutex; the first one keeps it while it runs.
+    ' True when another instance holds the per-user lock file, which the first one keeps while it runs
+    ' (Mono shares no named mutex between processes).
     Friend Function IsAlreadyRunning() As Boolean
-        ' A lock on a per-user file, held for the process's life: Mono shares no named mutex between processes.
         If instanceLock IsNot Nothing Then Return False
         Dim lockFile As New IO.FileStream(IO.Path.Combine(IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)).FullName, "DJ-" & Application.ProductName & ".lock"), IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
         Try

@@ -1,5 +1,5 @@
 ' Commands between windows: "command|a1|a2|a3|a4|a5" texts (command as its number) queued for the
-' main window, a mini player (a1 = its deck number) or a CDG window (a1 = its channel) (issue 5).
+' main window, a mini player (a1 = its deck number) or a CDG window (a1 = its channel).
 Public Class WindowMessenger
 
     Friend Sub SendCommand(ByVal command As Globals.AppCommand, ByVal target As Globals.WindowKind, ByVal a1 As String, ByVal a2 As String, ByVal a3 As String, ByVal a4 As String, ByVal a5 As String)
@@ -11,14 +11,10 @@ Public Class WindowMessenger
         End Select
     End Sub
 
-    ' To every window of the kind.
+    ' To every mini player (the only kind the code broadcasts to).
     Friend Sub BroadcastCommand(ByVal command As Globals.AppCommand, ByVal target As Globals.WindowKind, ByVal a1 As String, ByVal a2 As String, ByVal a3 As String, ByVal a4 As String, ByVal a5 As String)
         Dim message As String = Compose(command, a1, a2, a3, a4, a5)
-        Select Case target
-            Case Globals.WindowKind.Main : Globals.MainCommandQueue.Enqueue(message)
-            Case Globals.WindowKind.MiniPlayer_DJ : Array.ForEach(Globals.MiniPlayerCommandQueues, Sub(q) q.Enqueue(message))
-            Case Globals.WindowKind.CdgWindow : Array.ForEach(Globals.CdgCommandQueues, Sub(q) q.Enqueue(message))
-        End Select
+        If target = Globals.WindowKind.MiniPlayer_DJ Then Array.ForEach(Globals.MiniPlayerCommandQueues, Sub(q) q.Enqueue(message))
     End Sub
 
     Private Shared Function Compose(ByVal command As Globals.AppCommand, ByVal ParamArray args() As String) As String

@@ -365,8 +365,7 @@ Namespace AudioDjStudio
             For Each entry In players.ToArray()
                 Dim p As Player = entry.Value
                 If p.Status = enumPlayerStatus.SOUND_PLAYING AndAlso p.Position() >= p.Duration Then
-                    p.Status = enumPlayerStatus.SOUND_STOPPED
-                    p.MoveTo(0)
+                    StopSound(entry.Key)
                     RaiseEvent SoundDone(Me, New PlayerEventArgs(entry.Key))
                 End If
             Next

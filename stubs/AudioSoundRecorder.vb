@@ -115,7 +115,13 @@ Namespace AudioSoundRecorder
             If _Status = enumRecorderStates.Stopped Then Return ErrInvalidCall
             clock.Stop()
             _Status = enumRecorderStates.Stopped
-            Dim dataLength As Long = If(DiscardSilence, 0, (clock.ElapsedMilliseconds * SampleRate \ 1000) * BlockAlign)
+            If DiscardSilence Then File.WriteAllBytes(outputPath, New Byte() {}) Else WriteSilentWave(clock.ElapsedMilliseconds)
+            RaiseEvent RecordingStopped(Me, New RecordingStoppedEventArgs())
+            Return 0
+        End Function
+
+        Private Sub WriteSilentWave(ms As Long)
+            Dim dataLength As Long = (ms * SampleRate \ 1000) * BlockAlign
             Using writer As New BinaryWriter(File.Create(outputPath))
                 writer.Write("RIFF".ToCharArray())
                 writer.Write(CUInt(36 + dataLength))
@@ -135,11 +141,7 @@ Namespace AudioSoundRecorder
                     dataLength -= silence.Length
                 Loop
             End Using
-            ' The input is silent, so with silence discarded nothing is left: an empty file.
-            If DiscardSilence Then File.WriteAllBytes(outputPath, New Byte() {})
-            RaiseEvent RecordingStopped(Me, New RecordingStoppedEventArgs())
-            Return 0
-        End Function
+        End Sub
 
     End Class
 

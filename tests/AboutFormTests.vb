@@ -1,28 +1,18 @@
 <Collection("Forms")>
 Public Class AboutFormTests
 
-    Private Shared Function OpenAbout() As AboutForm
-        Dim about As New AboutForm
-        about.Show()
-        Application.DoEvents()
-        Return about
-    End Function
-
     <Fact>
     Public Sub TimerFillsTheFiguresFromTheSettings()
-        Globals.RegistryBase = "Software\DJTest\" & Guid.NewGuid().ToString("N")
+        NewSettings()
         Globals.SettingsStore.WriteSetting(UiText.HoursSettingKey, 1234, -1, -1, -1)
         Globals.SettingsStore.WriteSetting(UiText.MinutesSettingKey, "56789", -1, -1, -1)
         Globals.SettingsStore.WriteSetting(UiText.UsedMinutesSettingKey, 150, -1, -1, -1)
         Globals.SettingsStore.WriteSetting(UiText.FreeMinutesSettingKey, 45, -1, -1, -1)
         Globals.SettingsStore.WriteSetting(UiText.CountOneSettingKey, 2500, -1, -1, -1)
         Globals.SettingsStore.WriteSetting(UiText.CountTwoSettingKey, 7, -1, -1, -1)
-        Using about = OpenAbout()
+        Using about = Opened(Of AboutForm)()
             Assert.True(about.RefreshTimer.Enabled)
-            Dim until = Now.AddSeconds(5)
-            While about.UsedMinutesValue.Text = "0" AndAlso Now < until
-                Application.DoEvents()
-            End While
+            Pump(Function() about.UsedMinutesValue.Text <> "0", 5000)
             Assert.Equal((1234).ToString("#,##0"), about.HoursValue.Text)
             Assert.Equal((56789).ToString("#,##0"), about.MinutesValue.Text)
             Assert.Equal("2:30", about.UsedMinutesValue.Text)
@@ -40,7 +30,7 @@ Public Class AboutFormTests
     <Fact>
     Public Sub WebsiteLinkOpensAnAddressOnThisMachine()
         Assert.True(New Uri(Globals.DefaultArtistName).IsLoopback)
-        Using about = OpenAbout()
+        Using about = Opened(Of AboutForm)()
             Dim shown = WithDialogs(Sub() Raise(about.WebsiteLink, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(about.WebsiteLink.Links(0))))
             Assert.All(shown, Sub(text) Assert.EndsWith(UiText.NoInternetMessage, text))
         End Using
@@ -48,7 +38,7 @@ Public Class AboutFormTests
 
     <Fact>
     Public Sub MoreAndLessShowAndHideTheExtraPanel()
-        Using about = OpenAbout()
+        Using about = Opened(Of AboutForm)()
             Raise(about.DetailsToggleLink, "OnClick", EventArgs.Empty)
             Assert.True(about.ExtraPanel.Visible)
             Assert.Equal(292, about.Height)
@@ -62,7 +52,7 @@ Public Class AboutFormTests
 
     <Fact>
     Public Sub ClickEscapeAndClosingHideOtherKeysGoToTheMainWindow()
-        Using about = OpenAbout()
+        Using about = Opened(Of AboutForm)()
             Raise(about.NoticeLabel, "OnClick", EventArgs.Empty)
             Assert.False(about.Visible)
             AssertEscapeAndClosingHide(about)

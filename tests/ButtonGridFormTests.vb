@@ -1,82 +1,16 @@
 Imports System.Drawing.Imaging
 Imports System.Drawing.Printing
-Imports System.Reflection
-
-' The form tests share Globals (settings base, bindings) and Mono's WinForms can't run two UI threads at once.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
-' Shared by the form tests: user input the controls have no public trigger for, and Mono's modal windows.
-Friend Module FormInput
-
-    ' Calls a control's protected On<Event> method, as a click or key press would.
-    Friend Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
-        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {e})
-    End Sub
-
-    ' Runs act; each modal window that opens meanwhile is handed to answer (or closed). Returns each window's
-    ' title and, for a message box, its text.
-    Friend Function WithDialogs(ByVal act As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
-        Dim seen As New List(Of Form), texts As New List(Of String)
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                       Dim field = dialog.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                                       Dim isNew = Not seen.Contains(dialog)
-                                       If isNew Then
-                                           seen.Add(dialog)
-                                           texts.Add(dialog.Text & "|" & If(field Is Nothing, "", CStr(field.GetValue(dialog))))
-                                       End If
-                                       If answer Is Nothing OrElse field IsNot Nothing Then
-                                           dialog.Close()
-                                       ElseIf isNew Then
-                                           answer(dialog)
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            act()
-        Finally
-            timer.Dispose()
-        End Try
-        Return texts
-    End Function
-
-    ' Escape and closing only hide the window: the program shows the same instance again.
-    Friend Sub AssertEscapeAndClosingHide(ByVal window As Form)
-        window.Show()
-        Raise(window, "OnKeyDown", New KeyEventArgs(Keys.Escape))
-        Assert.False(window.Visible)
-        window.Show()
-        window.Close()
-        Assert.False(window.Visible)
-        Assert.False(window.IsDisposed)
-    End Sub
-
-    Friend Function AllControls(ByVal parent As Control) As List(Of Control)
-        Dim found As New List(Of Control)
-        For Each child As Control In parent.Controls
-            found.Add(child)
-            found.AddRange(AllControls(child))
-        Next
-        Return found
-    End Function
-
-End Module
 
 <Collection("Forms")>
 Public Class ButtonGridFormTests
 
     ' Fresh settings; Q (81) runs binding 210, Ctrl+W (87) binding 211. Only the text option (OptionKey12) is on.
     Private Shared Function OpenViewer() As ButtonGridForm
-        Globals.RegistryBase = "Software\DJTest\" & Guid.NewGuid().ToString("N")
+        NewSettings()
         Globals.SettingsStore.WriteSetting(UiText.OptionKey12, True, -1, -1, -1)
         Bind(210, Globals.KeyCodes.ComposeKeyCode(81, False, False, False), "Cue deck A")
         Bind(211, Globals.KeyCodes.ComposeKeyCode(87, True, False, False), "Stop all")
-        Dim viewer As New ButtonGridForm
-        viewer.Show()
-        Application.DoEvents()
-        Return viewer
+        Return Opened(Of ButtonGridForm)()
     End Function
 
     Private Shared Sub Bind(ByVal index As Integer, ByVal code As Integer, ByVal command As String)
@@ -173,8 +107,7 @@ Public Class ButtonGridFormTests
 
     <Fact>
     Public Sub SaveImageWritesTheChosenFormatOnly()
-        Dim folder = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(folder)
+        Dim folder = TempFolder()
         Using viewer = OpenViewer()
             For Each pair In {Tuple.Create("keys.jpg", ImageFormat.Jpeg), Tuple.Create("keys.gif", ImageFormat.Gif), Tuple.Create("keys.BMP", ImageFormat.Bmp), Tuple.Create("keys.png", ImageFormat.Png)}
                 Dim file = Path.Combine(folder, pair.Item1)

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports AudioDjStudio
 
 ' The main window's deck layer (load, crossfade cancel, prefade, deck volumes) and the list and menu rules of
@@ -6,43 +5,24 @@ Imports AudioDjStudio
 Public Class MainForm3DeckTests
 
     Private Shared window As MainForm3
-    Private Shared ReadOnly folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "m3d" & Guid.NewGuid().ToString("N"))).FullName
+    Private Shared ReadOnly folder As String = TempFolder()
 
-    ' An 8 kHz mono 16-bit PCM WAV of ms milliseconds: a tone between 100 ms of silence at each end.
     Private Shared Function Wav(ByVal name As String, ByVal ms As Integer) As String
-        Dim bytes(43 + ms * 16) As Byte
-        For Each field As Integer() In {({4, 36 + ms * 16}), ({16, 16}), ({20, 1}), ({22, 1}), ({24, 8000}), ({28, 16000}), ({32, 2}), ({34, 16}), ({40, ms * 16})}
-            BitConverter.GetBytes(field(1)).CopyTo(bytes, field(0))
-        Next
-        Text.Encoding.ASCII.GetBytes("RIFF").CopyTo(bytes, 0)
-        Text.Encoding.ASCII.GetBytes("WAVEfmt ").CopyTo(bytes, 8)
-        Text.Encoding.ASCII.GetBytes("data").CopyTo(bytes, 36)
-        For i As Integer = 800 To ms * 8 - 801
-            BitConverter.GetBytes(CShort(6000 * Math.Sin(i / 4.0))).CopyTo(bytes, 44 + i * 2)
-        Next
-        Dim file As String = Path.Combine(folder, name & ".wav")
-        IO.File.WriteAllBytes(file, bytes)
-        Return file
+        Return FormTesting.Wav(Path.Combine(folder, name & ".wav"), ms)
     End Function
 
     ' The window, started once with its first-run questions answered beforehand; each test begins with both decks
     ' empty and no fade.
     Private Shared Function Main() As MainForm3
         If window Is Nothing Then
-            Globals.RegistryBase = "Software\DJTest\" & Guid.NewGuid().ToString("N")
-            Globals.Registry.SetRegistryValue(Globals.Registry.CurrentUserKey, Globals.RegistryBase, UiText.ᠲᙍ, UiText.ᡄᙍ)
+            NewSettings()
             Globals.SettingsStore.WriteSetting(UiText.ᡒᙍ, True, -1, -1, -1)
-            window = New MainForm3
-            window.Show()
+            window = StartMainWindow()
         End If
         Globals.CurrentFadeMode = Globals.FadeMode.NoFade
-        Run("UnloadPlayer", 0, True, False)
-        Run("UnloadPlayer", 1, True, False)
+        Run(window, "UnloadPlayer", 0, True, False)
+        Run(window, "UnloadPlayer", 1, True, False)
         Return window
-    End Function
-
-    Private Shared Function Run(ByVal name As String, ParamArray args() As Object) As Object
-        Return GetType(MainForm3).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(window, args)
     End Function
 
     Private Shared Function Status(ByVal deck As Integer) As enumPlayerStatus
@@ -52,10 +32,10 @@ Public Class MainForm3DeckTests
     <Fact>
     Public Sub ATrackWithNoLengthLeavesTheDeckEmptyAndEndsTheLoad()
         Main()
-        Run("LoadPlayer", 0, Wav("empty", 0), 0, False)
+        Run(window, "LoadPlayer", 0, Wav("empty", 0), 0, False)
         Assert.False(Globals.IsScanning)
         Assert.Equal("", Globals.ChannelNames(0))
-        Run("LoadPlayer", 0, Wav("full", 1000), 0, False)
+        Run(window, "LoadPlayer", 0, Wav("full", 1000), 0, False)
         Assert.False(Globals.IsScanning)
         Assert.Equal(1000, Globals.ChannelPitches(0))
     End Sub
@@ -63,14 +43,14 @@ Public Class MainForm3DeckTests
     <Fact>
     Public Sub CancellingACrossfadeStopsAndEjectsTheDeckFadingIn()
         Main()
-        Run("LoadPlayer", 0, Wav("out", 3000), 0, False)
-        Run("LoadPlayer", 1, Wav("in", 3000), 0, False)
-        Run("PlayPlayer", 0)
+        Run(window, "LoadPlayer", 0, Wav("out", 3000), 0, False)
+        Run(window, "LoadPlayer", 1, Wav("in", 3000), 0, False)
+        Run(window, "PlayPlayer", 0)
         Globals.ScanCount = 0 : Globals.LoadAttempts = 1
-        Run("ToggleCrossfade")
+        Run(window, "ToggleCrossfade")
         Assert.Equal(Globals.FadeMode.Crossfade, Globals.CurrentFadeMode)
         Assert.Equal(enumPlayerStatus.SOUND_PLAYING, Status(1))
-        Run("ToggleCrossfade")
+        Run(window, "ToggleCrossfade")
         Assert.Equal(Globals.FadeMode.NoFade, Globals.CurrentFadeMode)
         Assert.NotEqual(enumPlayerStatus.SOUND_PLAYING, Status(1))
         Assert.Equal("", Globals.ChannelNames(1))
@@ -80,23 +60,23 @@ Public Class MainForm3DeckTests
     <Fact>
     Public Sub ThePrefadeKeyTurnsPrefadeOnAndOff()
         Main()
-        Run("LoadPlayer", 0, Wav("pre", 3000), 0, False)
-        Run("PlayPlayer", 0)
+        Run(window, "LoadPlayer", 0, Wav("pre", 3000), 0, False)
+        Run(window, "PlayPlayer", 0)
         Globals.SettingsStore.WriteSetting(UiText.KeyShortcutList, Globals.KeyCodes.ComposeKeyCode(Keys.F8, True, True, False), 15, -1, -1)
         Dim press As New KeyEventArgs(Keys.F8 Or Keys.Control Or Keys.Shift)
-        GetType(Form).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(window, {press})
+        Raise(window, "OnKeyDown", press)
         Assert.Equal(Globals.FadeMode.Prefade, Globals.CurrentFadeMode)
         Assert.Contains(UiText.dds, window.Text)
-        GetType(Form).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(window, {press})
+        Raise(window, "OnKeyDown", press)
         Assert.Equal(Globals.FadeMode.NoFade, Globals.CurrentFadeMode)
     End Sub
 
     <Fact>
     Public Sub DeckTwoTempoSetsItsOffset()
         Main()
-        Run("LoadPlayer", 1, Wav("tempo", 1000), 0, False)
+        Run(window, "LoadPlayer", 1, Wav("tempo", 1000), 0, False)
         Globals.ChannelAdjustments(1) = Globals.AdjustmentKind.Tempo : Globals.ChannelPans(1) = 500 : Globals.ChannelVolumes(1) = 10
-        Run("UpdatePlayerVolumes")
+        Run(window, "UpdatePlayerVolumes")
         Assert.Equal(5.0, Globals.ChannelPercentages(1))
         Assert.Equal(-5.0, Globals.ChannelOffsets(1))
     End Sub
@@ -107,8 +87,8 @@ Public Class MainForm3DeckTests
         Dim a As String = Wav("a", 500), b As String = Wav("b", 500)
         Globals.SettingsStore.WriteSetting(UiText.ListSaveKey, a & "| |" & b & "|", 0, -1, -1)
         Globals.PlaylistViews(0).Items.Clear()
-        Run("LoadListFromSetting", 0)
-        Assert.Equal({a, b}, Globals.PlaylistViews(0).Items.Cast(Of ListViewItem).Select(Function(r) r.SubItems(1).Text))
+        Run(window, "LoadListFromSetting", 0)
+        Assert.Equal({a, b}, Rows(Globals.PlaylistViews(0), 1))
         Globals.MainTabs.SelectedIndex = 0
         Globals.PlaylistViews(1).Items.Clear()
         Globals.PlaylistViews(0).Items(1).Selected = True
@@ -133,7 +113,7 @@ Public Class MainForm3DeckTests
         Main()
         Globals.SettingsStore.WriteSetting(UiText.CheckBox1SettingKey, Not window.OptionCheckBox1.Checked, -1, -1, -1)
         Dim stored As Boolean = Not window.OptionCheckBox1.Checked
-        Run("RefreshCheckBoxes")
+        Run(window, "RefreshCheckBoxes")
         Assert.Equal(stored, window.OptionCheckBox1.Checked)
         Assert.Equal(If(stored, Globals.PrimaryColour, Globals.BackgroundColour), window.OptionCheckBox1.BackColor)
     End Sub

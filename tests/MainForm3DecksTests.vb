@@ -6,65 +6,29 @@ Imports AudioDjStudio
 Public Class MainForm3DecksTests
 
     Private Shared window As MainForm3
-    Private Shared ReadOnly folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "decks" & Guid.NewGuid().ToString("N"))).FullName
+    Private Shared ReadOnly folder As String = TempFolder()
 
-    ' An 8 kHz mono PCM WAV of ms milliseconds: a tone with quiet ms of silence at each end.
-    Private Shared Function Wav(ByVal name As String, ByVal ms As Integer, Optional ByVal quiet As Integer = 300) As String
-        Dim file As String = Path.Combine(folder, name & ".wav")
-        Dim count As Integer = ms * 8
-        Using w As New BinaryWriter(IO.File.Create(file))
-            w.Write("RIFF".ToCharArray()) : w.Write(36 + count * 2) : w.Write("WAVEfmt ".ToCharArray())
-            w.Write(16) : w.Write(1S) : w.Write(1S) : w.Write(8000) : w.Write(16000) : w.Write(2S) : w.Write(16S)
-            w.Write("data".ToCharArray()) : w.Write(count * 2)
-            For i As Integer = 0 To count - 1
-                w.Write(If(i >= quiet * 8 AndAlso i < count - quiet * 8, CShort(8000 * Math.Sin(i / 4.0)), 0S))
-            Next
-        End Using
-        Return file
-    End Function
-
-    ' Runs the action, answering every modal box or dialog it opens; returns their captions.
-    Private Shared Function Answering(ByVal result As DialogResult, ByVal action As Action) As List(Of String)
-        Dim captions As New List(Of String)
-        Dim answered As New List(Of Form)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible AndAlso Not answered.Contains(f)).ToArray()
-                                   answered.Add(box)
-                                   AddHandler box.VisibleChanged, Sub() answered.Remove(box)
-                                   captions.Add(box.Text)
-                                   If result = DialogResult.OK AndAlso box.AcceptButton IsNot Nothing Then box.AcceptButton.PerformClick() Else box.DialogResult = result
-                               Next
-                           End Sub
-        t.Start()
-        action()
-        t.Dispose()
-        Return captions
+    ' A WAV of ms milliseconds: a tone with 300 ms of silence at each end.
+    Private Shared Function Wav(ByVal name As String, ByVal ms As Integer) As String
+        Return FormTesting.Wav(Path.Combine(folder, name & ".wav"), ms, 300)
     End Function
 
     ' The window, started once; each test begins with both decks empty and stopped.
     Private Shared Function Main() As MainForm3
         If window Is Nothing Then
-            Globals.RegistryBase = "Software\DJTest\" & Guid.NewGuid().ToString("N")
-            ' The settings stay under CurrentUser at every start (the first-run question's answer, given beforehand).
-            Globals.Registry.SetRegistryValue(Globals.Registry.CurrentUserKey, Globals.RegistryBase, UiText.ᠲᙍ, UiText.ᡄᙍ)
-            Start()
+            NewSettings()
+            window = StartMainWindow()
         End If
         Globals.CurrentFadeMode = Globals.FadeMode.NoFade
         window.chkPlayPrev.Checked = False
         window.AutoNextCheckBox.Checked = False
         For deck As Integer = 0 To 1
             Globals.ChannelsEnabled(deck) = False
-            Run("UnloadPlayer", deck, True, False)
+            Run(window, "UnloadPlayer", deck, True, False)
         Next
         Globals.PendingMiniPlayerQueue.Clear()
         Return window
     End Function
-
-    Private Shared Sub Start()
-        window = New MainForm3
-        Answering(DialogResult.Yes, Sub() window.Show())
-    End Sub
 
     Private Shared Sub StopTimers()
         For Each timer As Timer In GetType(MainForm3).GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Where(Function(f) f.FieldType Is GetType(Timer)).Select(Function(f) f.GetValue(window)).OfType(Of Timer)()
@@ -72,27 +36,9 @@ Public Class MainForm3DecksTests
         Next
     End Sub
 
-    Private Shared Function Run(ByVal name As String, ParamArray args() As Object) As Object
-        Return GetType(MainForm3).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(window, args)
-    End Function
-
-    ' Raises a control's event the way a user's click or drag does (OnMouseUp, OnDragDrop, ...).
-    Private Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal args As EventArgs)
-        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
-    End Sub
-
     Private Shared Sub Click(ByVal target As Control, Optional ByVal button As MouseButtons = MouseButtons.Left, Optional ByVal x As Integer = 1)
         Raise(target, "OnMouseDown", New MouseEventArgs(button, 1, x, 1, 0))
         Raise(target, "OnMouseUp", New MouseEventArgs(button, 1, x, 1, 0))
-    End Sub
-
-    ' Lets the window's timers and the engine run until done() holds (3 s at most).
-    Private Shared Sub Pump(ByVal done As Func(Of Boolean))
-        Dim clock As Stopwatch = Stopwatch.StartNew()
-        Do Until done() OrElse clock.ElapsedMilliseconds > 3000
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
     End Sub
 
     Private Shared Function Status(ByVal deck As Integer) As enumPlayerStatus
@@ -117,13 +63,13 @@ Public Class MainForm3DecksTests
         Main()
         Dim track As String = Wav("browse", 2000)
         window.OpenDeckFileDialog.FileName = track
-        Answering(DialogResult.OK, Sub() window.BrowseButton2.PerformClick())
+        Answer(DialogResult.OK, Sub() window.BrowseButton2.PerformClick())
         Assert.Equal(track, Globals.ChannelNames(1))
         Assert.Equal(2000, Globals.ChannelPitches(1))
 
         Put(Path.Combine(folder, "gone.wav"))
         window.QueueToDeckAMenuItem.PerformClick()
-        Assert.False(CBool(Run("IsDeckLoaded", 0)))
+        Assert.False(CBool(Run(window, "IsDeckLoaded", 0)))
         Assert.True(Logged(UiText.FileNotFound))
 
         ' The next start loads deck 2's track again.
@@ -131,7 +77,7 @@ Public Class MainForm3DecksTests
         StopTimers()
         window.Hide()
         Globals.ChannelNames(1) = ""
-        Start()
+        window = StartMainWindow()
         Assert.Equal(track, Globals.ChannelNames(1))
 
     End Sub
@@ -150,9 +96,9 @@ Public Class MainForm3DecksTests
         Assert.Equal(UiText.Deck2Playing, window.NameLabel.Text)
         Assert.NotEqual(Globals.Utility.FormatDuration(3000, Globals.HoursDisplayMode.Never, True), window.StatusLabel5.Text)
 
-        Assert.Contains(UiText.StopPlayingTitle, Answering(DialogResult.No, Sub() window.StopButton.PerformClick()))
+        Assert.Contains(UiText.StopPlayingTitle, Answer(DialogResult.No, Sub() window.StopButton.PerformClick()))
         Assert.Equal(enumPlayerStatus.SOUND_PLAYING, Status(1))
-        Answering(DialogResult.Yes, Sub() window.StopButton.PerformClick())
+        Answer(DialogResult.Yes, Sub() window.StopButton.PerformClick())
         Assert.Equal(enumPlayerStatus.SOUND_PAUSED, Status(1))
 
         Click(window.LoadProgressBar, x:=window.LoadProgressBar.Width \ 2)
@@ -165,8 +111,8 @@ Public Class MainForm3DecksTests
     Public Sub AtTheEndOfATrackItIsKeptInTheHistoryAndAutoNextStartsTheOtherDeck()
         Main()
         Dim ending As String = Wav("ending", 1500), waiting As String = Wav("waiting", 3000)
-        Run("LoadPlayer", 0, ending, 0, False)
-        Run("LoadPlayer", 1, waiting, 0, False)
+        Run(window, "LoadPlayer", 0, ending, 0, False)
+        Run(window, "LoadPlayer", 1, waiting, 0, False)
         window.AutoNextCheckBox.Checked = True
         ' Automatic starts wait more than 10 ticks after the last one.
         Pump(Function() Globals.LastFadeDuration > 10)
@@ -182,7 +128,7 @@ Public Class MainForm3DecksTests
     <Fact>
     Public Sub TempoPitchAndRateExcludeEachOtherAndTheAmountFollowsSliderAndRange()
         Main()
-        Run("LoadPlayer", 0, Wav("adjust", 1000), 0, False)
+        Run(window, "LoadPlayer", 0, Wav("adjust", 1000), 0, False)
         window.FirstCheckBox.Checked = True
         Click(window.FirstCheckBox)
         Assert.Equal(Globals.AdjustmentKind.Tempo, Globals.ChannelAdjustments(0))
@@ -230,7 +176,7 @@ Public Class MainForm3DecksTests
         Assert.Equal(start, Globals.ChannelIndexes(0))
         window.ClearStart1Button.PerformClick()
         Assert.Equal(-1, Globals.ChannelIndexes(0))
-        Assert.Equal({UiText.TrackInfoTitle & "1"}, Answering(DialogResult.OK, Sub() window.TrackInfo1Button.PerformClick()))
+        Assert.Equal({UiText.TrackInfoTitle & "1"}, Answer(DialogResult.OK, Sub() window.TrackInfo1Button.PerformClick()))
         Dim fade As Integer = Globals.ChannelPlayPositions(0)
 
         window.ResetButton1.PerformClick()
@@ -243,8 +189,8 @@ Public Class MainForm3DecksTests
     <Fact>
     Public Sub AtTheFadePointTheOtherDeckCrossfadesInAndJogNudgesTheCursor()
         Main()
-        Run("LoadPlayer", 0, Wav("out", 5000), 0, False)
-        Run("LoadPlayer", 1, Wav("in", 3000), 0, False)
+        Run(window, "LoadPlayer", 0, Wav("out", 5000), 0, False)
+        Run(window, "LoadPlayer", 1, Wav("in", 3000), 0, False)
         Globals.ChannelPlayPositions(0) = 2000
         window.chkPlayPrev.Checked = True
         Pump(Function() Globals.LastFadeDuration > 10)
@@ -255,7 +201,7 @@ Public Class MainForm3DecksTests
         Assert.Equal(Globals.FadeMode.Crossfade, Globals.CurrentFadeMode)
 
         window.PauseButton.PerformClick()
-        Assert.Contains(UiText.ConfirmDeckTitle, Answering(DialogResult.Yes, Sub() window.ToggleSecondSlotItem.PerformClick()))
+        Assert.Contains(UiText.ConfirmDeckTitle, Answer(DialogResult.Yes, Sub() window.ToggleSecondSlotItem.PerformClick()))
         Assert.True(Globals.ChannelsEnabled(1))
         Dim cursor As Integer = Globals.ChannelDurations(1)
         Click(window.SecondSlotForwardButton, MouseButtons.Right)
@@ -266,7 +212,7 @@ Public Class MainForm3DecksTests
     <Fact>
     Public Sub OutputDevicesAreSwitchedFromTheMenusAndKept()
         Main()
-        Run("LoadPlayer", 0, Wav("device", 1000), 0, False)
+        Run(window, "LoadPlayer", 0, Wav("device", 1000), 0, False)
         Dim enabled As Boolean = CBool(Globals.SettingsStore.ReadSetting(UiText.OutputDeviceEnabledKey, 1, -1, -1))
         window.DJ_MIXER2.PerformClick()
         Assert.NotEqual(enabled, CBool(Globals.SettingsStore.ReadSetting(UiText.OutputDeviceEnabledKey, 1, -1, -1)))
@@ -302,7 +248,7 @@ Public Class MainForm3DecksTests
         Globals.ActiveList = Globals.PlaylistKind.Main
         Raise(window.DropPanel1, "OnDragDrop", New DragEventArgs(New DataObject(row & "|"), 0, 0, 0, DragDropEffects.All, DragDropEffects.Move))
         Assert.Equal(row, Globals.ChannelNames(1))
-        Assert.Equal({other}, Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items.Cast(Of ListViewItem).Select(Function(r) r.SubItems(1).Text))
+        Assert.Equal({other}, Rows(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex), 1))
 
         Dim files As New DataObject(DataFormats.FileDrop, New String() {dropped})
         Raise(window.LibraryDropTarget01, "OnDragDrop", New DragEventArgs(files, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
@@ -312,8 +258,8 @@ Public Class MainForm3DecksTests
     <Fact>
     Public Sub AtTheJogCursorAnEndBeforeTheStartAndAFadeBeforeTheEndAreRefused()
         Main()
-        Run("LoadPlayer", 1, Wav("jog", 3000), 0, False)
-        Answering(DialogResult.Yes, Sub() window.ToggleSecondSlotItem.PerformClick())
+        Run(window, "LoadPlayer", 1, Wav("jog", 3000), 0, False)
+        Answer(DialogResult.Yes, Sub() window.ToggleSecondSlotItem.PerformClick())
         Dim nudge = Sub(button As Control, times As Integer)
                         For i As Integer = 1 To times
                             Click(button, MouseButtons.Right)
@@ -343,11 +289,11 @@ Public Class MainForm3DecksTests
     <Fact>
     Public Sub JumpToEndAsksWhileTheDeckPlaysAndCueReturnsToTheStart()
         Main()
-        Run("LoadPlayer", 0, Wav("jump", 4000), 0, False)
+        Run(window, "LoadPlayer", 0, Wav("jump", 4000), 0, False)
         window.ResetStart1Button.PerformClick()
         window.ResetFade1Button.PerformClick()
         window.PlayButton1.PerformClick()
-        Assert.Contains(UiText.ConfirmTitle, Answering(DialogResult.No, Sub() window.JumpToEndButton1.PerformClick()))
+        Assert.Contains(UiText.ConfirmTitle, Answer(DialogResult.No, Sub() window.JumpToEndButton1.PerformClick()))
         Assert.InRange(window.ActivePlayer.GetCurrentPos(0), 0, 1000)
         window.PauseButton1.PerformClick()
         window.JumpToEndButton1.PerformClick()

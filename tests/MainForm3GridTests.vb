@@ -7,37 +7,17 @@ Imports AudioDjStudio
 Public Class MainForm3GridTests
 
     Private Shared window As MainForm3
-    Private Shared ReadOnly folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "grid" & Guid.NewGuid().ToString("N"))).FullName
+    Private Shared ReadOnly folder As String = TempFolder()
 
-    ' An 8 kHz mono PCM WAV of ms milliseconds: a tone with 100 ms of silence at each end.
     Private Shared Function Wav(ByVal name As String, Optional ByVal ms As Integer = 2000) As String
-        Dim file As String = Path.Combine(folder, name & ".wav")
-        Dim count As Integer = ms * 8
-        Using w As New BinaryWriter(IO.File.Create(file))
-            w.Write("RIFF".ToCharArray()) : w.Write(36 + count * 2) : w.Write("WAVEfmt ".ToCharArray())
-            w.Write(16) : w.Write(1S) : w.Write(1S) : w.Write(8000) : w.Write(16000) : w.Write(2S) : w.Write(16S)
-            w.Write("data".ToCharArray()) : w.Write(count * 2)
-            For i As Integer = 0 To count - 1
-                w.Write(If(i > 800 AndAlso i < count - 800, CShort(6000 * Math.Sin(i / 4.0)), 0S))
-            Next
-        End Using
-        Return file
-    End Function
-
-    ' Starts a window as the program does (Show runs its start-up; the root-key answer is stored, so a second
-    ' start reads the same settings).
-    Private Shared Function Start() As MainForm3
-        Globals.Registry.SetRegistryValue(Globals.Registry.CurrentUserKey, Globals.RegistryBase, UiText.ᠲᙍ, UiText.ᡄᙍ)
-        Dim form As New MainForm3
-        Answer(DialogResult.Yes, Sub() form.Show())
-        Return form
+        Return FormTesting.Wav(Path.Combine(folder, name & ".wav"), ms)
     End Function
 
     ' The window with fresh settings, page 1 showing rows x columns, no marks, no clip playing, both decks empty.
     Private Shared Function Main(Optional ByVal rows As Integer = 2, Optional ByVal columns As Integer = 3) As MainForm3
-        Globals.RegistryBase = "Software\DJTest\" & Guid.NewGuid().ToString("N")
-        If window Is Nothing Then window = Start()
-        Run("WriteDefaultSettings")
+        NewSettings()
+        If window Is Nothing Then window = StartMainWindow()
+        Run(window, "WriteDefaultSettings")
         Globals.SettingsStore.WriteSetting(UiText.RowsKey1, rows, 0, -1, -1)
         Globals.SettingsStore.WriteSetting(UiText.ColumnsKey1, columns, 0, -1, -1)
         Globals.SearchText = ""
@@ -47,50 +27,15 @@ Public Class MainForm3GridTests
             Globals.DisplayTexts(i) = ""
         Next
         For deck As Integer = 0 To 1
-            Run("UnloadPlayer", deck, True, False)
+            Run(window, "UnloadPlayer", deck, True, False)
         Next
         window.chkPlayPrev.Checked = False
         Globals.PendingCount = -1
         Globals.PendingMiniPlayerQueue.Clear()
         Globals.SecondaryTabs.SelectedIndex = 0
-        Run("SaveCurrentTab", Nothing, EventArgs.Empty)
+        Run(window, "SaveCurrentTab", Nothing, EventArgs.Empty)
         Return window
     End Function
-
-    Private Shared Function Run(ByVal name As String, ParamArray args() As Object) As Object
-        Return GetType(MainForm3).GetMethods(BindingFlags.Instance Or BindingFlags.NonPublic).First(Function(m) m.Name = name AndAlso m.GetParameters().Length = args.Length).Invoke(window, args)
-    End Function
-
-    ' Runs act, giving each modal window (message box, input box, file dialog) the answer, and an input box the
-    ' text to type. Returns the titles of the windows answered.
-    Private Shared Function Answer(ByVal result As DialogResult, ByVal act As Action, Optional ByVal typed As String = Nothing) As List(Of String)
-        Dim titles As New List(Of String), seen As New List(Of Form)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f)).ToList()
-                                       seen.Add(box)
-                                       titles.Add(box.Text)
-                                       Dim field As TextBox = Fields(box).FirstOrDefault()
-                                       If field IsNot Nothing AndAlso typed IsNot Nothing Then field.Text = typed
-                                       If result = DialogResult.OK AndAlso box.AcceptButton IsNot Nothing Then box.AcceptButton.PerformClick() Else box.DialogResult = result
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            act()
-        Finally
-            timer.Dispose()
-        End Try
-        Return titles
-    End Function
-
-    Private Shared Function Fields(ByVal parent As Control) As IEnumerable(Of TextBox)
-        Return parent.Controls.OfType(Of TextBox)().Concat(parent.Controls.Cast(Of Control)().SelectMany(Function(c) Fields(c)))
-    End Function
-
-    Private Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal args As EventArgs)
-        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
-    End Sub
 
     ' A mouse press on a grid button (the slot the context menu then acts on; the middle button marks it).
     Private Shared Sub Press(ByVal slot As Integer, Optional ByVal button As MouseButtons = MouseButtons.Right)
@@ -159,7 +104,7 @@ Public Class MainForm3GridTests
         Globals.AutoAdvance = True
         Globals.SecondaryTabs.SelectedIndex = 0
         Globals.PlayerTabs(2).Text = ""
-        window = Start()
+        window = StartMainWindow()
         Assert.Equal(2, Globals.SecondaryTabs.SelectedIndex)
         Assert.StartsWith("Jingles", Globals.PlayerTabs(2).Text)
         ' In one process the page control and its pages outlive the first window: the page is shown again.
@@ -208,7 +153,7 @@ Public Class MainForm3GridTests
         Globals.PendingCount = 0
         Drop(0, New DataObject(String.Concat(rows.Select(Function(r) r & "|"))))
         Assert.Equal({rows(0), rows(1)}, {Clip(0), Clip(1)})
-        Assert.Equal({rows(2)}, list.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(1).Text).ToArray())
+        Assert.Equal({rows(2)}, FormTesting.Rows(list, 1))
         Assert.Equal(rows(2) & "|", CStr(Globals.SettingsStore.ReadSetting(UiText.ListLoadKey, 0, -1, -1)))
     End Sub
 
@@ -259,14 +204,14 @@ Public Class MainForm3GridTests
         Assert.True(Playing(0) And Playing(1))
         Assert.Equal({one, two}, {Globals.DisplayTexts(0), Globals.DisplayTexts(1)})
         Threading.Thread.Sleep(300)
-        Run("RefreshPlayerDisplay", window, EventArgs.Empty)
+        Run(window, "RefreshPlayerDisplay", window, EventArgs.Empty)
         Assert.EndsWith("%", Globals.CurrentTimeLabels(0).Text)
         Assert.InRange(CDbl(Val(Globals.RemainingTimeLabels(0).Text)), 0.1, 1.8)
         Assert.True(Globals.TrackTitleLabels(0).Visible)
         Globals.ActionButtons(0).PerformClick()
         Assert.False(Playing(0))
         Assert.True(Playing(1))
-        Run("RefreshPlayerDisplay", window, EventArgs.Empty)
+        Run(window, "RefreshPlayerDisplay", window, EventArgs.Empty)
         Assert.Equal("", Globals.RemainingTimeLabels(0).Text)
     End Sub
 
@@ -315,19 +260,19 @@ Public Class MainForm3GridTests
     Public Sub DuckingLowersTheDecksWhileAClipPlaysOnTheirDevice()
         Main()
         Fill(Wav("talk"))
-        Run("LoadPlayer", 0, Wav("song", 5000), 0, False)
+        Run(window, "LoadPlayer", 0, Wav("song", 5000), 0, False)
         Globals.SettingsStore.WriteSetting(UiText.PendingUpdatesKey, 40, -1, -1, -1)
         window.ZoomTrackBar.Value = 50
         Dim full As Integer = Engine(window.ActivePlayer, 0, "Volume")
         Assert.True(full > 0)
         Globals.ActionButtons(0).PerformClick()
         For tick As Integer = 1 To 6
-            Run("OnUpdateTick", window, EventArgs.Empty)
+            Run(window, "OnUpdateTick", window, EventArgs.Empty)
         Next
         Assert.Equal(CInt(full * 0.6), Engine(window.ActivePlayer, 0, "Volume"))
         Globals.ActionButtons(0).PerformClick()
         For tick As Integer = 1 To 12
-            Run("OnUpdateTick", window, EventArgs.Empty)
+            Run(window, "OnUpdateTick", window, EventArgs.Empty)
         Next
         Assert.Equal(full, Engine(window.ActivePlayer, 0, "Volume"))
 
@@ -349,22 +294,22 @@ Public Class MainForm3GridTests
         Assert.Equal(2000, Globals.ScrollOffset)
 
         window.chkPlayPrev.Checked = True
-        Run("LoadPlayer", 0, Wav("deck", 10000), 0, False)
-        Run("PlayPlayer", 0)
-        Run("OnUpdateTick", window, EventArgs.Empty)
-        Run("SeekPlayer", 0, Globals.ChannelRates(0) + Globals.ChannelTrims(0) - 1500)
-        Run("OnUpdateTick", window, EventArgs.Empty)
+        Run(window, "LoadPlayer", 0, Wav("deck", 10000), 0, False)
+        Run(window, "PlayPlayer", 0)
+        Run(window, "OnUpdateTick", window, EventArgs.Empty)
+        Run(window, "SeekPlayer", 0, Globals.ChannelRates(0) + Globals.ChannelTrims(0) - 1500)
+        Run(window, "OnUpdateTick", window, EventArgs.Empty)
         Assert.Equal(first, Globals.DisplayTexts(0))
         Assert.Equal("0000|", Globals.SearchText)
-        Run("OnUpdateTick", window, EventArgs.Empty)
+        Run(window, "OnUpdateTick", window, EventArgs.Empty)
         Assert.False(Playing(1))
         window.AuxiliaryPlayer.CloseSound(0)
-        Run("OnUpdateTick", window, EventArgs.Empty)
-        Run("SeekPlayer", 0, Globals.ChannelRates(0) + Globals.ChannelTrims(0) - 500)
-        Run("OnUpdateTick", window, EventArgs.Empty)
+        Run(window, "OnUpdateTick", window, EventArgs.Empty)
+        Run(window, "SeekPlayer", 0, Globals.ChannelRates(0) + Globals.ChannelTrims(0) - 500)
+        Run(window, "OnUpdateTick", window, EventArgs.Empty)
         Assert.Equal(second, Globals.DisplayTexts(0))
         Assert.Equal("", Globals.SearchText)
-        Run("StopDeck", 0)
+        Run(window, "StopDeck", 0)
     End Sub
 
     <Fact>

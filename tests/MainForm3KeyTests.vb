@@ -1,33 +1,18 @@
-Imports System.Reflection
 Imports AudioDjStudio
 
 ' The main window's key table and deck-0 transport, on a window that has run its own start-up.
 Public Class MainForm3KeyTests
 
-    Private ReadOnly folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "m3" & Guid.NewGuid().ToString("N"))).FullName
+    Private ReadOnly folder As String = TempFolder()
 
-    ' A 8 kHz mono PCM WAV of the given length in ms, a tone throughout.
+    ' A WAV of the given length in ms, a tone throughout.
     Private Function MakeWav(ByVal name As String, ByVal length As Integer) As String
-        Dim file As String = Path.Combine(folder, name & ".wav")
-        Using w As New BinaryWriter(IO.File.Create(file))
-            w.Write("RIFF".ToCharArray()) : w.Write(36 + length * 16) : w.Write("WAVEfmt ".ToCharArray())
-            w.Write(16) : w.Write(1S) : w.Write(1S) : w.Write(8000) : w.Write(16000) : w.Write(2S) : w.Write(16S)
-            w.Write("data".ToCharArray()) : w.Write(length * 16)
-            For i As Integer = 0 To length * 8 - 1
-                w.Write(CShort(8000 * Math.Sin(i / 3.0)))
-            Next
-        End Using
-        Return file
-    End Function
-
-    ' Calls a non-public method of target, such as a handler or the OnClick that raises Click.
-    Private Shared Function Run(ByVal target As Object, ByVal method As String, ParamArray args() As Object) As Object
-        Return target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, args.Select(Function(a) a.GetType()).ToArray(), Nothing).Invoke(target, args)
+        Return Wav(Path.Combine(folder, name & ".wav"), length, 0)
     End Function
 
     ' A new window after its start-up, with the start-up's two questions answered beforehand.
     Private Function Start() As MainForm3
-        Globals.RegistryBase = "Software\DJTest\" & Guid.NewGuid().ToString("N")
+        NewSettings()
         Globals.Registry.SetRegistryValue(Globals.Registry.CurrentUserKey, Globals.RegistryBase, UiText.ᠲᙍ, UiText.ᡄᙍ)
         Globals.SettingsStore.WriteSetting(UiText.ᡒᙍ, True, -1, -1, -1)
         Dim form As New MainForm3

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' The main window's playlists (MainForm3.10–3.13): tabs, editing, drag and drop, export and import, recent
 ' folders, on a window started as the program starts it.
 <Collection("Forms")>
@@ -8,20 +6,10 @@ Public Class MainForm3PlaylistTests
     Private Shared window As MainForm3
     Private Shared ReadOnly folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "m3p" & Guid.NewGuid().ToString("N"))).FullName
 
-    ' A short 8 kHz mono PCM WAV (made once): a tone between 100 ms of silence at each end.
+    ' A short tone (made once) in the test's folder; name may hold a subfolder.
     Private Shared Function Wav(ByVal name As String, Optional ByVal ms As Integer = 400) As String
         Dim file As String = Path.Combine(folder, name & ".wav")
-        Dim count As Integer = ms * 8
-        If IO.File.Exists(file) Then Return file
-        Using w As New BinaryWriter(IO.File.Create(file))
-            w.Write("RIFF".ToCharArray()) : w.Write(36 + count * 2) : w.Write("WAVEfmt ".ToCharArray())
-            w.Write(16) : w.Write(1S) : w.Write(1S) : w.Write(8000) : w.Write(16000) : w.Write(2S) : w.Write(16S)
-            w.Write("data".ToCharArray()) : w.Write(count * 2)
-            For i As Integer = 0 To count - 1
-                w.Write(If(i > 800 AndAlso i < count - 800, CShort(6000 * Math.Sin(i / 4.0)), 0S))
-            Next
-        End Using
-        Return file
+        Return If(IO.File.Exists(file), file, FormTesting.Wav(file, ms))
     End Function
 
     ' The main window (started once, its first-run questions answered), with fresh settings, empty lists and
@@ -29,8 +17,7 @@ Public Class MainForm3PlaylistTests
     Private Shared Function Main(ParamArray names() As String) As MainForm3
         If window Is Nothing Then
             Globals.RegistryBase = "Software\DJTest\" & Guid.NewGuid().ToString("N")
-            window = New MainForm3
-            Answer(Sub() window.Show(), DialogResult.Yes)
+            window = StartMainWindow()
         End If
         Globals.RegistryBase = "Software\DJTest\" & Guid.NewGuid().ToString("N")
         Run("WriteDefaultSettings")
@@ -45,29 +32,19 @@ Public Class MainForm3PlaylistTests
     End Function
 
     Private Shared Function Run(ByVal name As String, ParamArray args() As Object) As Object
-        Return GetType(MainForm3).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(window, args)
+        Return FormTesting.Run(window, name, args)
     End Function
 
     ' Runs act, giving each modal window (message box, input box, file or folder dialog) the next answer: a
     ' result, or text typed into an input box and confirmed; the last answer serves the rest. Returns the titles.
     Private Shared Function Answer(ByVal act As Action, ParamArray answers() As Object) As List(Of String)
-        Dim titles As New List(Of String), seen As New List(Of Form)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f)).ToList()
-                                       seen.Add(box)
-                                       titles.Add(box.Text)
-                                       Dim given As Object = answers(Math.Min(titles.Count, answers.Length) - 1)
-                                       If TypeOf given Is String Then AllControls(box).OfType(Of TextBox)().First().Text = CStr(given) : given = DialogResult.OK
-                                       If CType(given, DialogResult) = DialogResult.OK AndAlso box.AcceptButton IsNot Nothing Then box.AcceptButton.PerformClick() Else box.DialogResult = CType(given, DialogResult)
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            act()
-        Finally
-            timer.Dispose()
-        End Try
+        Dim titles As New List(Of String)
+        Modals(act, Sub(box)
+                        titles.Add(box.Text)
+                        Dim given As Object = answers(Math.Min(titles.Count, answers.Length) - 1)
+                        If TypeOf given Is String Then AllControls(box).OfType(Of TextBox)().First().Text = CStr(given) : given = DialogResult.OK
+                        If CType(given, DialogResult) = DialogResult.OK AndAlso box.AcceptButton IsNot Nothing Then box.AcceptButton.PerformClick() Else box.DialogResult = CType(given, DialogResult)
+                    End Sub)
         Return titles
     End Function
 
@@ -173,6 +150,7 @@ Public Class MainForm3PlaylistTests
         Assert.Equal({"b"}, Rows(1))
         Assert.Equal("c a", Saved(0))
         Assert.Equal("b", Saved(1))
+        Assert.Equal({"1 List 1 (2)", "2 List 2 (1)"}, Globals.ListTabs.Take(2).Select(Function(t) t.Text))
     End Sub
 
     <Fact>
@@ -220,6 +198,7 @@ Public Class MainForm3PlaylistTests
         Assert.Equal(2, Answer(Sub() window.DeleteFilesMenuItem.PerformClick(), DialogResult.Yes).Count)
         Assert.Equal({"c"}, Rows(0))
         Assert.Equal("c", Saved(0))
+        Assert.Equal("1 List 1 (1)", Globals.ListTabs(0).Text)
         Assert.False(File.Exists(files(0)) Or File.Exists(files(1)))
         SelectRows(0, 0)
         Answer(Sub() window.DeleteFilesMenuItem.PerformClick(), DialogResult.No)
@@ -348,7 +327,7 @@ Public Class MainForm3PlaylistTests
     <Fact>
     Public Sub TextAndCsvTablesHoldTheShownColumns()
         Main("a")
-        Globals.PlaylistViews(0).Items(0).Text = "Title"
+        ' The first column (a row's mark) is blank for a normal row and keeps its place.
         For Each extension As String In {".txt", ".csv"}
             Dim target As String = Path.Combine(folder, "table" & Guid.NewGuid().ToString("N") & extension)
             Globals.SettingsStore.WriteSetting(UiText.ExportFileSettingKey, target, 0, -1, -1)
@@ -409,7 +388,6 @@ Public Class MainForm3PlaylistTests
     <Fact>
     Public Sub SearchingTheRecentFoldersFillsTheListShown()
         Main()
-        Directory.CreateDirectory(Path.Combine(folder, "found", "deeper"))
         Dim wanted As String() = {Wav("found/alpha one"), Wav("found/deeper/Alpha two")}
         Wav("found/beta")
         Globals.SettingsStore.WriteSetting(UiText.RecentFolderCountKey, 1, -1, -1, -1)

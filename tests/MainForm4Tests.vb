@@ -1,65 +1,13 @@
 ' The track organiser's jobs, run through its own menus, buttons and lists (issue 8).
 Public Class MainForm4Tests
 
-    ' 8-bit mono PCM at 1000 Hz: a 100 Hz tone with a quarter second of silence at both ends.
+    ' A track at 1000 Hz with a quarter second of silence at both ends.
     Private Shared Function MakeWav(ByVal folder As String, ByVal name As String, ByVal seconds As Integer) As String
-        Dim path = IO.Path.Combine(folder, name)
-        Dim n = seconds * 1000
-        Using w As New IO.BinaryWriter(IO.File.Create(path))
-            w.Write("RIFF".ToCharArray()) : w.Write(36 + n) : w.Write("WAVEfmt ".ToCharArray()) : w.Write(16)
-            w.Write(CShort(1)) : w.Write(CShort(1)) : w.Write(1000) : w.Write(1000) : w.Write(CShort(1)) : w.Write(CShort(8))
-            w.Write("data".ToCharArray()) : w.Write(n)
-            For i = 0 To n - 1
-                w.Write(CByte(If(i < 250 OrElse i >= n - 250, 128, 128 + 100 * Math.Sin(i * Math.PI / 5))))
-            Next
-        End Using
-        Return path
+        Return Wav(folder & name, seconds * 1000, 250, rate:=1000)
     End Function
 
     Private Shared Function NewFolder() As String
-        Return IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "mf4" & Guid.NewGuid().ToString("N"))).FullName & "/"
-    End Function
-
-    Private Shared Function Open() As MainForm4
-        Dim f As New MainForm4
-        f.Show()
-        Application.DoEvents()
-        Return f
-    End Function
-
-    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean))
-        Dim clock = Stopwatch.StartNew()
-        Do Until done() OrElse clock.ElapsedMilliseconds > 20000
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-    End Sub
-
-    ' Runs act, answering the modal window it opens (message box, folder or input dialog): fills its text box, then
-    ' clicks the button.
-    Private Shared Sub Answer(ByVal button As String, ByVal act As Action, Optional ByVal text As String = Nothing)
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                       Dim all = AllControls(dialog)
-                                       Dim target = all.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = button)
-                                       If target Is Nothing Then Continue For
-                                       If text IsNot Nothing Then all.OfType(Of TextBox)().First().Text = text
-                                       timer.Stop()
-                                       target.PerformClick()
-                                       Return
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            act()
-        Finally
-            timer.Dispose()
-        End Try
-    End Sub
-
-    Private Shared Function Rows(ByVal view As ListView, Optional ByVal column As Integer = 0) As String()
-        Return view.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(column).Text).ToArray()
+        Return TempFolder() & "/"
     End Function
 
     ' Two groups: "Night Drive" (120 s and 125 s) and "Sea Breeze" (110 s twice). "Jingle" pairs are too short
@@ -69,7 +17,7 @@ Public Class MainForm4Tests
         Dim folder = NewFolder()
         MakeWav(folder, "Night Drive.mp3", 120)
         MakeWav(folder, "Night Drive 2.mp3", 125)
-        MakeWav(IO.Directory.CreateDirectory(folder & "sub").FullName, "Sea Breeze.mp3", 110)
+        MakeWav(folder, "sub/Sea Breeze.mp3", 110)
         MakeWav(folder, "Sea Breeze 2.mp3", 110)
         MakeWav(folder, "Jingle.mp3", 30)
         MakeWav(folder, "Jingle 2.mp3", 30)
@@ -79,22 +27,22 @@ Public Class MainForm4Tests
 
     Private Shared Function OpenWithGroups(ByVal folder As String) As MainForm4
         Globals.SettingsStore.WriteSetting(UiText.SavedFoldersKey, folder & "|", -1, -1, -1)
-        Dim f = Open()
+        Dim f = Opened(Of MainForm4)()
         f.ThemeMenuItem.PerformClick()
-        WaitFor(Function() f.StatusLabel2.Text.Contains(Split(UiText.ProcessedPrefix, "|").Last()) AndAlso f.PreviewListView.Items.Count = 2)
+        Pump(Function() f.StatusLabel2.Text.Contains(Split(UiText.ProcessedPrefix, "|").Last()) AndAlso f.PreviewListView.Items.Count = 2, 20000)
         Return f
     End Function
 
     <Fact>
     Public Sub MenuSwitchesTabsAndTheLastTabComesBack()
-        Using f = Open()
+        Using f = Opened(Of MainForm4)()
             f.FourthMenuItem.PerformClick()
             Assert.Same(f.MainTabPage, f.MainTabControl.SelectedTab)
             f.SaveAsMenuItem.PerformClick()
             Assert.Same(f.ThirdTabPage, f.MainTabControl.SelectedTab)
             Assert.Equal(Keys.F4, f.SaveAsMenuItem.ShortcutKeys)
         End Using
-        Using f = Open()
+        Using f = Opened(Of MainForm4)()
             Assert.Equal(2, f.MainTabControl.SelectedIndex)
         End Using
     End Sub
@@ -105,25 +53,25 @@ Public Class MainForm4Tests
         Globals.SettingsStore.WriteSetting(UiText.SavedFoldersKey, "", -1, -1, -1)
         Globals.SettingsStore.WriteSetting(UiText.SourceFolderCountKey, 1, -1, -1, -1)
         Globals.SettingsStore.WriteSetting(UiText.SourceFolderKey, legacy, 0, -1, -1)
-        Using f = Open()
+        Using f = Opened(Of MainForm4)()
             f.FolderDialog.SelectedPath = chosen.TrimEnd("/"c)
-            Answer("OK", AddressOf f.SeventeenthMenuItem.PerformClick)
-            Answer("Cancel", AddressOf f.OpenMenuItem2.PerformClick)
+            Answer(DialogResult.OK, AddressOf f.SeventeenthMenuItem.PerformClick)
+            Answer(DialogResult.Cancel, AddressOf f.OpenMenuItem2.PerformClick)
             Assert.Equal({chosen}, Rows(f.SearchListView))
             f.EighteenthMenuItem.PerformClick()
         End Using
-        Using f = Open()
+        Using f = Opened(Of MainForm4)()
             Assert.Equal({chosen, legacy}, Rows(f.SearchListView))
             f.SearchListView.Items(0).Selected = True
             f.NineteenthMenuItem.PerformClick()
             Assert.Equal({legacy}, Rows(f.SearchListView))
         End Using
-        Using f = Open()
+        Using f = Opened(Of MainForm4)()
             Assert.Equal({legacy}, Rows(f.SearchListView))
-            Answer("Yes", AddressOf f.SettingsMenuItem.PerformClick)
+            Answer(DialogResult.Yes, AddressOf f.SettingsMenuItem.PerformClick)
             Assert.Empty(Rows(f.SearchListView))
         End Using
-        Using f = Open()
+        Using f = Opened(Of MainForm4)()
             Assert.Empty(Rows(f.SearchListView))
         End Using
     End Sub
@@ -138,7 +86,7 @@ Public Class MainForm4Tests
             Assert.Equal({"2", "2"}, Rows(f.PreviewListView, 1))
             Assert.Contains(Split(UiText.ProcessedPrefix, "|").Last(), f.StatusLabel2.Text)
             Assert.InRange(f.ImportProgressBar.Value, 50, 100)
-            WaitFor(Function() f.StartButton.Text = UiText.IdleCaptionRestore)
+            Pump(Function() f.StartButton.Text = UiText.IdleCaptionRestore, 20000)
             Assert.Equal(UiText.IdleCaptionRestore, f.StartButton.Text)
             Assert.Equal(Split(f.PreviewListView.SelectedItems(0).SubItems(2).Text, "|").Where(Function(p) p <> ""), Rows(f.TrackListView, 3))
         End Using
@@ -152,21 +100,21 @@ Public Class MainForm4Tests
             IO.File.WriteAllBytes(many & Guid.NewGuid().ToString("N") & ".mp3", {})
         Next
         Globals.SettingsStore.WriteSetting(UiText.SavedFoldersKey, many & "|", -1, -1, -1)
-        Using f = Open()
+        Using f = Opened(Of MainForm4)()
             f.PlaylistMenuItem.PerformClick()
             f.StartButton.PerformClick()
             f.StartButton.PerformClick()
             Assert.Equal(UiText.StoppingText, f.StartButton.Text)
-            WaitFor(Function() Not f.ImportWorker.IsBusy AndAlso f.StatusLabel2.Text.Contains(Split(UiText.ScanCancelledPrefix, "|").Last()))
+            Pump(Function() Not f.ImportWorker.IsBusy AndAlso f.StatusLabel2.Text.Contains(Split(UiText.ScanCancelledPrefix, "|").Last()), 20000)
             Assert.Contains(Split(UiText.ScanCancelledPrefix, "|").Last(), f.StatusLabel2.Text)
-            WaitFor(Function() f.StartButton.Text = UiText.IdleCaptionRestore)
+            Pump(Function() f.StartButton.Text = UiText.IdleCaptionRestore, 20000)
             Assert.Equal(UiText.IdleCaptionRestore, f.StartButton.Text)
         End Using
         Globals.SettingsStore.WriteSetting(UiText.SavedFoldersKey, NewFolder() & "|", -1, -1, -1)
-        Using f = Open()
+        Using f = Opened(Of MainForm4)()
             f.PlaylistMenuItem.PerformClick()
             f.StartButton.PerformClick()
-            WaitFor(Function() f.StatusLabel2.Text.Contains(Split(UiText.ProcessedPrefix, "|").Last()))
+            Pump(Function() f.StatusLabel2.Text.Contains(Split(UiText.ProcessedPrefix, "|").Last()), 20000)
             Assert.Contains(Split(UiText.ProcessedPrefix, "|").Last(), f.StatusLabel2.Text)
         End Using
     End Sub
@@ -182,7 +130,7 @@ Public Class MainForm4Tests
             Assert.Equal(AudioDjStudio.enumPlayerStatus.SOUND_PAUSED, f.AudioEngine.GetPlayerStatus(1))
             Dim shown = Globals.Utility.FormatDuration(f.AudioEngine.GetCurrentPos(1), Globals.HoursDisplayMode.Never, True)
             Assert.True(f.AudioEngine.GetCurrentPos(1) >= 1000)
-            WaitFor(Function() f.TimeLabel.Text = shown)
+            Pump(Function() f.TimeLabel.Text = shown, 20000)
             Assert.Equal(shown, f.TimeLabel.Text)
             f.PreviousButton.PerformClick()
             Assert.Equal(0, f.AudioEngine.GetCurrentPos(1))
@@ -193,9 +141,9 @@ Public Class MainForm4Tests
     Public Sub DeletingAConfirmedFileDropsItAndItsGroupOnceOneFileIsLeft()
         Using f = OpenWithGroups(MusicFolder())
             Dim path = f.TrackListView.SelectedItems(0).SubItems(3).Text
-            Answer("No", AddressOf f.StopButton.PerformClick)
+            Answer(DialogResult.No, AddressOf f.StopButton.PerformClick)
             Assert.True(IO.File.Exists(path))
-            Answer("Yes", AddressOf f.MenuItem02.PerformClick)
+            Answer(DialogResult.Yes, AddressOf f.MenuItem02.PerformClick)
             Assert.False(IO.File.Exists(path))
             Assert.Equal(1, f.PreviewListView.Items.Count)
             Assert.DoesNotContain(path, Rows(f.PreviewListView, 2)(0))
@@ -207,7 +155,7 @@ Public Class MainForm4Tests
         Using f = OpenWithGroups(MusicFolder())
             Dim path = f.TrackListView.SelectedItems(0).SubItems(3).Text
             Dim renamed = IO.Path.Combine(IO.Path.GetDirectoryName(path), "Renamed.mp3")
-            Answer("OK", AddressOf f.ApplyButton2.PerformClick, "Renamed.mp3")
+            Answer(DialogResult.OK, AddressOf f.ApplyButton2.PerformClick, "Renamed.mp3")
             Assert.True(IO.File.Exists(renamed))
             Assert.Equal(renamed, f.TrackListView.SelectedItems(0).SubItems(3).Text)
             Assert.True(f.AudioEngine.GetSoundDuration(1) > 100000)
@@ -219,7 +167,7 @@ Public Class MainForm4Tests
         Using f = OpenWithGroups(MusicFolder())
             f.SixteenthMenuItem.PerformClick()
             Assert.Equal(1, f.PreviewListView.Items.Count)
-            Answer("Yes", AddressOf f.RemoveMenuItem.PerformClick)
+            Answer(DialogResult.Yes, AddressOf f.RemoveMenuItem.PerformClick)
             Assert.Empty(Rows(f.PreviewListView))
             Assert.Empty(Rows(f.TrackListView))
         End Using
@@ -231,7 +179,7 @@ Public Class MainForm4Tests
         For Each track In {a, b, a, a, c}
             Globals.RecentHistory.AddToHistory(track, 1000)
         Next
-        Using f = Open()
+        Using f = Opened(Of MainForm4)()
             f.SaveAsMenuItem.PerformClick()
             Dim row = f.ResultListView.Items.Cast(Of ListViewItem)().Single(Function(r) r.SubItems(2).Text = a)
             Assert.Equal("3", row.SubItems(1).Text)
@@ -249,17 +197,17 @@ Public Class MainForm4Tests
         Dim folder = NewFolder()
         Dim files = {MakeWav(folder, "One.wav", 2), MakeWav(folder, "Two.wav", 3)}
         Globals.SettingsStore.WriteSetting(UiText.SaveTargetListKey, String.Join("|", files) & "|", -1, -1, -1)
-        Using f = Open()
+        Using f = Opened(Of MainForm4)()
             Assert.Equal(files, Rows(f.ItemsListView))
             f.FourthMenuItem.PerformClick()
             f.SecondRadioButton.Checked = True
             f.ApplyButton.PerformClick()
-            WaitFor(Function() Not f.LoadWorker.IsBusy AndAlso f.ThirdLabel.Text = "2")
+            Pump(Function() Not f.LoadWorker.IsBusy AndAlso f.ThirdLabel.Text = "2", 20000)
             Assert.All(files, Sub(p) Assert.True(Globals.ProtectedFile.IsProtectedFile(IO.Path.ChangeExtension(p, Nothing) & UiText.RestoreSuffix)))
             Assert.Equal({"2", "2", "2", "0"}, {f.FirstLabel.Text, f.SixteenthLabel.Text, f.ThirdLabel.Text, f.SecondLabel.Text})
             f.FirstRadioButton.Checked = True
             f.ApplyButton.PerformClick()
-            WaitFor(Function() Not f.LoadWorker.IsBusy AndAlso f.SecondLabel.Text = "2")
+            Pump(Function() Not f.LoadWorker.IsBusy AndAlso f.SecondLabel.Text = "2", 20000)
             Assert.Equal({"0", "2"}, {f.ThirdLabel.Text, f.SecondLabel.Text})
         End Using
     End Sub

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports AudioDjStudio
 
 ' The mini player (MainForm), opened as the main window opens it, driven through its own controls.
@@ -6,7 +5,7 @@ Imports AudioDjStudio
 Public Class MainFormTests
     Implements IDisposable
 
-    Private ReadOnly folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "mini" & Guid.NewGuid().ToString("N"))).FullName
+    Private ReadOnly folder As String = TempFolder()
 
     Private ReadOnly registryBase As String = Globals.RegistryBase
 
@@ -18,25 +17,14 @@ Public Class MainFormTests
         Directory.Delete(folder, True)
     End Sub
 
-    ' A 8 kHz mono PCM WAV: lead silence, a tone, tail silence (ms).
+    ' A WAV of lead ms of silence, a tone of tone ms, tail ms of silence.
     Private Function MakeWav(ByVal name As String, ByVal lead As Integer, ByVal tone As Integer, ByVal tail As Integer) As String
-        Dim file As String = Path.Combine(folder, name & ".wav")
-        Dim samples As New List(Of Short)
-        For i As Integer = 0 To (lead + tone + tail) * 8 - 1
-            samples.Add(If(i >= lead * 8 AndAlso i < (lead + tone) * 8, CShort(8000 * Math.Sin(i / 3.0)), 0S))
-        Next
-        Using w As New BinaryWriter(IO.File.Create(file))
-            w.Write("RIFF".ToCharArray()) : w.Write(36 + samples.Count * 2) : w.Write("WAVEfmt ".ToCharArray())
-            w.Write(16) : w.Write(1S) : w.Write(1S) : w.Write(8000) : w.Write(16000) : w.Write(2S) : w.Write(16S)
-            w.Write("data".ToCharArray()) : w.Write(samples.Count * 2)
-            samples.ForEach(Sub(s) w.Write(s))
-        End Using
-        Return file
+        Return Wav(Path.Combine(folder, name & ".wav"), lead + tone + tail, lead, tail)
     End Function
 
     ' What start-up leaves behind, then ShowMiniPlayer(index); a track passed is handed over as the main window does.
     Private Function Open(ByVal index As Integer, Optional ByVal track As String = "") As MainForm
-        Globals.RegistryBase = "Software\DJTest\" & Guid.NewGuid().ToString("N")
+        NewSettings()
         For i As Integer = 0 To Globals.ChannelNames.Length - 1
             Globals.ChannelNames(i) = "" : Globals.ChannelsEnabled(i) = False : Globals.ChannelVolumes(i) = 0
             Globals.ChannelForms(i) = New CdgPlayerForm
@@ -59,39 +47,8 @@ Public Class MainFormTests
         Return Globals.MiniPlayers(index)
     End Function
 
-    Private Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal args As EventArgs)
-        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
-    End Sub
-
     Private Shared Sub MouseUp(ByVal target As Control, ByVal button As MouseButtons)
         Raise(target, "OnMouseUp", New MouseEventArgs(button, 1, 1, 1, 0))
-    End Sub
-
-    ' Runs the action, answering every modal box (message or dialog) it opens; returns their captions.
-    Private Shared Function Answering(ByVal result As DialogResult, ByVal action As Action) As List(Of String)
-        Dim captions As New List(Of String)
-        Dim answered As New List(Of Form)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible AndAlso Not answered.Contains(f)).ToArray()
-                                   answered.Add(box)
-                                   AddHandler box.VisibleChanged, Sub() answered.Remove(box)
-                                   captions.Add(box.Text)
-                                   If result = DialogResult.OK AndAlso box.AcceptButton IsNot Nothing Then box.AcceptButton.PerformClick() Else box.DialogResult = result
-                               Next
-                           End Sub
-        t.Start()
-        action()
-        t.Dispose()
-        Return captions
-    End Function
-
-    Private Shared Sub Pump(ByVal done As Func(Of Boolean))
-        Dim clock As Stopwatch = Stopwatch.StartNew()
-        Do Until done() OrElse clock.ElapsedMilliseconds > 3000
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
     End Sub
 
     Private Shared Function Playing(ByVal form As MainForm) As Boolean
@@ -118,10 +75,10 @@ Public Class MainFormTests
         Dim track As String = MakeWav("browsed", 0, 300, 0)
         Dim player As MainForm = Open(0)
         player.TrackOpenDialog.FileName = track
-        Assert.Equal(1, Answering(DialogResult.OK, Sub() player.SecondButton.PerformClick()).Count)
+        Assert.Equal(1, Answer(DialogResult.OK, Sub() player.SecondButton.PerformClick()).Count)
         Assert.Equal(track, Globals.ChannelNames(Deck(player)))
         player.TertiaryDropButton.PerformClick()
-        Assert.Equal({UiText.MessageTitle}, Answering(DialogResult.OK, Sub() player.ExportMenuItem.PerformClick()))
+        Assert.Equal({UiText.MessageTitle}, Answer(DialogResult.OK, Sub() player.ExportMenuItem.PerformClick()))
     End Sub
 
     <Fact>
@@ -146,7 +103,7 @@ Public Class MainFormTests
         Next
         player.TertiaryDropButton.PerformClick()
         Dim other As New DragEventArgs(New DataObject(DataFormats.FileDrop, {MakeWav("late", 0, 200, 0)}), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
-        Assert.Single(Answering(DialogResult.OK, Sub() Raise(player.DropLabel, "OnDragDrop", other)))
+        Assert.Single(Answer(DialogResult.OK, Sub() Raise(player.DropLabel, "OnDragDrop", other)))
         Assert.Contains("drop30", Globals.ChannelNames(Deck(player)))
     End Sub
 
@@ -188,7 +145,7 @@ Public Class MainFormTests
         Assert.Equal(2000, player.AudioEngine.GetCurrentPos(0))
         player.HelpMenuItem.PerformClick()
         player.SettingsMenuItem.PerformClick()
-        Answering(DialogResult.OK, Sub() player.ExitMenuItem.PerformClick())
+        Answer(DialogResult.OK, Sub() player.ExitMenuItem.PerformClick())
         Assert.Equal({-1, -1, -1}, {Globals.ChannelIndexes(d), Globals.ChannelStates(d), Globals.ChannelPlayPositions(d)})
         Assert.Equal(-1, Globals.PlayStats.GetStartPosition(Globals.ChannelNames(d)))
     End Sub
@@ -235,10 +192,10 @@ Public Class MainFormTests
     Public Sub HoldModeAsksFirstThenNudgesTheHoldPoint()
         Dim player As MainForm = Open(0, MakeWav("hold", 0, 2000, 0))
         Dim d As Integer = Deck(player)
-        Assert.Single(Answering(DialogResult.OK, Sub() MouseUp(player.FifthButton, MouseButtons.Right)))
-        Answering(DialogResult.No, Sub() MouseUp(player.FourthButton, MouseButtons.Left))
+        Assert.Single(Answer(DialogResult.OK, Sub() MouseUp(player.FifthButton, MouseButtons.Right)))
+        Answer(DialogResult.No, Sub() MouseUp(player.FourthButton, MouseButtons.Left))
         Assert.False(Globals.ChannelsEnabled(d))
-        Answering(DialogResult.Yes, Sub() MouseUp(player.FourthButton, MouseButtons.Left))
+        Answer(DialogResult.Yes, Sub() MouseUp(player.FourthButton, MouseButtons.Left))
         Assert.True(Globals.ChannelsEnabled(d))
         Raise(player.PlaybackProgressBar, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, player.PlaybackProgressBar.Width \ 4, 5, 0))
         MouseUp(player.FifthButton, MouseButtons.Right)
@@ -301,7 +258,7 @@ Public Class MainFormTests
     Public Sub UnloadEmptiesTheDeckAndTheEngineButNotWhilePlaying()
         Dim player As MainForm = Open(0, MakeWav("unload", 0, 500, 0))
         player.TertiaryDropButton.PerformClick()
-        Assert.Single(Answering(DialogResult.OK, Sub() player.EleventhButton.PerformClick()))
+        Assert.Single(Answer(DialogResult.OK, Sub() player.EleventhButton.PerformClick()))
         player.TertiaryDropButton.PerformClick()
         player.EleventhButton.PerformClick()
         Assert.Equal("", Globals.ChannelNames(Deck(player)))
@@ -344,9 +301,9 @@ Public Class MainFormTests
     Public Sub EscapeAndClosingHideTheWindowAskingFirstWhilePlaying()
         Dim player As MainForm = Open(0, MakeWav("close", 0, 2000, 0))
         player.TertiaryDropButton.PerformClick()
-        Assert.Single(Answering(DialogResult.No, Sub() Raise(player, "OnKeyDown", New KeyEventArgs(Keys.Escape))))
+        Assert.Single(Answer(DialogResult.No, Sub() Raise(player, "OnKeyDown", New KeyEventArgs(Keys.Escape))))
         Assert.True(player.Visible And Playing(player))
-        Answering(DialogResult.Yes, Sub() player.SaveMenuItem.PerformClick())
+        Answer(DialogResult.Yes, Sub() player.SaveMenuItem.PerformClick())
         Assert.False(player.Visible Or Playing(player))
         Assert.False(player.IsDisposed Or Globals.MiniPlayerActive(0))
         Globals.MiniPlayerManager.ShowMiniPlayer(0)
