@@ -1,0 +1,318 @@
+Imports System.Reflection
+
+' The main window's key shortcuts, lock, option menus, window commands and the windows it opens, on a window
+' started as the program starts it (Show runs its Load handler; the first-run questions answered beforehand).
+<Collection("Forms")>
+Public Class MainForm3WindowTests
+    Implements IDisposable
+
+    Private ReadOnly folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "m3w" & Guid.NewGuid().ToString("N"))).FullName
+    Private ReadOnly windows As New List(Of MainForm3)
+    Private window As MainForm3
+
+    ' Each window is hidden with its timers stopped (closing would ask and end the program); the others are let go.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        windows.ForEach(AddressOf Quiet)
+        For Each other As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) TypeOf f Is AboutForm OrElse TypeOf f Is ButtonGridForm).ToList()
+            other.Hide()
+        Next
+        For Each organiser As MainForm4 In Application.OpenForms.OfType(Of MainForm4)().ToList()
+            organiser.Close()
+        Next
+        For Each player As MainForm In Globals.MiniPlayers.Where(Function(p) p IsNot Nothing)
+            player.Dispose()
+        Next
+        Array.Clear(Globals.MiniPlayers, 0, Globals.MiniPlayers.Length)
+        Array.Clear(Globals.MiniPlayerActive, 0, Globals.MiniPlayerActive.Length)
+        Globals.PendingMiniPlayerQueue.Clear()
+        Globals.PendingSampleQueue.Clear()
+    End Sub
+
+    Private Shared Sub Quiet(ByVal form As MainForm3)
+        For Each timer As Timer In GetType(MainForm3).GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Select(Function(f) f.GetValue(form)).OfType(Of Timer)()
+            timer.Stop()
+        Next
+        form.Hide()
+    End Sub
+
+    ' A new window under the given settings base (a fresh one unless a restart is meant); the one before is quiet.
+    Private Function Start(Optional ByVal base As String = Nothing) As MainForm3
+        windows.ForEach(AddressOf Quiet)
+        Globals.RegistryBase = If(base, "Software\DJTest\" & Guid.NewGuid().ToString("N"))
+        Globals.Registry.SetRegistryValue(Globals.Registry.CurrentUserKey, Globals.RegistryBase, UiText.ᠲᙍ, UiText.ᡄᙍ)
+        Globals.RegistryRootKey = Globals.Registry.CurrentUserKey
+        Globals.SettingsStore.WriteSetting(UiText.ᡒᙍ, True, -1, -1, -1)
+        window = New MainForm3
+        windows.Add(window)
+        Answer(Sub() window.Show())
+        For deck As Integer = 0 To 1
+            Run("UnloadPlayer", deck, True, False)
+        Next
+        Globals.PendingMiniPlayerQueue.Clear()
+        Return window
+    End Function
+
+    ' Runs act; each modal window that opens meanwhile gets the next text typed (an input box) and is answered
+    ' with its OK button, or with Yes. Returns the windows' titles.
+    Private Shared Function Answer(ByVal act As Action, ParamArray typed() As String) As List(Of String)
+        Dim titles As New List(Of String), seen As New List(Of Form), texts As New Queue(Of String)(typed)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f)).ToList()
+                                       seen.Add(box)
+                                       titles.Add(box.Text)
+                                       Dim field As TextBox = AllControls(box).OfType(Of TextBox)().FirstOrDefault()
+                                       If field IsNot Nothing AndAlso texts.Count > 0 Then field.Text = texts.Dequeue()
+                                       If box.AcceptButton IsNot Nothing Then box.AcceptButton.PerformClick() Else box.DialogResult = DialogResult.Yes
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            act()
+        Finally
+            timer.Dispose()
+        End Try
+        Return titles
+    End Function
+
+    Private Function Run(ByVal name As String, ParamArray args() As Object) As Object
+        Return GetType(MainForm3).GetMethods(BindingFlags.Instance Or BindingFlags.NonPublic).First(Function(m) m.Name = name AndAlso m.GetParameters().Length = args.Length).Invoke(window, args)
+    End Function
+
+    Private Sub Press(ByVal key As Keys)
+        Raise(window, "OnKeyDown", New KeyEventArgs(key))
+    End Sub
+
+    Private Function Shown(Of T As Form)() As Boolean
+        Return Application.OpenForms.OfType(Of T)().Any(Function(f) f.Visible)
+    End Function
+
+    Private Shared Function Setting(ByVal key As String, Optional ByVal index As Integer = -1) As String
+        Return CStr(Globals.SettingsStore.ReadSetting(key, index, -1, -1))
+    End Function
+
+    Private Shared Function Logged(ByVal text As String) As Boolean
+        Return Globals.PendingMiniPlayerQueue.Cast(Of String)().Any(Function(m) m.Contains(text))
+    End Function
+
+    Private Function Wav(ByVal name As String) As String
+        Dim file As String = Path.Combine(folder, name & ".wav")
+        Using w As New BinaryWriter(IO.File.Create(file))
+            w.Write("RIFF".ToCharArray()) : w.Write(36 + 32000) : w.Write("WAVEfmt ".ToCharArray())
+            w.Write(16) : w.Write(1S) : w.Write(1S) : w.Write(8000) : w.Write(16000) : w.Write(2S) : w.Write(16S)
+            w.Write("data".ToCharArray()) : w.Write(32000)
+            For i As Integer = 0 To 15999
+                w.Write(If(i > 2400 AndAlso i < 13600, CShort(8000 * Math.Sin(i / 3.0)), 0S))
+            Next
+        End Using
+        Return file
+    End Function
+
+    <Fact>
+    Public Sub DefaultKeysRunTheirCommandsAlsoWhenForwardedFromAnotherWindow()
+        Start()
+        ' First-run defaults: slots 0, 1 and 6 are F1, Ctrl+F1 and Ctrl+Shift+F1 (stored as 112, 412 and 1012).
+        Press(Keys.F1)
+        Assert.True(Shown(Of AboutForm)())
+        Press(Keys.F1 Or Keys.Control)
+        Assert.True(Shown(Of ButtonGridForm)())
+        Answer(Sub() Press(Keys.F1 Or Keys.Control Or Keys.Shift))
+        Assert.True(Shown(Of MainForm4)())
+        ' A key the About box passes on reaches the main window's table on its next tick.
+        Dim about As AboutForm = Application.OpenForms.OfType(Of AboutForm)().First()
+        about.Hide()
+        Raise(about, "OnKeyDown", New KeyEventArgs(Keys.F1))
+        Assert.False(about.Visible)
+        Run("OnUpdateTick", Nothing, EventArgs.Empty)
+        Assert.True(about.Visible)
+        Assert.Equal(0, Globals.PendingDeletes.Count)
+    End Sub
+
+    <Fact>
+    Public Sub RightClickedSlotStoresTheChosenKeyShownInTooltipAndKeyViewerAndClearCancelsIt()
+        Start()
+        Dim capture As KeyCaptureForm = CType(GetType(MainForm3).GetField("SessionHistory2", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(window), KeyCaptureForm)
+        Raise(window.ᤊᙄ, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+        Assert.False(capture.Visible)
+        Raise(window.ᤊᙄ, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0))
+        Assert.True(capture.Visible)
+        Raise(capture, "OnKeyDown", New KeyEventArgs(Keys.F7 Or Keys.Control))
+        Assert.False(capture.Visible)
+        Run("OnUpdateTick", Nothing, EventArgs.Empty)
+        Dim code As Integer = Globals.KeyCodes.ComposeKeyCode(Keys.F7, True, False, False)
+        Assert.Equal(CStr(code), Setting(UiText.KeyShortcutList, 17))
+        Assert.Contains("Ctrl+F7", window.MainToolTip.GetToolTip(window.LoadButton2))
+        Assert.Equal(Format(code, UiText.KeyCodeFormat) & "|", Globals.KeyCodes.GetKeyBindingsString().Substring(17 * 5, 5))
+        ' Clear stores 0: the key no longer shows and no longer runs the slot's command.
+        Raise(window.ᤊᙄ, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0))
+        AllControls(capture).OfType(Of Button)().First().PerformClick()
+        Run("OnUpdateTick", Nothing, EventArgs.Empty)
+        Assert.Equal("0", Setting(UiText.KeyShortcutList, 17))
+        Assert.DoesNotContain("Ctrl+F7", window.MainToolTip.GetToolTip(window.LoadButton2))
+    End Sub
+
+    <Fact>
+    Public Sub LockedWindowRefusesEveryShortcutButTheLockToggleWhichAsksThePassword()
+        Start()
+        Answer(Sub() window.ChangePasswordItem.PerformClick(), "secret", "secret")
+        Dim stored As String = Setting(UiText.PasswordSettingKey)
+        Assert.NotEqual("secret", stored)
+        Assert.Equal("secret", Globals.Crypto.DecryptString(stored, Globals.EncryptionType.Default))
+        window.LockItem.PerformClick()
+        Assert.False(window.OptionsGroupBox.Enabled Or window.HelpMenuItem4.Enabled)
+        Press(Keys.F1)
+        Press(Keys.F2)
+        Assert.False(Shown(Of AboutForm)())
+        Assert.Equal(FormWindowState.Normal, window.WindowState)
+        ' F9 (slot 3) still toggles the lock, but a wrong password leaves it locked.
+        Assert.Single(Answer(Sub() Press(Keys.F9), "wrong"))
+        Assert.False(window.OptionsGroupBox.Enabled)
+        Answer(Sub() Press(Keys.F9), "secret")
+        Assert.True(window.OptionsGroupBox.Enabled And window.HelpMenuItem4.Enabled)
+        Press(Keys.F1)
+        Assert.True(Shown(Of AboutForm)())
+    End Sub
+
+    <Fact>
+    Public Sub ChangingThePasswordNeedsTheOldOneAndAMatchingConfirmation()
+        Start()
+        Answer(Sub() window.ChangePasswordItem.PerformClick(), "one", "one")
+        Dim stored As String = Setting(UiText.PasswordSettingKey)
+        Answer(Sub() window.ChangePasswordItem.PerformClick(), "two", "three", "three")
+        Answer(Sub() window.ChangePasswordItem.PerformClick(), "one", "three", "four")
+        Assert.Equal(stored, Setting(UiText.PasswordSettingKey))
+        Assert.Equal(3, Answer(Sub() window.ChangePasswordItem.PerformClick(), "one", "three", "three").Count)
+        Assert.Equal("three", Globals.Crypto.DecryptString(Setting(UiText.PasswordSettingKey), Globals.EncryptionType.Default))
+    End Sub
+
+    <Fact>
+    Public Sub OptionMenusStoreTheirChoiceShowTheCheckAndAreKeptAcrossARestart()
+        Start()
+        Dim base As String = Globals.RegistryBase
+        Dim items() As String = {"Mode4MenuItem", "Level30MenuItem", "SecondLevel20MenuItem", "Volume10MenuItem", "Step15MenuItem", "Step20bMenuItem"}
+        For Each name As String In items
+            Item(name).PerformClick()
+            Assert.True(Item(name).Checked, name)
+        Next
+        Assert.False(window.Mode2MenuItem.Checked Or window.Level20MenuItem.Checked Or window.Step10MenuItem.Checked)
+        Start(base)
+        For Each name As String In items
+            Assert.True(Item(name).Checked, name)
+        Next
+        ' The mode is the idle reload interval in ticks (choosing it restarts the count): after 4 idle ticks the
+        ' decks are reloaded.
+        window.Mode4MenuItem.PerformClick()
+        For tick As Integer = 1 To 4
+            Assert.False(Reported(UiText.IdleReloadMessage))
+            Run("OnRefreshTick", Nothing, EventArgs.Empty)
+        Next
+        Assert.True(Reported(UiText.IdleReloadMessage))
+    End Sub
+
+    ' A log message still queued, or already moved to the log box by the tick.
+    Private Function Reported(ByVal text As String) As Boolean
+        Return Logged(text) OrElse window.ContentTextBox.Text.Contains(text)
+    End Function
+
+    Private Function Item(ByVal name As String) As ToolStripMenuItem
+        Return CType(GetType(MainForm3).GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(window), ToolStripMenuItem)
+    End Function
+
+    <Fact>
+    Public Sub StartMarkerLevelAsksDropsTheSavedStartsAndRedetectsTheLoadedDeck()
+        Start()
+        Dim track As String = Wav("marker")
+        Globals.PlayStats.SetStartPosition(track, 1234)
+        Run("LoadPlayer", 0, track, 0, False)
+        Assert.Equal(1234, Globals.ChannelIndexes(0))
+        Raise(window.PrimaryIndexMenu, "OnDropDownOpened", EventArgs.Empty)
+        Assert.Single(Answer(Sub() window.ConfirmLevel30MenuItem.PerformClick()))
+        Assert.Equal("30", Setting(UiText.ConfirmStartLevelKey))
+        Assert.True(window.ConfirmLevel30MenuItem.Checked)
+        Assert.NotEqual(1234, Globals.ChannelIndexes(0))
+        Assert.NotEqual(1234, Globals.PlayStats.GetStartPosition(track))
+    End Sub
+
+    <Fact>
+    Public Sub ModeAndAutoModeKeysToggleTheirSettingAndCheckBoxes()
+        Start()
+        ' Defaults: F3 primary mode (slot 9), F5 auto mode (slot 11).
+        Press(Keys.F3)
+        Assert.Equal("True", Setting(UiText.PrimaryModeKey))
+        Assert.True(Logged(UiText.PrimaryModeOnMessage))
+        Dim auto As Boolean = window.OptionCheckBox2.Checked
+        Press(Keys.F5)
+        Assert.NotEqual(auto, window.OptionCheckBox2.Checked)
+        Press(Keys.F3)
+        Assert.Equal("False", Setting(UiText.PrimaryModeKey))
+    End Sub
+
+    <Fact>
+    Public Sub EditMenusStoreTheTypedValueForTheirItem()
+        Start()
+        Answer(Sub() window.EditItemMenuItem.PerformClick(), "7")
+        Assert.Equal("7", Setting(UiText.EditItemValueKey, 0))
+        Answer(Sub() window.EditTextMenuItem.PerformClick(), "intro")
+        Assert.Equal("intro", Setting(UiText.EditTextValueKey, 0))
+        ' A number below 1 is stored as 1; an empty text answer keeps the old text.
+        Answer(Sub() window.EditNumberMenuItem.PerformClick(), "0")
+        Assert.Equal("1", Setting(UiText.EditNumberValueKey, 0))
+        Answer(Sub() window.EditTextMenuItem.PerformClick(), "")
+        Assert.Equal("intro", Setting(UiText.EditTextValueKey, 0))
+    End Sub
+
+    <Fact>
+    Public Sub WindowSizeCommandsAndTheSizeKeptAcrossARestart()
+        Start()
+        window.Size = New Size(600, 400)
+        window.HalfSizeItem.PerformClick()
+        Assert.Equal(New Size(300, 200), window.Size)
+        window.DoubleSizeItem.PerformClick()
+        Assert.Equal(New Size(600, 400), window.Size)
+        window.HalfSizeItem.PerformClick()
+        Start(Globals.RegistryBase)
+        Assert.Equal(New Size(300, 200), window.Size)
+    End Sub
+
+    <Fact>
+    Public Sub MinimiseToTrayHidesTheWindowWithANoticeUnlessItIsOff()
+        Start()
+        Press(Keys.F2)
+        Assert.False(window.Visible)
+        Assert.True(window.TrayIcon.Visible)
+        window.RestoreSizeItem.PerformClick()
+        Assert.True(window.Visible)
+        window.TrayIcon.Visible = False
+        Globals.SettingsStore.WriteSetting(UiText.TrayNoticeSettingKey, UiText.TrayNoticeOffValue, -1, -1, -1)
+        Press(Keys.F2)
+        Assert.False(window.Visible Or window.TrayIcon.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub HelpMenuOpensAboutBoxKeyViewerAndTrackOrganiser()
+        Start()
+        window.AboutMenuItem6.PerformClick()
+        window.HelpShortcutsMenuItem.PerformClick()
+        Answer(Sub() window.HistoryMenuItem3.PerformClick())
+        Assert.True(Shown(Of AboutForm)() And Shown(Of ButtonGridForm)() And Shown(Of MainForm4)())
+    End Sub
+
+    <Fact>
+    Public Sub DeckTrackAndListSelectionGoToFreeMiniPlayers()
+        Start()
+        Dim track As String = Wav("deck"), first As String = Wav("first"), second As String = Wav("second")
+        window.MiniPlayerButton1.PerformClick()
+        Assert.Null(Globals.MiniPlayers(0))
+        Run("LoadPlayer", 0, track, 0, False)
+        window.MiniPlayerButton1.PerformClick()
+        Assert.Equal(track, Globals.ChannelNames(Globals.DefaultSpacing))
+        Dim list As ListView = Globals.PlaylistViews(Globals.MainTabs.SelectedIndex)
+        For Each file As String In {first, second}
+            list.Items.Add(New ListViewItem({Path.GetFileName(file), file})).Selected = True
+        Next
+        window.CountSelectedMenuItem.PerformClick()
+        Assert.True(Globals.MiniPlayers.Take(3).All(Function(p) p IsNot Nothing AndAlso p.Visible))
+        Assert.Equal({track, first, second}, Globals.ChannelNames.Skip(Globals.DefaultSpacing).Take(3).ToArray())
+    End Sub
+
+End Class
