@@ -55,23 +55,13 @@ Public Class MainForm3WindowTests
     ' Runs act; each modal window that opens meanwhile gets the next text typed (an input box) and is answered
     ' with its OK button, or with Yes. Returns the windows' titles.
     Private Shared Function Answer(ByVal act As Action, ParamArray typed() As String) As List(Of String)
-        Dim titles As New List(Of String), seen As New List(Of Form), texts As New Queue(Of String)(typed)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f)).ToList()
-                                       seen.Add(box)
-                                       titles.Add(box.Text)
-                                       Dim field As TextBox = AllControls(box).OfType(Of TextBox)().FirstOrDefault()
-                                       If field IsNot Nothing AndAlso texts.Count > 0 Then field.Text = texts.Dequeue()
-                                       If box.AcceptButton IsNot Nothing Then box.AcceptButton.PerformClick() Else box.DialogResult = DialogResult.Yes
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            act()
-        Finally
-            timer.Dispose()
-        End Try
+        Dim titles As New List(Of String), texts As New Queue(Of String)(typed)
+        Modals(act, Sub(box)
+                        titles.Add(box.Text)
+                        Dim field As TextBox = AllControls(box).OfType(Of TextBox)().FirstOrDefault()
+                        If field IsNot Nothing AndAlso texts.Count > 0 Then field.Text = texts.Dequeue()
+                        If box.AcceptButton IsNot Nothing Then box.AcceptButton.PerformClick() Else box.DialogResult = DialogResult.Yes
+                    End Sub)
         Return titles
     End Function
 
@@ -96,16 +86,7 @@ Public Class MainForm3WindowTests
     End Function
 
     Private Function Wav(ByVal name As String) As String
-        Dim file As String = Path.Combine(folder, name & ".wav")
-        Using w As New BinaryWriter(IO.File.Create(file))
-            w.Write("RIFF".ToCharArray()) : w.Write(36 + 32000) : w.Write("WAVEfmt ".ToCharArray())
-            w.Write(16) : w.Write(1S) : w.Write(1S) : w.Write(8000) : w.Write(16000) : w.Write(2S) : w.Write(16S)
-            w.Write("data".ToCharArray()) : w.Write(32000)
-            For i As Integer = 0 To 15999
-                w.Write(If(i > 2400 AndAlso i < 13600, CShort(8000 * Math.Sin(i / 3.0)), 0S))
-            Next
-        End Using
-        Return file
+        Return FormTesting.Wav(Path.Combine(folder, name & ".wav"), 2000, 300)
     End Function
 
     <Fact>
