@@ -87,6 +87,10 @@ Partial Public Class MainForm
         ' with DefaultSpacing 4 reads channel slot 5.
         deckNumber = Array.IndexOf(Globals.MiniPlayers, Me)
         deckIndex = deckNumber + Globals.DefaultSpacing
+        ' The range ApplyLoopLength stored; with none stored, 50: the default item's range, which
+        ' UpdateMenuChecks shows checked for any other value.
+        Globals.ChannelVolumes(deckIndex) = CInt(Val(Globals.SettingsStore.ReadSetting(UiText.LoopLengthKey, deckNumber, -1, -1)))
+        If Globals.ChannelVolumes(deckIndex) = 0 Then Globals.ChannelVolumes(deckIndex) = 50
 
         UpdateTitle()
 

@@ -399,9 +399,8 @@ Partial Public Class MainForm3
         Dim folderPath As String
 
         gcs.Description = UiText.ᡂᙒ
-        gcs.ShowDialog()
-        ' Only an empty SelectedPath stops the folder from being added.
-        If Len(gcs.SelectedPath) > 0 Then
+        ' A cancelled dialog keeps the last folder in SelectedPath: only OK with a folder chosen adds it.
+        If gcs.ShowDialog() = System.Windows.Forms.DialogResult.OK And Len(gcs.SelectedPath) > 0 Then
             folderPath = Globals.Utility.EnsureTrailingSlash(gcs.SelectedPath)
             AddRecentMenuItem(folderPath)
             Me.QueueLogMessage("'" & folderPath & UiText.ᡄᙒ)

@@ -200,7 +200,7 @@ Partial Public Class MainForm3
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     '' Restore
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-    Private Sub RestoreNormalSize(ByVal sender As Object, ByVal e As System.EventArgs) Handles RestoreSizeItem.Click
+    Private Sub RestoreNormalSize(ByVal sender As Object, ByVal e As System.EventArgs) Handles RestoreSizeItem.Click, TrayIcon.DoubleClick
         Me.WindowState = System.Windows.Forms.FormWindowState.Normal
         ' Centring comes after the state change so it uses the restored bounds.
         Globals.Utility.CenterForm(Me)
@@ -682,7 +682,7 @@ Partial Public Class MainForm3
 #Region "minimise"
     ''' <summary>
     ''' Hide after minimising removes the window from the taskbar. The size handlers' Show calls
-    ''' bring it back.
+    ''' bring it back (the Window menu's restore also runs on a double-click on the tray icon).
     ''' </summary>
     Private Sub MinimizeToTray(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.WindowState = System.Windows.Forms.FormWindowState.Minimized

@@ -226,11 +226,11 @@ Partial Public Class MainForm3
     ''' ShowTrackMenu. Keep the two in step when editing, because only the literal affects
     ''' behaviour. A mismatch would silently open the wrong slot's menu.
     ''' </summary>
-    Private Sub Slot0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Slot0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AboutMenuItem6.MouseDown
         ShowTrackMenu(0, e)
     End Sub
 
-    Private Sub Slot1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Slot1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles HelpShortcutsMenuItem.MouseDown
         ShowTrackMenu(1, e)
     End Sub
 
@@ -246,7 +246,7 @@ Partial Public Class MainForm3
         ShowTrackMenu(5, e)
     End Sub
 
-    Private Sub Slot6_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Slot6_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles HistoryMenuItem3.MouseDown
         ShowTrackMenu(6, e)
     End Sub
 

@@ -538,7 +538,7 @@ Partial Public Class MainForm3
     Private Sub StopDeckMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StopDeckMenuItem1.Click
         StopButton1_Click(sender, e)
     End Sub
-    Private Sub OnOutputDeviceFirstDeck(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnOutputDeviceFirstDeck(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearMenuItem3.Click
         OutputDeviceButton1_Click(sender, e)
     End Sub
     Private Sub OnClearReadyCount(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PlayerPanel.MouseDown, CounterButton1.MouseDown
@@ -551,16 +551,16 @@ Partial Public Class MainForm3
         ' MouseDown, which leaves ReadyCount as it was.
         Globals.ReadyCount = 1
     End Sub
-    Private Sub OnPlayFirstDeck(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnPlayFirstDeck(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMenuItem2.Click
         PlayButton1_Click(sender, e)
     End Sub
-    Private Sub OnRewindFirstDeck(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnRewindFirstDeck(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintMenuItem3.Click
         RewindButton1_Click(sender, e)
     End Sub
-    Private Sub OnCueFirstDeck(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnCueFirstDeck(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveMenuItem6.Click
         CueButton1_Click(sender, e)
     End Sub
-    Private Sub OnJumpToEndFirstDeck(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnJumpToEndFirstDeck(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenMenuItem6.Click
         JumpToEndButton1_Click(sender, e)
     End Sub
     Private Sub FirstLoadProgressBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles FirstLoadProgressBar.MouseDown

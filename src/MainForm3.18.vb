@@ -10,7 +10,7 @@ Partial Public Class MainForm3
     ''' Confirmation is asked only when deck 1 reports SOUND_PLAYING. With any other status the deck
     ''' is stopped at once.
     ''' </summary>
-    Private Sub OnStopClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnStopClick(ByVal sender As Object, ByVal e As EventArgs) Handles ResetButton2.Click, GroupMenuItem2.Click
         If ActivePlayer.GetPlayerStatus(1) = enumPlayerStatus.SOUND_PLAYING Then
             ' The style flags are added together, giving an exclamation icon with Yes and No
             ' buttons.
@@ -30,17 +30,17 @@ Partial Public Class MainForm3
     ''' <summary>
     ''' Every button in this region acts on deck 1, the same index the stop check reads.
     ''' </summary>
-    Private Sub OnPreviousClick(ByVal sender As Object, ByVal e As EventArgs) Handles PreviousButton1.Click
+    Private Sub OnPreviousClick(ByVal sender As Object, ByVal e As EventArgs) Handles PreviousButton1.Click, ScaleMenuItem.Click
         TogglePlayPause(1)
     End Sub
 
-    Private Sub OnNextClick(ByVal sender As Object, ByVal e As EventArgs) Handles NextButton1.Click
+    Private Sub OnNextClick(ByVal sender As Object, ByVal e As EventArgs) Handles NextButton1.Click, FirstMenuItem2.Click
         LoadNextFromList(1)
     End Sub
-    Private Sub OnPauseClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnPauseClick(ByVal sender As Object, ByVal e As EventArgs) Handles CancelButton4.Click, SecondMenuItem.Click
         PausePlayer(1)
     End Sub
-    Private Sub OnOpenFilesClick(ByVal sender As Object, ByVal e As EventArgs) Handles OpenFilesButton1.Click
+    Private Sub OnOpenFilesClick(ByVal sender As Object, ByVal e As EventArgs) Handles OpenFilesButton1.Click, FourthMenuItem.Click
         BrowseDeckFile(1)
     End Sub
 

@@ -438,31 +438,31 @@ Partial Public Class MainForm3
     ''' These toggle handlers have no Handles clause, so they run only when wired up with AddHandler
     ''' elsewhere.
     ''' </summary>
-    Private Sub OnRepeatToggle(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnRepeatToggle(ByVal sender As Object, ByVal e As EventArgs) Handles QuitButton.Click, QuitMenuItem.Click
 
         OnRepeatEnable(sender, e)
 
     End Sub
 
-    Private Sub OnShuffleToggle(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnShuffleToggle(ByVal sender As Object, ByVal e As EventArgs) Handles SaveDeckButton.Click, SaveDeckMenuItem.Click
 
         OnShuffleEnable(sender, e)
 
     End Sub
 
-    Private Sub OnMuteToggle(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnMuteToggle(ByVal sender As Object, ByVal e As EventArgs) Handles LogToggleButton.Click, LogToggleMenuItem.Click
 
         OnMuteEnable(sender, e)
 
     End Sub
 
-    Private Sub OnPauseToggle(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnPauseToggle(ByVal sender As Object, ByVal e As EventArgs) Handles CrossBpmButton.Click, CrossBpmMenuItem.Click
 
         OnPauseEnable(sender, e)
 
     End Sub
 
-    Private Sub OnStopToggle(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnStopToggle(ByVal sender As Object, ByVal e As EventArgs) Handles BpmDiffButton.Click, BpmDiffMenuItem.Click
 
         OnStopEnable(sender, e)
 

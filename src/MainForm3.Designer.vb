@@ -1709,6 +1709,7 @@ Partial Public Class MainForm3
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MainForm3))
         Me._components = New System.ComponentModel.Container()
         Me.Preset0MenuItem = New ToolStripMenuItem()
         Me.Preset10MenuItem = New ToolStripMenuItem()
@@ -2327,7 +2328,6 @@ Partial Public Class MainForm3
         Me.SetColumnCountMenuItem = New ToolStripMenuItem()
         Me.AddColumnMenuItem = New ToolStripMenuItem()
         Me.RemoveColumnMenuItem = New ToolStripMenuItem()
-        Me.MasterTrackBar = New TrackBar()
         Me.RenamePageMenuItem = New ToolStripMenuItem()
         Me.AuxiliaryButton = New Button()
         Me.AuxiliaryMenuItem = New ToolStripMenuItem()
@@ -2475,10 +2475,6 @@ Partial Public Class MainForm3
         Me.Deck1RemainingLabel = New Label()
         Me.Deck1PercentLabel = New Label()
         Me.Deck1PositionLabel = New Label()
-        Me.Deck1PlayButton = New Button()
-        Me.Deck1StartFadeButton = New Button()
-        Me.Deck1EndButton = New Button()
-        Me.Deck1CueButton = New Button()
         Me.gcu = New OpenFileDialog()
         Me.OpenDialog = New OpenFileDialog()
         Me.OpenDeckFileDialog = New OpenFileDialog()
@@ -2534,12 +2530,6 @@ Partial Public Class MainForm3
         Me.LogToggleButton = New Button()
         Me.CrossBpmButton = New Button()
         Me.BpmDiffButton = New Button()
-        Me.PlayResetButton = New Button()
-        Me.PlayQueueButton = New Button()
-        Me.LoadTrackButton = New Button()
-        Me.FadePlayButton = New Button()
-        Me.PcdjTrackButton = New Button()
-        Me.ShowDeckButton = New Button()
         Me.PlayPauseMenuItem = New ToolStripMenuItem()
         Me.QuitMenuItem = New ToolStripMenuItem()
         Me.SaveDeckMenuItem = New ToolStripMenuItem()
@@ -2753,18 +2743,13 @@ Partial Public Class MainForm3
         Me.ExitMenuItem2 = New ToolStripMenuItem()
         Me.SettingsMenuItem = New ToolStripMenuItem()
         Me.AboutMenuItem = New ToolStripMenuItem()
-        Me.UndoMenuItem4 = New ToolStripMenuItem()
         Me.CopyMenuItem5 = New ToolStripMenuItem()
         Me.FindMenuItem2 = New ToolStripMenuItem()
         Me.ReplaceMenuItem2 = New ToolStripMenuItem()
         Me.SelectAllMenuItem2 = New ToolStripMenuItem()
         Me.HistoryMenuItem = New ToolStripMenuItem()
-        Me.LogMenuItem3 = New ToolStripMenuItem()
         Me.BrowseButton3 = New Button()
-        Me.CancelButton2 = New Button()
         Me.ClearMenuItem3 = New ToolStripMenuItem()
-        Me.FilterMenuItem = New ToolStripMenuItem()
-        Me.SortMenuItem2 = New ToolStripMenuItem()
         Me.GroupMenuItem2 = New ToolStripMenuItem()
         Me.ScaleMenuItem = New ToolStripMenuItem()
         Me.ViewDetailsMenuItem = New ToolStripMenuItem()
@@ -2788,15 +2773,10 @@ Partial Public Class MainForm3
         Me.FourthMenuItem = New ToolStripMenuItem()
         Me.DropLabel = New Label()
         Me.StatusTimer = New Timer(Me._components)
-        Me.SubmitButton = New Button()
         Me.CancelButton4 = New Button()
         Me.BrowseButton5 = New Button()
         Me.ResetButton2 = New Button()
         Me.TitleLabel4 = New Label()
-        Me.ApplyButton4 = New Button()
-        Me.CloseButton = New Button()
-        Me.HelpButton = New Button()
-        Me.RefreshButton2 = New Button()
         Me.StatusLabel5 = New Label()
         Me.DetailLabel2 = New Label()
         Me.HintLabel = New Label()
@@ -2881,6 +2861,27 @@ Partial Public Class MainForm3
         Me.gcr = Me.RecentMenuItem
         Me.StoredItemsMenuItem = Me.RecentMenuItem
         Me.gcp = Me.TrayIcon
+        Me.MasterTrackBar = Me.VolumeTrackBar3
+        Me.PlayResetButton = Me.RewindButton1
+        Me.Deck1CueButton = Me.RewindButton1
+        Me.PlayQueueButton = Me.CueButton1
+        Me.Deck1StartFadeButton = Me.CueButton1
+        Me.LoadTrackButton = Me.JumpToEndButton1
+        Me.Deck1EndButton = Me.JumpToEndButton1
+        Me.FadePlayButton = Me.PlayButton1
+        Me.Deck1PlayButton = Me.PlayButton1
+        Me.CancelButton2 = Me.PauseButton1
+        Me.PcdjTrackButton = Me.BrowseButton1
+        Me.ShowDeckButton = Me.OutputDeviceButton1
+        Me.HelpButton = Me.RewindButton2
+        Me.CloseButton = Me.CueButton2
+        Me.RefreshButton2 = Me.PreviousButton1
+        Me.SubmitButton = Me.NextButton1
+        Me.ApplyButton4 = Me.OpenFilesButton1
+        Me.LogMenuItem3 = Me.PauseDeckMenuItem1
+        Me.UndoMenuItem4 = Me.BrowseMenuItem1
+        Me.FilterMenuItem = Me.RewindMenuItem2
+        Me.SortMenuItem2 = Me.CueMenuItem2
         Me.DJ_MIXER1 = Me.SavePlaylistMenuItem
         Me.DJ_MIXER2 = Me.LoadPlaylistMenuItem
         Me.DJ_MIXER3 = Me.ExportMenuItem3
@@ -3933,9 +3934,6 @@ Partial Public Class MainForm3
         Me.SetColumnCountMenuItem.Text = "Set Column Count"
         Me.AddColumnMenuItem.Text = "Add Column"
         Me.RemoveColumnMenuItem.Text = "Remove Column"
-        Me.MasterTrackBar.Bounds = New Rectangle(6, 18, 146, 45)
-        Me.MasterTrackBar.Maximum = 100
-        Me.MasterTrackBar.TickFrequency = 10
         Me.RenamePageMenuItem.Text = "Rename Page"
         Me.AuxiliaryButton.Bounds = New Rectangle(6, 99, 71, 25)
         Me.AuxiliaryButton.Text = "Auxiliary"
@@ -4099,14 +4097,6 @@ Partial Public Class MainForm3
         Me.Deck1PercentLabel.Text = "Deck 1 Percent"
         Me.Deck1PositionLabel.Bounds = New Rectangle(297, 218, 96, 18)
         Me.Deck1PositionLabel.Text = "Deck 1 Position"
-        Me.Deck1PlayButton.Bounds = New Rectangle(395, 218, 84, 23)
-        Me.Deck1PlayButton.Text = "Deck 1 Play"
-        Me.Deck1StartFadeButton.Bounds = New Rectangle(481, 218, 84, 23)
-        Me.Deck1StartFadeButton.Text = "Deck 1 Start Fade"
-        Me.Deck1EndButton.Bounds = New Rectangle(3, 243, 84, 23)
-        Me.Deck1EndButton.Text = "Deck 1 End"
-        Me.Deck1CueButton.Bounds = New Rectangle(89, 243, 84, 23)
-        Me.Deck1CueButton.Text = "Deck 1 Cue"
         Me.OptionCheckBox.Bounds = New Rectangle(6, 90, 74, 20)
         Me.OptionCheckBox.Text = "Option"
         Me.OptionCheckBox1.Bounds = New Rectangle(82, 90, 74, 20)
@@ -4147,7 +4137,7 @@ Partial Public Class MainForm3
             Me.LibraryDropTarget27, Me.LibraryDropTarget28, Me.LibraryDropTarget29, Me.LibraryDropPanel1, Me.LibraryDropPanel2, Me.LibraryDropPanel3, Me.LibraryDropPanel4, Me.LibraryDropPanel5, _
             Me.DetectStart1Button, Me.SetStart1Button, Me.ResetStart1Button, Me.SetEnd1Button, Me.ClearEnd1Button, Me.DetectEnd1Button, Me.SetFade1Button, Me.ResetFade1Button, _
             Me.TrackInfo1Button, Me.ClearStart1Button, Me.ClearFade1Button, Me.DetectBoth1Button, Me.Deck1ProgressBar, Me.Deck1ScrollLabel, Me.Deck1StatusLabel, Me.Deck1TimeLeftLabel, _
-            Me.Deck1RemainingLabel, Me.Deck1PercentLabel, Me.Deck1PositionLabel, Me.Deck1PlayButton, Me.Deck1StartFadeButton, Me.Deck1EndButton, Me.Deck1CueButton, Me.PositionButton, _
+            Me.Deck1RemainingLabel, Me.Deck1PercentLabel, Me.Deck1PositionLabel, Me.PositionButton, _
             Me.IndexButton, Me.CounterButton1, Me.PlayProgressBar, Me.VolumeTrackBar2, Me.FirstCheckBox, Me.ThirdCheckBox, Me.SecondCheckBox, Me.FirstTrackBar, _
             Me.DropZoneButton, Me.BrowseButton, Me.DropZoneButton2, Me.BrowseButton3, Me.MainPanel2, Me.DragButton1, Me.DragLabel1})
         Me.LockableGroupBox1.Bounds = New Rectangle(4, 26, 626, 330)
@@ -4158,7 +4148,7 @@ Partial Public Class MainForm3
         Me.LockableGroupBox2.Controls.AddRange(New Control() {Me.DeckPanel2})
         Me.LockableGroupBox3.Bounds = New Rectangle(318, 590, 312, 380)
         Me.LockableGroupBox3.Text = "Mixer"
-        Me.LockableGroupBox3.Controls.AddRange(New Control() {Me.MasterTrackBar, Me.DJ_MIXER1_TRACKBARZERO, Me.DJ_MIXER1_TRACKBARMAXIMUM, Me.DJ_MIXER1_TRACKBARTENUP, Me.DJ_MIXER1_TRACKBARTENDOWN, Me.OptionCheckBox, Me.OptionCheckBox1, Me.OptionCheckBox2, _
+        Me.LockableGroupBox3.Controls.AddRange(New Control() {Me.DJ_MIXER1_TRACKBARZERO, Me.DJ_MIXER1_TRACKBARMAXIMUM, Me.DJ_MIXER1_TRACKBARTENUP, Me.DJ_MIXER1_TRACKBARTENDOWN, Me.OptionCheckBox, Me.OptionCheckBox1, Me.OptionCheckBox2, _
             Me.OptionCheckBox3, Me.SecondOptionCheckBox, Me.FlagCheckBox, Me.AutoNextCheckBox, Me.chkPlayPrev, Me.ADCopyTextCommand, Me.FinishTimeLabel, Me.CoverArtPicture, _
             Me.StatusLabel, Me.VolumeTrackBar3, Me.PreviewPictureBox, Me.ThumbnailPictureBox, Me.ImagePictureBox, Me.LogoPictureBox, Me.BannerPictureBox, Me.IconPictureBox, _
             Me.StatusPictureBox, Me.HintLabel3, Me.InfoLabel, Me.StatusLabel3, Me.DropTargetLabel, Me.PreviewLabel, Me.ZoomTrackBar})
@@ -4166,8 +4156,8 @@ Partial Public Class MainForm3
         Me.LockableGroupBox4.Text = "Commands"
         Me.LockableGroupBox4.Controls.AddRange(New Control() {Me.BackgroundSelectionButton, Me.EmptyListOperationButton, Me.SelectedOperationButton, Me.MoveToListButton, Me.MoveToTopButton, Me.MoveUpButton, Me.MoveDownButton, Me.MoveToBottomButton, _
             Me.RemoveSelectedButton, Me.MarkAllButton, Me.UnmarkAllButton, Me.InvertAllButton, Me.AuxiliaryButton, Me.ClearTabButton, Me.NextTabButton, Me.PreviousTabButton, _
-            Me.PlayPauseButton, Me.CueButton, Me.QuitButton, Me.SaveDeckButton, Me.LogToggleButton, Me.CrossBpmButton, Me.BpmDiffButton, Me.PlayResetButton, _
-            Me.PlayQueueButton, Me.LoadTrackButton, Me.FadePlayButton, Me.PcdjTrackButton, Me.ShowDeckButton, Me.ApplyButton, Me.CancelButton5, Me.BrowseButton4, _
+            Me.PlayPauseButton, Me.CueButton, Me.QuitButton, Me.SaveDeckButton, Me.LogToggleButton, Me.CrossBpmButton, Me.BpmDiffButton, _
+            Me.ApplyButton, Me.CancelButton5, Me.BrowseButton4, _
             Me.OkButton, Me.ResetButton, Me.SaveButton, Me.ExitButton, Me.RefreshButton, Me.RunButton, Me.CancelButton7, Me.CancelButton, _
             Me.ThirdDropZoneButton, Me.FourthDropZoneButton, Me.ActionButton})
         Me.ShortcutMenuItem5.Text = "Shortcut 5"
@@ -4241,18 +4231,6 @@ Partial Public Class MainForm3
         Me.CrossBpmButton.Text = "Cross Bpm"
         Me.BpmDiffButton.Bounds = New Rectangle(152, 153, 71, 25)
         Me.BpmDiffButton.Text = "Bpm Diff"
-        Me.PlayResetButton.Bounds = New Rectangle(225, 153, 71, 25)
-        Me.PlayResetButton.Text = "Play Reset"
-        Me.PlayQueueButton.Bounds = New Rectangle(6, 180, 71, 25)
-        Me.PlayQueueButton.Text = "Play Queue"
-        Me.LoadTrackButton.Bounds = New Rectangle(79, 180, 71, 25)
-        Me.LoadTrackButton.Text = "Load Track"
-        Me.FadePlayButton.Bounds = New Rectangle(152, 180, 71, 25)
-        Me.FadePlayButton.Text = "Fade Play"
-        Me.PcdjTrackButton.Bounds = New Rectangle(225, 180, 71, 25)
-        Me.PcdjTrackButton.Text = "Pcdj Track"
-        Me.ShowDeckButton.Bounds = New Rectangle(6, 207, 71, 25)
-        Me.ShowDeckButton.Text = "Show Deck"
         Me.BrowseButton2.Bounds = New Rectangle(175, 168, 84, 23)
         Me.BrowseButton2.Text = "Browse 2"
         Me.LoadProgressBar.Bounds = New Rectangle(261, 168, 146, 14)
@@ -4306,7 +4284,7 @@ Partial Public Class MainForm3
         Me.ProfileComboBox.Items.AddRange(New Object() {"Stereo", "Mono"})
         Me.WindowMenuItem.Text = "Window"
         Me.ContentTextBox.Bounds = New Rectangle(6, 222, 298, 100)
-        Me.VolumeTrackBar3.Bounds = New Rectangle(6, 182, 146, 45)
+        Me.VolumeTrackBar3.Bounds = New Rectangle(6, 18, 146, 45)
         Me.VolumeTrackBar3.Maximum = 100
         Me.VolumeTrackBar3.TickFrequency = 10
         Me.MainPlayer.Visible = False
@@ -4410,8 +4388,6 @@ Partial Public Class MainForm3
         Me.CopyMenuItem5.Text = "Copy 5"
         Me.BrowseButton3.Bounds = New Rectangle(261, 315, 84, 23)
         Me.BrowseButton3.Text = "Browse 3"
-        Me.CancelButton2.Bounds = New Rectangle(175, 287, 84, 23)
-        Me.CancelButton2.Text = "Cancel 2"
         Me.FileOpenMenuItem.Text = "File Open"
         Me.LoadDeckOneMenuItem.Text = "Load Deck One"
         Me.ClearPlaylistMenuItem.Text = "Clear Playlist"
@@ -4427,8 +4403,6 @@ Partial Public Class MainForm3
         Me.StopAllMenuItem.Text = "Stop All"
         Me.DropLabel.Bounds = New Rectangle(0, 0, 36, 20)
         Me.DropLabel.Text = "Drop"
-        Me.SubmitButton.Bounds = New Rectangle(261, 287, 84, 23)
-        Me.SubmitButton.Text = "Submit"
         Me.CancelButton4.Bounds = New Rectangle(347, 287, 84, 23)
         Me.CancelButton4.Text = "Cancel 4"
         Me.BrowseButton5.Bounds = New Rectangle(433, 287, 84, 23)
@@ -4437,14 +4411,6 @@ Partial Public Class MainForm3
         Me.ResetButton2.Text = "Reset 2"
         Me.TitleLabel4.Bounds = New Rectangle(89, 312, 96, 18)
         Me.TitleLabel4.Text = "Title 4"
-        Me.ApplyButton4.Bounds = New Rectangle(187, 312, 84, 23)
-        Me.ApplyButton4.Text = "Apply 4"
-        Me.CloseButton.Bounds = New Rectangle(273, 312, 84, 23)
-        Me.CloseButton.Text = "Close"
-        Me.HelpButton.Bounds = New Rectangle(359, 312, 84, 23)
-        Me.HelpButton.Text = "Help"
-        Me.RefreshButton2.Bounds = New Rectangle(445, 312, 84, 23)
-        Me.RefreshButton2.Text = "Refresh 2"
         Me.StatusLabel5.Bounds = New Rectangle(3, 337, 96, 18)
         Me.StatusLabel5.Text = "Status 5"
         Me.DetailLabel2.Bounds = New Rectangle(101, 337, 96, 18)
@@ -4493,8 +4459,8 @@ Partial Public Class MainForm3
             Me.ResetStart2Button, Me.SetEnd2Button, Me.ClearEnd2Button, Me.DetectEnd2Button, Me.SetFade2Button, Me.ResetFade2Button, Me.TrackInfo2Button, Me.ClearStart2Button, _
             Me.ClearFade2Button, Me.DetectBoth2Button, Me.BrowseButton2, Me.LoadProgressBar, Me.PauseButton, Me.NextButton, Me.PreviousButton, Me.StopButton, _
             Me.PositionTrackBar, Me.SixthCheckBox, Me.FifthCheckBox, Me.FourthCheckBox, Me.SecondTrackBar, Me.HelpButton2, Me.LoadButton2, Me.NameLabel, _
-            Me.ApplyButton3, Me.CancelButton3, Me.ApplyButton2, Me.SecondDropZoneButton, Me.CancelButton2, Me.SubmitButton, Me.CancelButton4, Me.BrowseButton5, _
-            Me.ResetButton2, Me.TitleLabel4, Me.ApplyButton4, Me.CloseButton, Me.HelpButton, Me.RefreshButton2, Me.StatusLabel5, Me.DetailLabel2, _
+            Me.ApplyButton3, Me.CancelButton3, Me.ApplyButton2, Me.SecondDropZoneButton, Me.CancelButton4, Me.BrowseButton5, _
+            Me.ResetButton2, Me.TitleLabel4, Me.StatusLabel5, Me.DetailLabel2, _
             Me.HintLabel, Me.SidePanel, Me.DragButton2, Me.DragLabel2})
         Me.HostPanel.Dock = DockStyle.Fill
         Me.HostPanel.AutoScroll = True
@@ -4545,8 +4511,8 @@ Partial Public Class MainForm3
             Me.CommandMenuItem9, Me.CommandMenuItem10, Me.CommandMenuItem11, Me.CommandMenuItem12, Me.CommandMenuItem13, Me.CommandMenuItem14, Me.CommandMenuItem15, Me.CommandMenuItem16, _
             Me.CommandMenuItem17, Me.CommandMenuItem18, Me.CommandMenuItem19, Me.CommandMenuItem20, Me.CommandMenuItem21, Me.CommandMenuItem22, Me.CommandMenuItem23, Me.CommandMenuItem24, _
             Me.CommandMenuItem25, Me.CommandMenuItem26, Me.CommandMenuItem27, Me.CommandMenuItem28, Me.CommandMenuItem29, Me.CommandMenuItem30, Me.PrintMenuItem3, Me.SaveMenuItem6, _
-            Me.OpenMenuItem6, Me.ExitMenuItem2, Me.SettingsMenuItem, Me.AboutMenuItem, Me.UndoMenuItem4, Me.FindMenuItem2, Me.ReplaceMenuItem2, Me.SelectAllMenuItem2, _
-            Me.HistoryMenuItem, Me.LogMenuItem3, Me.ClearMenuItem3, Me.FilterMenuItem, Me.SortMenuItem2, Me.GroupMenuItem2, Me.ScaleMenuItem, Me.ViewDetailsMenuItem, _
+            Me.OpenMenuItem6, Me.ExitMenuItem2, Me.SettingsMenuItem, Me.AboutMenuItem, Me.FindMenuItem2, Me.ReplaceMenuItem2, Me.SelectAllMenuItem2, _
+            Me.HistoryMenuItem, Me.ClearMenuItem3, Me.GroupMenuItem2, Me.ScaleMenuItem, Me.ViewDetailsMenuItem, _
             Me.ViewListMenuItem, Me.FirstMenuItem2, Me.SecondMenuItem, Me.ThirdMenuItem, Me.FourthMenuItem, Me.SixthMenuItem, Me.SeventhMenuItem, Me.EighthMenuItem, _
             Me.NinthMenuItem4, Me.TenthMenuItem4, Me.EleventhMenuItem, Me.TwelfthMenuItem, Me.FifthMenuItem2, Me.SixthMenuItem4, Me.SeventhMenuItem2, Me.EighthMenuItem2, _
             Me.ClickMenuItem24, Me.ClickMenuItem25, Me.ClickMenuItem26, Me.ClickMenuItem27, Me.ClickMenuItem28, Me.ClickMenuItem29, Me.ClickMenuItem30, Me.ClickMenuItem31, _
@@ -4559,6 +4525,8 @@ Partial Public Class MainForm3
         Me.RefreshTimer2.Interval = 200
         Me.RefreshTimer3.Interval = 1000
         Me.ClientSize = New Size(1264, 996)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.TrayIcon.Icon = Me.Icon
         Me.KeyPreview = True
         Me.Name = "MainForm3"
         Me.Controls.AddRange(New Control() {Me.DeckGroupBox, Me.LockableGroupBox1, Me.LockableGroupBox2, Me.LockableGroupBox3, Me.LockableGroupBox4, Me.LockableGroupBox5, Me.ActivePlayer, Me.MainPlayer, _

@@ -28,11 +28,14 @@ Partial Public Class MainForm3
     Private ReadOnly SessionHistory2 As New KeyCaptureForm
 
     ''' <summary>
-    ''' Each deck's adjustment range, which SetChannelVolume stores, is kept from the last session.
+    ''' Each deck's adjustment range, which SetChannelVolume stores, is kept from the last session. At a first
+    ''' start this runs before WriteDefaultSettings stores the default range (32, under DeviceVolume and
+    ''' AudioOutputVolume), so a deck with none stored starts at that default.
     ''' </summary>
     Private Sub InitializeVariables()
         For deck As Integer = 0 To 1
             Globals.ChannelVolumes(deck) = CInt(Val(Globals.SettingsStore.ReadSetting(UiText.VolumeSettingKey, deck, -1, -1)))
+            If Globals.ChannelVolumes(deck) = 0 Then Globals.ChannelVolumes(deck) = 32
         Next
     End Sub
 

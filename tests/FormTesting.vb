@@ -43,10 +43,13 @@ Friend Module FormTesting
     End Function
 
     ' A new main window started as the program starts it (Show runs its start-up), the first-run question where
-    ' the settings stay answered beforehand (CurrentUser), any other question it asks answered Yes.
+    ' the settings stay answered beforehand (CurrentUser), any other question it asks answered Yes. Its tray icon
+    ' skips its finalizer: the tests' windows are never disposed, and Mono's, run at process exit, closes the tray
+    ' notice through the X connection already gone and fails the process.
     Friend Function StartMainWindow() As MainForm3
         Globals.Registry.SetRegistryValue(Globals.Registry.CurrentUserKey, Globals.RegistryBase, UiText.ᠲᙍ, UiText.ᡄᙍ)
         Dim form As New MainForm3
+        GC.SuppressFinalize(form.TrayIcon)
         Answer(DialogResult.Yes, Sub() form.Show())
         Return form
     End Function
@@ -60,6 +63,12 @@ Friend Module FormTesting
     Friend Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
         target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
     End Sub
+
+    ' What the engine holds for a player (its output device or volume).
+    Friend Function Engine(ByVal engineControl As AudioDjStudio.AudioDjStudio, ByVal player As Integer, ByVal field As String) As Integer
+        Dim p As Object = GetType(AudioDjStudio.AudioDjStudio).GetMethod("GetPlayer", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(engineControl, {player})
+        Return CInt(p.GetType().GetField(field).GetValue(p))
+    End Function
 
     Friend Function AllControls(ByVal parent As Control) As List(Of Control)
         Dim found As New List(Of Control)

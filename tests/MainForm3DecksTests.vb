@@ -155,6 +155,56 @@ Public Class MainForm3DecksTests
     End Sub
 
     <Fact>
+    Public Sub TheMixersMasterSliderScalesTheDeckVolumes()
+        Main()
+        Run(window, "LoadPlayer", 0, Wav("master", 1000), 0, False)
+        window.MasterTrackBar.Value = 50
+        Assert.Equal(50, Globals.DefaultDurationMs)
+        Dim half As Integer = Engine(window.ActivePlayer, 0, "Volume")
+        Assert.NotEqual(0, half)
+        Assert.Equal(CInt(Globals.ChannelSampleCounts(0) / 10 * 0.5), half)
+        window.MasterTrackBar.Value = 100
+        Assert.Equal(CInt(Globals.ChannelSampleCounts(0) / 10), Engine(window.ActivePlayer, 0, "Volume"))
+    End Sub
+
+    ' The buttons and menu items that carry a key slot run the slot's command, as its key does.
+    <Fact>
+    Public Sub SlotButtonsAndMenuItemsRunTheirSlotsCommand()
+        Main()
+        Run(window, "LoadPlayer", 0, Wav("slot0", 3000), 0, False)
+        Run(window, "LoadPlayer", 1, Wav("slot1", 3000), 0, False)
+        window.ExitMenuItem2.PerformClick()
+        Assert.Equal(enumPlayerStatus.SOUND_PLAYING, Status(0))
+        window.CancelButton2.PerformClick()
+        Assert.Equal(enumPlayerStatus.SOUND_PAUSED, Status(0))
+        ' Slot 51 jumps to the end marker (one past the marker's distance from the end), by click and by key.
+        Globals.ChannelPlayPositions(0) = 1000
+        window.LoadTrackButton.PerformClick()
+        Assert.Equal(2001, window.ActivePlayer.GetCurrentPos(0))
+        window.PlayResetButton.PerformClick()
+        Assert.Equal(0, window.ActivePlayer.GetCurrentPos(0))
+        Globals.SettingsStore.WriteSetting(UiText.KeyShortcutList, Globals.KeyCodes.ComposeKeyCode(Keys.F11, True, True, True), 51, -1, -1)
+        Raise(window, "OnKeyDown", New KeyEventArgs(Keys.F11 Or Keys.Control Or Keys.Shift Or Keys.Alt))
+        Assert.Equal(2001, window.ActivePlayer.GetCurrentPos(0))
+
+        window.RefreshButton2.PerformClick()
+        Assert.Equal(enumPlayerStatus.SOUND_PLAYING, Status(1))
+        window.CancelButton4.PerformClick()
+        Assert.Equal(enumPlayerStatus.SOUND_PAUSED, Status(1))
+        window.ScaleMenuItem.PerformClick()
+        Assert.Single(Answer(DialogResult.Yes, Sub() window.ResetButton2.PerformClick()))
+        Assert.Equal(enumPlayerStatus.SOUND_PAUSED, Status(1))
+
+        ' Slots 14 and 15: switch players (deck 1 starts), then prefade on and off.
+        window.LogToggleButton.PerformClick()
+        Assert.Equal(enumPlayerStatus.SOUND_PLAYING, Status(0))
+        window.CrossBpmMenuItem.PerformClick()
+        Assert.Equal(Globals.FadeMode.Prefade, Globals.CurrentFadeMode)
+        window.CrossBpmButton.PerformClick()
+        Assert.Equal(Globals.FadeMode.NoFade, Globals.CurrentFadeMode)
+    End Sub
+
+    <Fact>
     Public Sub CuePointsAreDetectedSetWithTheirRulesAndKeptPerTrack()
         Main()
         Dim track As String = Wav("cues", 3000)

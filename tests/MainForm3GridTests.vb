@@ -62,12 +62,6 @@ Public Class MainForm3GridTests
         Return window.AuxiliaryPlayer.GetPlayerStatus(CShort(player)) = enumPlayerStatus.SOUND_PLAYING
     End Function
 
-    ' What the engine holds for a player (its output device or volume).
-    Private Shared Function Engine(ByVal engineControl As AudioDjStudio.AudioDjStudio, ByVal player As Integer, ByVal field As String) As Integer
-        Dim p As Object = GetType(AudioDjStudio.AudioDjStudio).GetMethod("GetPlayer", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(engineControl, {player})
-        Return CInt(p.GetType().GetField(field).GetValue(p))
-    End Function
-
     Private Shared Function Visible() As Integer()
         Return Enumerable.Range(0, Globals.ActionButtons.Length).Where(Function(i) Globals.ActionButtons(i).Visible).ToArray()
     End Function

@@ -367,6 +367,9 @@ Public Class MainForm3PlaylistTests
         Next
         Dim shown = Function() menu.Cast(Of ToolStripItem).Skip(4).Where(Function(i) i.Available).Select(Function(i) Path.GetFileName(i.Text.TrimEnd("/"c, "\"c))).ToArray()
         Assert.Equal({"one", "two", "three"}, shown())
+        ' Add Folder's key (Shift+F), cancelled: the folder still chosen in the dialog is not added again.
+        Answer(Sub() Raise(window, "OnKeyDown", New KeyEventArgs(Keys.F Or Keys.Shift)), DialogResult.Cancel)
+        Assert.Equal({"one", "two", "three"}, shown())
         menu(4).PerformClick()
         Assert.Equal({"two", "three"}, shown())
         Answer(Sub() Run("ConfirmClearRecent", window, EventArgs.Empty), DialogResult.No)

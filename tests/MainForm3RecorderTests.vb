@@ -15,6 +15,7 @@ Public Class MainForm3RecorderTests
         If window Is Nothing Then
             Globals.Registry.SetRegistryValue(Globals.Registry.CurrentUserKey, Globals.RegistryBase, UiText.ᠲᙍ, UiText.ᡄᙍ)
             window = New MainForm3
+            GC.SuppressFinalize(window.TrayIcon)  ' as StartMainWindow does
             Answer(DialogResult.Yes, Sub() window.Show())
         End If
         ' The timers' handlers run only when a test calls them.

@@ -43,6 +43,7 @@ Public Class MainForm3WindowTests
         Globals.RegistryRootKey = Globals.Registry.CurrentUserKey
         Globals.SettingsStore.WriteSetting(UiText.ᡒᙍ, True, -1, -1, -1)
         window = New MainForm3
+        GC.SuppressFinalize(window.TrayIcon)  ' as StartMainWindow does
         windows.Add(window)
         Answer(Sub() window.Show())
         For deck As Integer = 0 To 1
@@ -261,12 +262,52 @@ Public Class MainForm3WindowTests
         Press(Keys.F2)
         Assert.False(window.Visible)
         Assert.True(window.TrayIcon.Visible)
+        Assert.NotNull(window.TrayIcon.Icon)
+        Raise(window.TrayIcon, "OnDoubleClick", EventArgs.Empty)
+        Assert.True(window.Visible)
+        Press(Keys.F2)
         window.RestoreSizeItem.PerformClick()
         Assert.True(window.Visible)
         window.TrayIcon.Visible = False
         Globals.SettingsStore.WriteSetting(UiText.TrayNoticeSettingKey, UiText.TrayNoticeOffValue, -1, -1, -1)
         Press(Keys.F2)
         Assert.False(window.Visible Or window.TrayIcon.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub RightClickedHelpItemsTakeTheKeyOfTheirSlotWhichThenRunsTheirCommand()
+        Start()
+        Dim capture As KeyCaptureForm = CType(GetType(MainForm3).GetField("SessionHistory2", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(window), KeyCaptureForm)
+        Dim items() As ToolStripMenuItem = {window.AboutMenuItem6, window.HelpShortcutsMenuItem, window.HistoryMenuItem3}
+        Dim slots() As Integer = {0, 1, 6}
+        For i As Integer = 0 To 2
+            Raise(items(i), "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0))
+            Assert.True(capture.Visible)
+            Raise(capture, "OnKeyDown", New KeyEventArgs(Keys.F7 + i Or Keys.Alt))
+            Run("OnUpdateTick", Nothing, EventArgs.Empty)
+            Assert.Equal(CStr(Globals.KeyCodes.ComposeKeyCode(Keys.F7 + i, False, False, True)), Setting(UiText.KeyShortcutList, slots(i)))
+        Next
+        Press(Keys.F7 Or Keys.Alt)
+        Assert.True(Shown(Of AboutForm)())
+    End Sub
+
+    ' At a first start both decks adjust by the default range (32) that start-up stores; a chosen one is kept.
+    <Fact>
+    Public Sub AtAFirstStartTheDecksAdjustByTheDefaultRangeAndAChosenRangeIsKept()
+        Start()
+        Dim base As String = Globals.RegistryBase
+        Run("LoadPlayer", 0, Wav("range0"), 0, False)
+        Run("LoadPlayer", 1, Wav("range1"), 0, False)
+        window.ModeOneItem.PerformClick()
+        window.ProgressMaximumItem.PerformClick()
+        Assert.Equal(32.0, Globals.ChannelPercentages(0))
+        window.AltModeThreeItem.PerformClick()
+        window.SecondProgressMaximumItem.PerformClick()
+        Assert.Equal(32.0, Globals.ChannelPercentages(1))
+        window.FirstPreset8Item.PerformClick()
+        Start(base)
+        Assert.Equal({8, 32}, Globals.ChannelVolumes.Take(2).ToArray())
+        Assert.Equal("32", Setting(UiText.VolumeSettingKey, 1))
     End Sub
 
     <Fact>

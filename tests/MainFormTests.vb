@@ -188,6 +188,24 @@ Public Class MainFormTests
         Assert.True(player.NoneLevelMenuItem.Checked)
     End Sub
 
+    ' A new player adjusts by the default item's range (50); the range chosen is read back by the next one.
+    <Fact>
+    Public Sub RangeStartsAtTheDefaultItemAndTheChosenOneIsKeptForTheNextPlayer()
+        Dim player As MainForm = Open(0, MakeWav("range", 0, 300, 0))
+        Dim d As Integer = Deck(player)
+        Assert.True(player.DefaultLevelMenuItem.Checked)
+        player.ThirdCheckBox2.Checked = True
+        MouseUp(player.ThirdCheckBox2, MouseButtons.Left)
+        player.FirstTrackBar2.Value = 1000
+        Assert.Equal(50.0, Globals.ChannelPercentages(d))
+        player.Level8MenuItem.PerformClick()
+        player.Dispose()
+        Globals.ChannelVolumes(d) = 0
+        Globals.MiniPlayerManager.ShowMiniPlayer(0)
+        Assert.Equal(8, Globals.ChannelVolumes(d))
+        Assert.True(Globals.MiniPlayers(0).Level8MenuItem.Checked)
+    End Sub
+
     <Fact>
     Public Sub HoldModeAsksFirstThenNudgesTheHoldPoint()
         Dim player As MainForm = Open(0, MakeWav("hold", 0, 2000, 0))
