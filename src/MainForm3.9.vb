@@ -435,8 +435,8 @@ Partial Public Class MainForm3
     End Sub
 
     ''' <summary>
-    ''' These toggle handlers have no Handles clause, so they run only when wired up with AddHandler
-    ''' elsewhere.
+    ''' These toggle handlers run the commands of key slots 12 to 16 from the buttons and menu items
+    ''' that carry those slots.
     ''' </summary>
     Private Sub OnRepeatToggle(ByVal sender As Object, ByVal e As EventArgs) Handles QuitButton.Click, QuitMenuItem.Click
 

@@ -195,7 +195,7 @@ Public Class MainForm3DecksTests
         Assert.Single(Answer(DialogResult.Yes, Sub() window.ResetButton2.PerformClick()))
         Assert.Equal(enumPlayerStatus.SOUND_PAUSED, Status(1))
 
-        ' Slots 14 and 15: switch players (deck 1 starts), then prefade on and off.
+        ' Slots 14 and 15: switch players (the first deck starts), then prefade on and off.
         window.LogToggleButton.PerformClick()
         Assert.Equal(enumPlayerStatus.SOUND_PLAYING, Status(0))
         window.CrossBpmMenuItem.PerformClick()
