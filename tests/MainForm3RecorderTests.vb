@@ -12,12 +12,7 @@ Public Class MainForm3RecorderTests
     ' The window (started once) with fresh settings, empty lists, decks and grid page, no message waiting.
     Private Shared Function Main() As MainForm3
         Globals.RegistryBase = "Software\DJTest\" & Guid.NewGuid().ToString("N")
-        If window Is Nothing Then
-            Globals.Registry.SetRegistryValue(Globals.Registry.CurrentUserKey, Globals.RegistryBase, UiText.ᠲᙍ, UiText.ᡄᙍ)
-            window = New MainForm3
-            GC.SuppressFinalize(window.TrayIcon)  ' as StartMainWindow does
-            Answer(DialogResult.Yes, Sub() window.Show())
-        End If
+        If window Is Nothing Then window = StartMainWindow()
         ' The timers' handlers run only when a test calls them.
         For Each timer As Timer In GetType(MainForm3).GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Select(Function(f) f.GetValue(window)).OfType(Of Timer)()
             timer.Stop()
