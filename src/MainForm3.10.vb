@@ -801,7 +801,7 @@ Partial Public Class MainForm3
     End Function
 
     Private Sub OnCountSelectedClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
-    CountSelectedMenuItem.Click
+    CountSelectedMenuItem.Click, LoadDeckOneMenuItem.Click
         Dim playerIndex As Integer
         Dim shown As Boolean
         Dim selectedIndex As Integer

@@ -256,7 +256,7 @@ Partial Public Class MainForm3
         End If
     End Sub
 
-    Private Sub ToggleBackgroundSelection(ByVal sender As Object, ByVal e As System.EventArgs) Handles ᥚᙇ.Click
+    Private Sub ToggleBackgroundSelection(ByVal sender As Object, ByVal e As System.EventArgs) Handles ᥚᙇ.Click, LoadButton2.Click, FindMenuItem2.Click
         If ProgressWorker.IsBusy Then '/Stop process if underway
             ' CancelAsync only requests a stop, and the worker has to check CancellationPending to
             ' act on it. The call throws if WorkerSupportsCancellation is False. The same button
@@ -268,7 +268,7 @@ Partial Public Class MainForm3
         End If
     End Sub
 
-    Private Sub ToggleEmptyListOperation(ByVal sender As Object, ByVal e As System.EventArgs) Handles ᥔᙇ.Click
+    Private Sub ToggleEmptyListOperation(ByVal sender As Object, ByVal e As System.EventArgs) Handles ᥔᙇ.Click, SaveButton.Click, ReplaceMenuItem2.Click
         Dim emptyIndex As Integer
 
         If ProgressWorker.IsBusy Then '/Stop process if underway
@@ -285,7 +285,7 @@ Partial Public Class MainForm3
         End If
     End Sub
 
-    Private Sub ToggleSelectedOperation(ByVal sender As Object, ByVal e As System.EventArgs) Handles ᥠᙇ.Click
+    Private Sub ToggleSelectedOperation(ByVal sender As Object, ByVal e As System.EventArgs) Handles ᥠᙇ.Click, HelpButton2.Click, SelectAllMenuItem2.Click
         If ProgressWorker.IsBusy Then '/Stop process if underway
             ProgressWorker.CancelAsync()
             ᣉᙳ()

@@ -344,7 +344,7 @@ Partial Public Class MainForm3
     ''' <summary>
     ''' A disabled channel only gets a log message and no offset is applied.
     ''' </summary>
-    Private Sub SelectFirstSlot(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstSlotItem.Click
+    Private Sub SelectFirstSlot(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstSlotItem.Click, BrowseButton.Click, SettingsMenuItem.Click
         If Globals.ChannelsEnabled(0) Then
             NudgeChannelPosition(0, Globals.VolumeStep)
         Else
@@ -355,7 +355,7 @@ Partial Public Class MainForm3
     ''' <summary>
     ''' This is the same channel-0 check, applying MinOffset instead of VolumeStep.
     ''' </summary>
-    Private Sub SelectFirstSlotAlternate(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstSlotAlternateItem.Click
+    Private Sub SelectFirstSlotAlternate(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstSlotAlternateItem.Click, DropZoneButton.Click, AboutMenuItem.Click
         If Globals.ChannelsEnabled(0) Then
             NudgeChannelPosition(0, Globals.MinOffset)
         Else
@@ -364,7 +364,7 @@ Partial Public Class MainForm3
 
     End Sub
 
-    Private Sub SelectSecondSlot(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondSlotItem.Click
+    Private Sub SelectSecondSlot(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondSlotItem.Click, CancelButton3.Click, ViewDetailsMenuItem.Click
         If Globals.ChannelsEnabled(1) Then
             NudgeChannelPosition(1, Globals.VolumeStep)
         Else
@@ -373,7 +373,7 @@ Partial Public Class MainForm3
 
     End Sub
 
-    Private Sub SelectSecondSlotAlternate(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondSlotAlternateItem.Click
+    Private Sub SelectSecondSlotAlternate(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondSlotAlternateItem.Click, ApplyButton3.Click, ViewListMenuItem.Click
         If Globals.ChannelsEnabled(1) Then
             NudgeChannelPosition(1, Globals.MinOffset)
         Else
@@ -412,7 +412,7 @@ Partial Public Class MainForm3
     Private Sub SetProgressToMaximum(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProgressMaximumItem.Click
         FirstTrackBar.Value = FirstTrackBar.Maximum
     End Sub
-    Private Sub SetProgressToZero(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProgressZeroItem.Click
+    Private Sub SetProgressToZero(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProgressZeroItem.Click, SeventeenthMenuItem2.Click
         ' TrackBar.Value throws ArgumentOutOfRangeException outside Minimum..Maximum, so 0 must
         ' lie in that range.
         FirstTrackBar.Value = 0
@@ -420,7 +420,7 @@ Partial Public Class MainForm3
     Private Sub SetProgressToMinimum(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProgressMinimumItem.Click
         FirstTrackBar.Value = FirstTrackBar.Minimum
     End Sub
-    Private Sub IncreaseProgress(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProgressIncreaseItem.Click
+    Private Sub IncreaseProgress(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProgressIncreaseItem.Click, NineteenthMenuItem2.Click
         Dim newValue As Integer
         ' The step of 10 is clamped because the setter would throw past Maximum. With a value of
         ' 95 and a maximum of 100 the bar ends at 100.
@@ -428,7 +428,7 @@ Partial Public Class MainForm3
         If newValue > FirstTrackBar.Maximum Then newValue = FirstTrackBar.Maximum
         FirstTrackBar.Value = newValue
     End Sub
-    Private Sub DecreaseProgress(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProgressDecreaseItem.Click
+    Private Sub DecreaseProgress(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProgressDecreaseItem.Click, TwentiethMenuItem.Click
         Dim newValue As Integer
         ' With a value of 5 and a minimum of 0 the bar ends at 0 rather than -5.
         newValue = FirstTrackBar.Value - 10
@@ -467,7 +467,7 @@ Partial Public Class MainForm3
     ''' With none checked it starts again at mode one. When several boxes are checked, the first
     ''' test that matches wins.
     ''' </summary>
-    Private Sub CycleMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles CycleModeItem.Click
+    Private Sub CycleMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles CycleModeItem.Click, NinthMenuItem3.Click
 
         If FirstCheckBox.Checked = True Then
             ThirdCheckBox.Checked = True
@@ -504,7 +504,7 @@ Partial Public Class MainForm3
     Private Sub ApplyFirstPreset50(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstPreset50Item.Click
         SetChannelVolume(0, 50)
     End Sub
-    Private Sub RefreshFirstPreset(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshFirstPresetItem.Click
+    Private Sub RefreshFirstPreset(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshFirstPresetItem.Click, FifteenthMenuItem2.Click
         ' The cycle runs 4 → 8 → 16 → 32 → 50 → 4. Any other volume leaves the channel unchanged.
         ' Each Exit Sub keeps a click to a single step.
         If Globals.ChannelVolumes(0) = 4 Then ApplyFirstPreset8(sender, e) : Exit Sub
@@ -519,20 +519,20 @@ Partial Public Class MainForm3
     Private Sub SetSecondProgressToMinimum(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondProgressMinimumItem.Click
         SecondTrackBar.Value = SecondTrackBar.Minimum
     End Sub
-    Private Sub SetSecondProgressToZero(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondProgressZeroItem.Click
+    Private Sub SetSecondProgressToZero(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondProgressZeroItem.Click, MenuItem38.Click
         SecondTrackBar.Value = 0
     End Sub
     Private Sub SetSecondProgressToMaximum(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondProgressMaximumItem.Click
         SecondTrackBar.Value = SecondTrackBar.Maximum
     End Sub
-    Private Sub IncreaseSecondProgress(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondProgressIncreaseItem.Click
+    Private Sub IncreaseSecondProgress(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondProgressIncreaseItem.Click, MenuItem40.Click
         Dim newValue As Integer
         ' The same clamp to Maximum applies on the second bar.
         newValue = SecondTrackBar.Value + 10
         If newValue > SecondTrackBar.Maximum Then newValue = SecondTrackBar.Maximum
         SecondTrackBar.Value = newValue
     End Sub
-    Private Sub DecreaseSecondProgress(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondProgressDecreaseItem.Click
+    Private Sub DecreaseSecondProgress(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondProgressDecreaseItem.Click, MenuItem41.Click
         Dim newValue As Integer
         ' The same clamp to Minimum applies on the second bar.
         newValue = SecondTrackBar.Value - 10
@@ -562,7 +562,7 @@ Partial Public Class MainForm3
     ''' The cycle runs Sixth (alt mode one) → Fifth → Fourth → ResetAltMode, then back to Sixth when
     ''' none is checked.
     ''' </summary>
-    Private Sub CycleAltMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles CycleAltModeItem.Click
+    Private Sub CycleAltMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles CycleAltModeItem.Click, ExitMenuItem6.Click
         If SixthCheckBox.Checked = True Then
             FifthCheckBox.Checked = True
             ToggleDeck2Pitch()
@@ -599,7 +599,7 @@ Partial Public Class MainForm3
     Private Sub ApplySecondPreset50(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondPreset50Item.Click
         SetChannelVolume(1, 50)
     End Sub
-    Private Sub RefreshSecondPreset(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshSecondPresetItem.Click
+    Private Sub RefreshSecondPreset(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshSecondPresetItem.Click, RedoMenuItem2.Click
         ' This is the same 4 → 8 → 16 → 32 → 50 → 4 cycle for the second channel. Other values are
         ' left alone.
         If Globals.ChannelVolumes(1) = 4 Then ApplySecondPreset8(sender, e) : Exit Sub

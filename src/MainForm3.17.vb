@@ -144,10 +144,10 @@ Partial Public Class MainForm3
         End If
     End Sub
 
-    Private Sub MiniPlayerButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MiniPlayerButton1.Click
+    Private Sub MiniPlayerButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MiniPlayerButton1.Click, DropZoneButton2.Click, MouseActionMenuItem.Click
         OpenMiniPlayer(0)
     End Sub
-    Private Sub MiniPlayerButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MiniPlayerButton2.Click
+    Private Sub MiniPlayerButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MiniPlayerButton2.Click, SecondDropZoneButton.Click, SecondMouseActionMenuItem.Click
         OpenMiniPlayer(1)
     End Sub
 
@@ -535,7 +535,7 @@ Partial Public Class MainForm3
     Private Sub PauseDeckMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PauseDeckMenuItem1.Click
         PauseButton1_Click(sender, e)
     End Sub
-    Private Sub StopDeckMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StopDeckMenuItem1.Click
+    Private Sub StopDeckMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StopDeckMenuItem1.Click, OpenMenuItem6.Click
         StopButton1_Click(sender, e)
     End Sub
     Private Sub OnOutputDeviceFirstDeck(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearMenuItem3.Click
@@ -560,7 +560,7 @@ Partial Public Class MainForm3
     Private Sub OnCueFirstDeck(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveMenuItem6.Click
         CueButton1_Click(sender, e)
     End Sub
-    Private Sub OnJumpToEndFirstDeck(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenMenuItem6.Click
+    Private Sub OnJumpToEndFirstDeck(ByVal sender As Object, ByVal e As System.EventArgs)
         JumpToEndButton1_Click(sender, e)
     End Sub
     Private Sub FirstLoadProgressBar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles FirstLoadProgressBar.MouseDown

@@ -44,7 +44,7 @@ Partial Public Class MainForm3
         BrowseDeckFile(1)
     End Sub
 
-    Private Sub OnRepeatClick(ByVal sender As Object, ByVal e As EventArgs) Handles RepeatButton1.Click
+    Private Sub OnRepeatClick(ByVal sender As Object, ByVal e As EventArgs) Handles RepeatButton1.Click, BrowseButton5.Click, ThirdMenuItem.Click
         AssignOutputDevice(1)
     End Sub
 

@@ -351,7 +351,7 @@ Partial Public Class MainForm3
 
     End Sub
 
-    Private Sub OnEnableModeClick(ByVal sender As Object, ByVal e As EventArgs) Handles EnableModeMenuItem.Click
+    Private Sub OnEnableModeClick(ByVal sender As Object, ByVal e As EventArgs) Handles EnableModeMenuItem.Click, RefreshButton.Click, ThirdMenuItem4.Click
 
         AutoLoadDecks(True)
 
@@ -573,7 +573,7 @@ Partial Public Class MainForm3
     ''' checkbox. Nothing is logged while Globals.IsBusy is set, so changes made during a busy phase
     ''' stay silent.
     ''' </summary>
-    Private Sub OnOptionCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnOptionCheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles OptionCheckBox.CheckedChanged
 
         Globals.SettingsStore.WriteSetting(UiText.OptionKey, OptionCheckBox.Checked, -1, -1, -1)
 
@@ -599,7 +599,7 @@ Partial Public Class MainForm3
     ''' <summary>
     ''' Passes the checkbox state straight to ApplyPlaybackState without storing it here.
     ''' </summary>
-    Private Sub OnFlagCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnFlagCheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles FlagCheckBox.CheckedChanged
 
         ApplyPlaybackState(FlagCheckBox.Checked, True)
 
@@ -608,7 +608,7 @@ Partial Public Class MainForm3
     ''' <summary>
     ''' Same pattern as OnOptionCheckedChanged, but without a status bar refresh.
     ''' </summary>
-    Private Sub OnSecondOptionCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnSecondOptionCheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SecondOptionCheckBox.CheckedChanged
 
         Globals.SettingsStore.WriteSetting(UiText.SecondOptionKey, SecondOptionCheckBox.Checked, -1, -1, -1)
 
@@ -634,7 +634,7 @@ Partial Public Class MainForm3
     ''' Toggles the stored value, then reads it back to pick the message, so the message always
     ''' matches what was stored.
     ''' </summary>
-    Private Sub OnPrimaryModeClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnPrimaryModeClick(ByVal sender As Object, ByVal e As EventArgs) Handles PlayPauseButton.Click, PlayPauseMenuItem.Click
 
         Globals.SettingsStore.ToggleSetting(UiText.PrimaryModeKey, -1, -1)
 
@@ -672,7 +672,7 @@ Partial Public Class MainForm3
     ''' The value passed on is read back after the toggle, so the playback state follows the stored
     ''' flag, not a local guess.
     ''' </summary>
-    Private Sub OnFlagButtonClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnFlagButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles CueButton.Click, CueMenuItem.Click
 
         Globals.SettingsStore.ToggleSetting(UiText.FlagKey, -1, -1)
 

@@ -49,7 +49,7 @@ Partial Public Class MainForm3
     Private PitchMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private TempoMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private LoopMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Private CueMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CueMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private MarkerMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private TagMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private PlaylistMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -2484,12 +2484,9 @@ Partial Public Class MainForm3
         Me.RecordFolderDialog = New FolderBrowserDialog()
         Me.FolderBrowserDialog1 = New FolderBrowserDialog()
         Me.TrayIcon = New NotifyIcon(Me._components)
-        Me.OptionCheckBox = New CheckBox()
         Me.OptionCheckBox1 = New CheckBox()
         Me.OptionCheckBox2 = New CheckBox()
         Me.OptionCheckBox3 = New CheckBox()
-        Me.SecondOptionCheckBox = New CheckBox()
-        Me.FlagCheckBox = New CheckBox()
         Me.AutoNextCheckBox = New CheckBox()
         Me.chkPlayPrev = New CheckBox()
         Me.ADCopyTextCommand = New CheckBox()
@@ -2862,11 +2859,14 @@ Partial Public Class MainForm3
         Me.StoredItemsMenuItem = Me.RecentMenuItem
         Me.gcp = Me.TrayIcon
         Me.MasterTrackBar = Me.VolumeTrackBar3
+        Me.OptionCheckBox = Me.OptionCheckBox1
+        Me.SecondOptionCheckBox = Me.OptionCheckBox3
+        Me.FlagCheckBox = Me.OptionCheckBox2
         Me.PlayResetButton = Me.RewindButton1
         Me.Deck1CueButton = Me.RewindButton1
         Me.PlayQueueButton = Me.CueButton1
         Me.Deck1StartFadeButton = Me.CueButton1
-        Me.LoadTrackButton = Me.JumpToEndButton1
+        Me.LoadTrackButton = Me.StopButton1
         Me.Deck1EndButton = Me.JumpToEndButton1
         Me.FadePlayButton = Me.PlayButton1
         Me.Deck1PlayButton = Me.PlayButton1
@@ -4097,18 +4097,12 @@ Partial Public Class MainForm3
         Me.Deck1PercentLabel.Text = "Deck 1 Percent"
         Me.Deck1PositionLabel.Bounds = New Rectangle(297, 218, 96, 18)
         Me.Deck1PositionLabel.Text = "Deck 1 Position"
-        Me.OptionCheckBox.Bounds = New Rectangle(6, 90, 74, 20)
-        Me.OptionCheckBox.Text = "Option"
         Me.OptionCheckBox1.Bounds = New Rectangle(82, 90, 74, 20)
         Me.OptionCheckBox1.Text = "Option 1"
         Me.OptionCheckBox2.Bounds = New Rectangle(158, 90, 74, 20)
         Me.OptionCheckBox2.Text = "Option 2"
         Me.OptionCheckBox3.Bounds = New Rectangle(6, 112, 74, 20)
         Me.OptionCheckBox3.Text = "Option 3"
-        Me.SecondOptionCheckBox.Bounds = New Rectangle(82, 112, 74, 20)
-        Me.SecondOptionCheckBox.Text = "Second Option"
-        Me.FlagCheckBox.Bounds = New Rectangle(158, 112, 74, 20)
-        Me.FlagCheckBox.Text = "Flag"
         Me.AutoNextCheckBox.Bounds = New Rectangle(6, 134, 74, 20)
         Me.AutoNextCheckBox.Text = "Auto Next"
         Me.chkPlayPrev.Bounds = New Rectangle(82, 134, 74, 20)
@@ -4148,8 +4142,8 @@ Partial Public Class MainForm3
         Me.LockableGroupBox2.Controls.AddRange(New Control() {Me.DeckPanel2})
         Me.LockableGroupBox3.Bounds = New Rectangle(318, 590, 312, 380)
         Me.LockableGroupBox3.Text = "Mixer"
-        Me.LockableGroupBox3.Controls.AddRange(New Control() {Me.DJ_MIXER1_TRACKBARZERO, Me.DJ_MIXER1_TRACKBARMAXIMUM, Me.DJ_MIXER1_TRACKBARTENUP, Me.DJ_MIXER1_TRACKBARTENDOWN, Me.OptionCheckBox, Me.OptionCheckBox1, Me.OptionCheckBox2, _
-            Me.OptionCheckBox3, Me.SecondOptionCheckBox, Me.FlagCheckBox, Me.AutoNextCheckBox, Me.chkPlayPrev, Me.ADCopyTextCommand, Me.FinishTimeLabel, Me.CoverArtPicture, _
+        Me.LockableGroupBox3.Controls.AddRange(New Control() {Me.DJ_MIXER1_TRACKBARZERO, Me.DJ_MIXER1_TRACKBARMAXIMUM, Me.DJ_MIXER1_TRACKBARTENUP, Me.DJ_MIXER1_TRACKBARTENDOWN, Me.OptionCheckBox1, Me.OptionCheckBox2, _
+            Me.OptionCheckBox3, Me.AutoNextCheckBox, Me.chkPlayPrev, Me.ADCopyTextCommand, Me.FinishTimeLabel, Me.CoverArtPicture, _
             Me.StatusLabel, Me.VolumeTrackBar3, Me.PreviewPictureBox, Me.ThumbnailPictureBox, Me.ImagePictureBox, Me.LogoPictureBox, Me.BannerPictureBox, Me.IconPictureBox, _
             Me.StatusPictureBox, Me.HintLabel3, Me.InfoLabel, Me.StatusLabel3, Me.DropTargetLabel, Me.PreviewLabel, Me.ZoomTrackBar})
         Me.LockableGroupBox4.Bounds = New Rectangle(634, 590, 310, 380)

@@ -81,7 +81,7 @@ Partial Public Class MainForm3
             If index = 44 Then ConfirmClearRecent(sender, e)
             If index = 49 Then OnRewindFirstDeck(sender, e)
             If index = 50 Then OnCueFirstDeck(sender, e)
-            If index = 51 Then OnJumpToEndFirstDeck(sender, e)
+            If index = 51 Then StopButton1_Click(sender, e)
             If index = 52 Then OnPlayFirstDeck(sender, e)
             If index = 53 Then SelectFirstSlot(sender, e)
             If index = 54 Then SelectFirstSlotAlternate(sender, e)

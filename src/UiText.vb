@@ -448,7 +448,7 @@ Module UiText
     Friend Const BindingText49 As String = "Rewind first deck"
     Friend Const BindingText5 As String = "Minimize to tray"
     Friend Const BindingText50 As String = "Cue first deck"
-    Friend Const BindingText51 As String = "Jump to end first deck"
+    Friend Const BindingText51 As String = "Stop button1_"
     Friend Const BindingText52 As String = "Play first deck"
     Friend Const BindingText53 As String = "Select first slot"
     Friend Const BindingText54 As String = "Select first slot alternate"

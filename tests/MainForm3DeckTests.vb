@@ -118,4 +118,22 @@ Public Class MainForm3DeckTests
         Assert.Equal(If(stored, Globals.PrimaryColour, Globals.BackgroundColour), window.OptionCheckBox1.BackColor)
     End Sub
 
+    ' Ticking a Mixer option box stores its setting and says so; the refresh that follows shows it and runs nothing more.
+    <Fact>
+    Public Sub TickingTheMixersOptionBoxesStoresAndLogsTheirSettings()
+        Main()
+        Dim boxes() As CheckBox = {window.OptionCheckBox1, window.OptionCheckBox3, window.OptionCheckBox2}
+        Dim keys() As String = {UiText.OptionKey, UiText.SecondOptionKey, UiText.AutoModeSetting}
+        Dim saidOn() As String = {UiText.OptionOnMessage, UiText.SecondOptionOnMessage, UiText.AutoModeOnMessage}
+        Dim saidOff() As String = {UiText.OptionOffMessage, UiText.SecondOptionOffMessage, UiText.AutoModeOffMessage}
+        For i As Integer = 0 To 2
+            For Each ticked As Boolean In {Not boxes(i).Checked, boxes(i).Checked}
+                Globals.PendingMiniPlayerQueue.Clear()
+                boxes(i).Checked = ticked
+                Assert.Equal(ticked, Globals.SettingsStore.ReadSetting(keys(i), -1, -1, -1))
+                Assert.Equal({If(ticked, saidOn(i), saidOff(i))}, Globals.PendingMiniPlayerQueue.Cast(Of String)())
+            Next
+        Next
+    End Sub
+
 End Class

@@ -177,15 +177,17 @@ Public Class MainForm3DecksTests
         Assert.Equal(enumPlayerStatus.SOUND_PLAYING, Status(0))
         window.CancelButton2.PerformClick()
         Assert.Equal(enumPlayerStatus.SOUND_PAUSED, Status(0))
-        ' Slot 51 jumps to the end marker (one past the marker's distance from the end), by click and by key.
-        Globals.ChannelPlayPositions(0) = 1000
-        window.LoadTrackButton.PerformClick()
-        Assert.Equal(2001, window.ActivePlayer.GetCurrentPos(0))
+        Run(window, "SeekPlayer", 0, 1500)
         window.PlayResetButton.PerformClick()
         Assert.Equal(0, window.ActivePlayer.GetCurrentPos(0))
-        Globals.SettingsStore.WriteSetting(UiText.KeyShortcutList, Globals.KeyCodes.ComposeKeyCode(Keys.F11, True, True, True), 51, -1, -1)
-        Raise(window, "OnKeyDown", New KeyEventArgs(Keys.F11 Or Keys.Control Or Keys.Shift Or Keys.Alt))
-        Assert.Equal(2001, window.ActivePlayer.GetCurrentPos(0))
+        ' Slot 51 stops the first deck at its start, by its button, its menu item and its default key (Shift+W).
+        For Each stopFirstDeck As Action In {Sub() window.LoadTrackButton.PerformClick(), Sub() window.OpenMenuItem6.PerformClick(), Sub() Raise(window, "OnKeyDown", New KeyEventArgs(Keys.W Or Keys.Shift))}
+            window.FadePlayButton.PerformClick()
+            Run(window, "SeekPlayer", 0, 1500)
+            stopFirstDeck()
+            Assert.Equal(enumPlayerStatus.SOUND_PAUSED, Status(0))
+            Assert.Equal(0, window.ActivePlayer.GetCurrentPos(0))
+        Next
 
         window.RefreshButton2.PerformClick()
         Assert.Equal(enumPlayerStatus.SOUND_PLAYING, Status(1))
@@ -202,6 +204,55 @@ Public Class MainForm3DecksTests
         Assert.Equal(Globals.FadeMode.Prefade, Globals.CurrentFadeMode)
         window.CrossBpmButton.PerformClick()
         Assert.Equal(Globals.FadeMode.NoFade, Globals.CurrentFadeMode)
+    End Sub
+
+    ' The slot buttons and menu items of the cursor nudges (53/54, 63/64), the second deck's output device (68) and the
+    ' tempo amount and range steps (198-207) run the command their slot's key runs.
+    <Fact>
+    Public Sub SlotButtonsAndMenuItemsNudgeSwitchAndStepTheDecks()
+        Main()
+        Dim nudges(,) As Object = {{window.BrowseButton, 0, 100}, {window.SettingsMenuItem, 0, 100}, {window.DropZoneButton, 0, -100}, {window.AboutMenuItem, 0, -100},
+                                   {window.CancelButton3, 1, 100}, {window.ViewDetailsMenuItem, 1, 100}, {window.ApplyButton3, 1, -100}, {window.ViewListMenuItem, 1, -100}}
+        For deck As Integer = 0 To 1
+            Run(window, "LoadPlayer", deck, Wav("nudge" & deck, 3000), 0, False)
+            Globals.ChannelsEnabled(deck) = True
+        Next
+        For row As Integer = 0 To nudges.GetUpperBound(0)
+            Dim deck As Integer = nudges(row, 1)
+            Globals.ChannelDurations(deck) = 1000
+            nudges(row, 0).PerformClick()
+            Assert.Equal(1000 + nudges(row, 2), window.ActivePlayer.GetCurrentPos(deck))
+        Next
+
+        Globals.SettingsStore.WriteSetting(UiText.OutputDeviceEnabledKey, True, 0, -1, -1)
+        Globals.SettingsStore.WriteSetting(UiText.OutputDeviceEnabledKey, True, 1, -1, -1)
+        Dim device As Integer = CInt(Globals.SettingsStore.ReadSetting(UiText.OutputDeviceKey, 1, -1, -1))
+        window.BrowseButton5.PerformClick()
+        Assert.Equal(1 - device, CInt(Globals.SettingsStore.ReadSetting(UiText.OutputDeviceKey, 1, -1, -1)))
+        window.ThirdMenuItem.PerformClick()
+        Assert.Equal(device, CInt(Globals.SettingsStore.ReadSetting(UiText.OutputDeviceKey, 1, -1, -1)))
+
+        AmountAndRangeSteps(0, window.FirstTrackBar, window.ResetCommandItem, window.SeventeenthMenuItem2, window.NineteenthMenuItem2, window.TwentiethMenuItem, window.NinthMenuItem3, window.FirstCheckBox, window.FirstPreset4Item, window.FifteenthMenuItem2)
+        AmountAndRangeSteps(1, window.SecondTrackBar, window.SecondResetCommandItem, window.MenuItem38, window.MenuItem40, window.MenuItem41, window.ExitMenuItem6, window.SixthCheckBox, window.SecondPreset4Item, window.RedoMenuItem2)
+    End Sub
+
+    ' From a reset deck, a deck's slot items set its tempo amount to zero, step it up and down by 10, cycle the mode to
+    ' its first box, and step its range from 4 to 8.
+    Private Shared Sub AmountAndRangeSteps(ByVal deck As Integer, ByVal amount As TrackBar, ByVal reset As ToolStripItem, ByVal zero As ToolStripItem, ByVal up As ToolStripItem, ByVal down As ToolStripItem,
+                                           ByVal cycle As ToolStripItem, ByVal firstMode As CheckBox, ByVal range4 As ToolStripItem, ByVal nextRange As ToolStripItem)
+        reset.PerformClick()
+        amount.Value = 50
+        zero.PerformClick()
+        Assert.Equal(0, amount.Value)
+        up.PerformClick()
+        Assert.Equal(10, amount.Value)
+        down.PerformClick()
+        Assert.Equal(0, amount.Value)
+        cycle.PerformClick()
+        Assert.True(firstMode.Checked)
+        range4.PerformClick()
+        nextRange.PerformClick()
+        Assert.Equal(8, Globals.ChannelVolumes(deck))
     End Sub
 
     <Fact>

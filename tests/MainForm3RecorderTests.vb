@@ -252,6 +252,16 @@ Public Class MainForm3RecorderTests
         Assert.Equal(0, Globals.PlaylistViews(2).Items.Count)
     End Sub
 
+    ' The slot buttons and menu items of the searches (slots 17 to 19) start them, as the Commands buttons do.
+    <Fact>
+    Public Sub TheSearchesSlotButtonsAndMenuItemsStartThem()
+        Main()
+        MediaFolder(Path.Combine(folder, "library"))
+        For Each search As Object In {window.LoadButton2, window.FindMenuItem2, window.SaveButton, window.ReplaceMenuItem2, window.HelpButton2, window.SelectAllMenuItem2}
+            Assert.Equal({UiText.SearchTitle}, Answer(DialogResult.Cancel, Sub() search.PerformClick()))
+        Next
+    End Sub
+
     ' Runs the update check on a version file (file:// here, so nothing reaches the internet) and returns the titles of
     ' the message boxes it showed.
     Private Shared Function CheckForUpdate(ByVal xml As String) As List(Of String)

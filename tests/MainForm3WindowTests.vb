@@ -229,6 +229,21 @@ Public Class MainForm3WindowTests
         Assert.Equal("False", Setting(UiText.PrimaryModeKey))
     End Sub
 
+    ' Slots 9 and 11: their buttons and menu items toggle the mode and auto mode as the keys do.
+    <Fact>
+    Public Sub ModeAndAutoModeButtonsAndItemsToggleAsTheirKeysDo()
+        Start()
+        window.PlayPauseButton.PerformClick()
+        Assert.Equal("True", Setting(UiText.PrimaryModeKey))
+        window.PlayPauseMenuItem.PerformClick()
+        Assert.Equal("False", Setting(UiText.PrimaryModeKey))
+        Dim auto As Boolean = window.OptionCheckBox2.Checked
+        window.CueButton.PerformClick()
+        Assert.Equal(Not auto, window.OptionCheckBox2.Checked)
+        window.CueMenuItem.PerformClick()
+        Assert.Equal(auto, window.OptionCheckBox2.Checked)
+    End Sub
+
     <Fact>
     Public Sub EditMenusStoreTheTypedValueForTheirItem()
         Start()
@@ -317,6 +332,35 @@ Public Class MainForm3WindowTests
         window.HelpShortcutsMenuItem.PerformClick()
         Answer(Sub() window.HistoryMenuItem3.PerformClick())
         Assert.True(Shown(Of AboutForm)() And Shown(Of ButtonGridForm)() And Shown(Of MainForm4)())
+    End Sub
+
+    ' The slot buttons and menu items of the deck auto-load (183), the decks' mini players (211/212) and the list's
+    ' (213) run what the slots' keys run.
+    <Fact>
+    Public Sub SlotButtonsAndMenuItemsAutoLoadTheDecksAndOpenMiniPlayers()
+        Start()
+        window.MouseActionMenuItem.PerformClick()
+        window.SecondDropZoneButton.PerformClick()
+        Assert.True(Logged(UiText.DeckNotLoadedStart & "0" & UiText.DeckNotLoadedEnd) And Logged(UiText.DeckNotLoadedStart & "1" & UiText.DeckNotLoadedEnd))
+        Dim first As String = Wav("mini0"), second As String = Wav("mini1")
+        ' The auto-load picks from every list: only these two are listed.
+        For Each view As ListView In Globals.PlaylistViews
+            view.Items.Clear()
+        Next
+        Dim list As ListView = Globals.PlaylistViews(Globals.MainTabs.SelectedIndex)
+        For Each file As String In {first, second}
+            list.Items.Add(New ListViewItem({Path.GetFileName(file), file})).Selected = True
+        Next
+        For Each autoLoad As Object In {window.RefreshButton, window.ThirdMenuItem4}
+            Run("UnloadPlayer", 0, True, False)
+            Run("UnloadPlayer", 1, True, False)
+            autoLoad.PerformClick()
+            Assert.Equal({first, second}, Globals.ChannelNames.Take(2).OrderBy(Function(name) name).ToArray())
+        Next
+        window.DropZoneButton2.PerformClick()
+        window.SecondMouseActionMenuItem.PerformClick()
+        window.LoadDeckOneMenuItem.PerformClick()
+        Assert.Equal(Globals.ChannelNames.Take(2).Concat({first, second}), Globals.ChannelNames.Skip(Globals.DefaultSpacing).Take(4))
     End Sub
 
     <Fact>
