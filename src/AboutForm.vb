@@ -20,10 +20,12 @@ Partial Public Class AboutForm
     End Sub
 
     Private Sub AboutForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is always cancelled, so this instance stays alive and is only hidden. The next
+        ' Closing by the user is cancelled, so this instance stays alive and is only hidden. The next
         ' Show reuses it with its expanded state kept.
-        e.Cancel = True
-        Me.Hide()
+        If e.CloseReason = System.Windows.Forms.CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
     Private Sub AboutForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
