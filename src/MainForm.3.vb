@@ -41,7 +41,7 @@ Partial Public Class MainForm
         If AudioEngine.GetPlayerStatus(0) = AudioDjStudio.enumPlayerStatus.SOUND_PLAYING Then
             ' Close is already cancelled at this point, so answering No leaves the window open and
             ' the track playing.
-            If MsgBox(UiText.StopPlayerPromptStart & (deckNumber + 1).ToString & UiText.StopPlayerPromptEnd, MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question, UiText.StopPlayerCaption) = MsgBoxResult.No Then
+            If MsgBox(UiText.StopPlayerPromptStart & (deckNumber + 1).ToString & UiText.StopPlayerPromptEnd, MsgBoxStyle.YesNo + MsgBoxStyle.Question, UiText.StopPlayerCaption) = MsgBoxResult.No Then
                 Return
             Else
                 PauseTrack()
