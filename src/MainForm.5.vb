@@ -45,10 +45,13 @@ Partial Public Class MainForm
 
     Private Sub ReportError(ByVal TextMsg As String, ByVal ErrNumber As Integer, ByVal DisplayMessage As Boolean)
 
+        Globals.DebugLogger.WriteLog(TextMsg & " (" & ErrNumber.ToString & ")")
+
         ' Only a True DisplayMessage unloads the track, so a failed play, pause or seek leaves the
         ' deck empty.
         If DisplayMessage = True Then
 
+            ShowMessage(TextMsg & " (" & ErrNumber.ToString & ")")
             UnloadTrack()
 
         End If
@@ -443,11 +446,11 @@ Partial Public Class MainForm
         Dim StatusText As String = ""
 
         ' StatusText stays empty when the player reports a status other than the four checked.
-        ButtonImage = ImageResources.Pause32
+        ButtonImage = ImageResources.Play32
         If HasTrack Then
             If AudioEngine.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING Then
                 StatusText = UiText.PlayingStatusText
-                ButtonImage = ImageResources.Play32
+                ButtonImage = ImageResources.Pause32
             ElseIf AudioEngine.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PAUSED Then
                 StatusText = UiText.PausedStatusText
             ElseIf AudioEngine.GetPlayerStatus(0) = enumPlayerStatus.SOUND_STOPPED Then
