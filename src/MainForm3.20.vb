@@ -47,9 +47,8 @@ Partial Public Class MainForm3
             Globals.ChannelAdjustments(0) = Globals.AdjustmentKind.None
             QueueLogMessage(UiText.Deck1TempoOffMessage)
         End If
-        ' When the bar moves, its ValueChanged handler also writes ChannelPans(0) and applies
-        ' settings. AutoAdvance is known to be false at this point.
         FirstTrackBar.Value = 0
+        Globals.ChannelPans(0) = 0
         UpdatePlayerVolumes()
         RefreshPlayerDisplay(Me, EventArgs.Empty)
     End Sub
