@@ -711,7 +711,6 @@ Partial Public Class MainForm3
                     If loopCount > 0 Then buttonTitle = buttonTitle & UiText.LoopCountOpen & Globals.Utility.FormatSeconds(loopCount, 1) & ")"
 
                     Globals.ActionButtons(buttonNumber).Text = buttonTitle
-                    Globals.ActionButtons(buttonNumber).ForeColor = SystemColors.ControlText
 
                 End If
 
