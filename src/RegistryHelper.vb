@@ -68,9 +68,9 @@ Public Class RegistryHelper
        
 
         If ValueName = "TalkOver" Then
-            key = ParentKey.OpenSubKey(SubKey, True)
+            key = ParentKey.OpenSubKey(SubKey)
         Else
-            key = ParentKey.OpenSubKey(SubKey, True)
+            key = ParentKey.OpenSubKey(SubKey)
         End If
 
 
@@ -103,7 +103,9 @@ Public Class RegistryHelper
             If Not (key Is Nothing) Then
                 ' DeleteValue throws for a name that doesn't exist, and the Catch turns that into
                 ' False.
-                key.DeleteValue(ValueName)
+                Using key
+                    key.DeleteValue(ValueName)
+                End Using
                 Return True
             Else
                 Return False
@@ -130,7 +132,7 @@ Public Class RegistryHelper
                       ByVal SubKey As String) As Boolean
         Try
             ' Создаём необходимый раздел.
-            ParentKey.CreateSubKey(SubKey)
+            ParentKey.CreateSubKey(SubKey).Close()
             ' CreateSubKey opens an existing key instead of failing, so calling this twice still
             ' returns True.
             Return True
@@ -143,12 +145,14 @@ Public Class RegistryHelper
                       ByVal SubKey As String) As Integer
         Try
             ' Открываем ключ и запрашиваем число значений, находящихся в нем.
-            Dim key = ParentKey.OpenSubKey(SubKey, True)
+            Dim key = ParentKey.OpenSubKey(SubKey)
             If key Is Nothing Then
                 ' A missing subkey counts as zero values.
                 Return 0
             Else
-                Return key.ValueCount
+                Using key
+                    Return key.ValueCount
+                End Using
             End If
         Catch ex As Exception
         End Try
@@ -160,7 +164,9 @@ Public Class RegistryHelper
         Try
             Dim key = ParentKey.OpenSubKey(SubKey)
             If Not (key Is Nothing) Then
-                strSubKeys = key.GetSubKeyNames()
+                Using key
+                    strSubKeys = key.GetSubKeyNames()
+                End Using
                 Return True
             Else
                 ' On False the ByRef array keeps whatever the caller passed in.
@@ -178,7 +184,9 @@ Public Class RegistryHelper
         Try
             Dim key = ParentKey.OpenSubKey(SubKey)
             If Not (key Is Nothing) Then
-                strKeys = key.GetValueNames()
+                Using key
+                    strKeys = key.GetValueNames()
+                End Using
                 Return True
             Else
                 Return False
