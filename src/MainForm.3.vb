@@ -29,10 +29,11 @@ Partial Public Class MainForm
     Friend WithEvents DropLabel As System.Windows.Forms.Label
 
     ''' <summary>
-    ''' Closing is always cancelled and the form is only hidden, so this instance stays in
-    ''' Globals.MiniPlayers and keeps its deck number.
+    ''' Closing by the user is always cancelled and the form is only hidden, so this instance
+    ''' stays in Globals.MiniPlayers and keeps its deck number.
     ''' </summary>
     Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason <> System.Windows.Forms.CloseReason.UserClosing Then Exit Sub
         ' We got to do this to preserve the form's layout
         e.Cancel = True
 
