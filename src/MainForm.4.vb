@@ -302,7 +302,7 @@ Partial Public Class MainForm
         ' Deck number is shown one-based in the message.
         message = UiText.ConfirmWaitStart + CStr(deckNumber + 1) + UiText.ConfirmWaitMiddle + CStr(deckNumber + 1) + UiText.ConfirmWaitEnd
 
-        answer = MsgBox(message, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, UiText.ConfirmWaitTitle)
+        answer = MsgBox(message, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, UiText.ConfirmWaitTitle)
 
         If (answer = vbYes) Then
             Return True

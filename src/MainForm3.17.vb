@@ -415,7 +415,7 @@ Partial Public Class MainForm3
     ''' </summary>
     Private Function ConfirmDeckAction(ByVal deck As Integer) As Boolean
         Dim result As MsgBoxResult
-        result = MsgBox(UiText.ConfirmDeckStart & (deck + 1) & UiText.ConfirmDeckMiddle & (deck + 1) & UiText.ConfirmDeckEnd, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, UiText.ConfirmDeckTitle)
+        result = MsgBox(UiText.ConfirmDeckStart & (deck + 1) & UiText.ConfirmDeckMiddle & (deck + 1) & UiText.ConfirmDeckEnd, MsgBoxStyle.Question + MsgBoxStyle.YesNo, UiText.ConfirmDeckTitle)
         If result = MsgBoxResult.Yes Then
             Return True
         Else
@@ -630,7 +630,7 @@ Partial Public Class MainForm3
         ' happens at once. Answering No cancels the jump.
         If ActivePlayer.GetPlayerStatus(0) = AudioDjStudio.enumPlayerStatus.SOUND_PLAYING Then
             Dim answer As MsgBoxResult
-            answer = MsgBox(UiText.ConfirmJumpWhilePlaying, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, UiText.ConfirmTitle)
+            answer = MsgBox(UiText.ConfirmJumpWhilePlaying, MsgBoxStyle.Question + MsgBoxStyle.YesNo, UiText.ConfirmTitle)
             If (answer = MsgBoxResult.No) Then
                 Return
             End If

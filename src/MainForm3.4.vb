@@ -246,7 +246,7 @@ Partial Public Class MainForm3
         ' When paused, both questions are skipped and the program goes straight to saving the
         ' counter and exiting.
         If Not Globals.IsPaused Then
-            VarMsgBox = MsgBox(UiText.CDStr + Application.ProductName + UiText.StayOperation, MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, UiText.RedMsg)
+            VarMsgBox = MsgBox(UiText.CDStr + Application.ProductName + UiText.StayOperation, MsgBoxStyle.YesNo + MsgBoxStyle.Question, UiText.RedMsg)
             If VarMsgBox = MsgBoxResult.No Then
                 e.Cancel = True
                 Exit Sub
@@ -255,7 +255,7 @@ Partial Public Class MainForm3
             ' Only decks 0 and 1 are checked. Or, unlike OrElse, always queries both statuses. A
             ' playing deck at any other index gets no warning.
             If ActivePlayer.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING Or ActivePlayer.GetPlayerStatus(1) = enumPlayerStatus.SOUND_PLAYING Then
-                VarMsgBox1 = MsgBox(Application.ProductName + UiText.PlayingCloseWarning, MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, UiText.PlayingCloseTitle)
+                VarMsgBox1 = MsgBox(Application.ProductName + UiText.PlayingCloseWarning, MsgBoxStyle.YesNo + MsgBoxStyle.Question, UiText.PlayingCloseTitle)
                 If VarMsgBox1 = MsgBoxResult.No Then
                     e.Cancel = True
                     Exit Sub

@@ -204,7 +204,7 @@ Partial Public Class MainForm4
             Dim 文件路径 As String
             Dim 第一个选择索引 As Integer = Globals.ListViewHelper.FirstSelectedItem(TrackListView)
             文件路径 = TrackListView.Items(第一个选择索引).SubItems(3).Text
-            Dim 删除提示 As MsgBoxResult = MsgBox(UiText.DeleteConfirmPrefix & Globals.Utility.GetPathPart(文件路径, False, 0, True, True) & UiText.DeleteConfirmMiddle & Application.ProductName & UiText.DeleteConfirmSuffix, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, UiText.DeleteConfirmTitle)
+            Dim 删除提示 As MsgBoxResult = MsgBox(UiText.DeleteConfirmPrefix & Globals.Utility.GetPathPart(文件路径, False, 0, True, True) & UiText.DeleteConfirmMiddle & Application.ProductName & UiText.DeleteConfirmSuffix, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, UiText.DeleteConfirmTitle)
             If 删除提示 = vbYes Then
                 ' The preview is closed before deletion so it does not hold the file; if deletion
                 ' fails it is reloaded below.
