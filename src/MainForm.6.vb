@@ -410,10 +410,8 @@ Partial Public Class MainForm
         Else
             Globals.ChannelAdjustments(deckIndex) = Globals.AdjustmentKind.None
         End If
-        ' Setting the slider to 0 raises ValueChanged only if it was not already 0, and that
-        ' handler then zeroes ChannelPans. Unlike the other modes, ChannelPans is not zeroed
-        ' directly here.
         FirstTrackBar2.Value = 0
+        Globals.ChannelPans(deckIndex) = 0
         ApplyVolumeAndTempo()
         UpdateMenuChecks()
     End Sub
