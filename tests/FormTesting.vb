@@ -151,6 +151,10 @@ Friend Module FormTesting
         window.Close()
         Assert.False(window.Visible)
         Assert.False(window.IsDisposed)
+        ' A close that the user did not ask for, such as Windows shutting down, is let through.
+        Dim shutdown As New FormClosingEventArgs(CloseReason.WindowsShutDown, False)
+        Raise(window, "OnFormClosing", shutdown)
+        Assert.False(shutdown.Cancel)
     End Sub
 
 End Module

@@ -130,6 +130,7 @@ Public Class MainForm3GridTests
         Assert.Equal({"", a, taken}, {Clip(0), Clip(1), Clip(2)})
         Assert.Equal({b, c}, {Clip(12), Clip(13)})
         Assert.Contains(Path.GetFileNameWithoutExtension(b), Globals.ActionButtons(12).Text)
+        Assert.Equal({SystemColors.ControlDark, SystemColors.ControlText}, {Globals.ActionButtons(0).ForeColor, Globals.ActionButtons(1).ForeColor})
         Drop(14, New DataObject(DataFormats.FileDrop, {d, e}))
         Assert.Equal(d, Clip(14))
         Assert.DoesNotContain(e, Enumerable.Range(0, 144).Select(Function(i) Clip(i)))

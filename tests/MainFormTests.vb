@@ -71,6 +71,12 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub AMissingTrackIsReportedWithItsErrorNumber()
+        Dim shown As List(Of String) = WithDialogs(Sub() Open(0, Path.Combine(folder, "gone.wav")))
+        Assert.Contains(shown, Function(text) text.EndsWith("|" & UiText.FileNotFound & " (-2)"))
+    End Sub
+
+    <Fact>
     Public Sub BrowseLoadsThroughOneDialogAndIsRefusedWhilePlaying()
         Dim track As String = MakeWav("browsed", 0, 300, 0)
         Dim player As MainForm = Open(0)
