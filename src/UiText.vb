@@ -1,4 +1,4 @@
-' Texts, settings keys and formats the forms read (issue 4).
+' Texts, settings keys and formats the forms read.
 Module UiText
     Friend Const AboutMenuItem2Name As String = "AboutMenuItem2"
     Friend Const AboutMenuItem2Text As String = "Delete"

@@ -1,4 +1,4 @@
-' The rules the settings, lists, paths, formats, keys, statistics and messages rest on (issue 5).
+' The rules the settings, lists, paths, formats, keys, statistics and messages rest on.
 Public Class GlobalsTests
 
     Private Shared Function Unique() As String

@@ -1,4 +1,4 @@
-' The track organiser's jobs, run through its own menus, buttons and lists (issue 8).
+' The track organiser's jobs, run through its own menus, buttons and lists.
 Public Class MainForm4Tests
 
     ' A track at 1000 Hz with a quarter second of silence at both ends.
