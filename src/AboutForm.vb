@@ -35,7 +35,7 @@ Partial Public Class AboutForm
         Else
             ' Because KeyPreview is on, this form sees keys before its child controls. Every key
             ' except Escape is queued here.
-            Globals.PendingDeletes.Enqueue(e)
+            Globals.PendingKeyEvents.Enqueue(e)
         End If
 
     End Sub

@@ -182,7 +182,7 @@ Module Globals
 
     ' Queues between windows and workers.
     Friend MainCommandQueue As New Queue
-    Friend PendingDeletes As New Queue
+    Friend PendingKeyEvents As New Queue
     Friend PendingTracks As New Queue
     Friend PendingMiniPlayerQueue As New Queue
     Friend PendingSampleQueue As New Queue

@@ -7,7 +7,7 @@ Partial Public Class MainForm
     ''' </summary>
     Friend WithEvents PrimaryDropButton As System.Windows.Forms.Button
     Friend WithEvents SecondaryDropButton As System.Windows.Forms.Button
-    Friend WithEvents TertiaryDropButton As System.Windows.Forms.Button
+    Friend WithEvents PlayPauseButton As System.Windows.Forms.Button
     Friend WithEvents DropHintLabel As System.Windows.Forms.Label
     Friend WithEvents DropStatusLabel As System.Windows.Forms.Label
     ''' <summary>

@@ -64,7 +64,7 @@ Partial Public Class MainForm
         If e.KeyCode = Windows.Forms.Keys.Escape Then
             Me.Close()
         Else
-            Globals.PendingDeletes.Enqueue(e)
+            Globals.PendingKeyEvents.Enqueue(e)
         End If
     End Sub
 
@@ -303,7 +303,7 @@ Partial Public Class MainForm
         Globals.Utility.ScaleControl(EleventhButton, 536, 175, 30, 30, Me.Size, Globals.WindowKind.MiniPlayer_DJ, 0)
         Globals.Utility.ScaleControl(FourthButton, 415, 211, 30, 30, Me.Size, Globals.WindowKind.MiniPlayer_DJ, 0)
         Globals.Utility.ScaleControl(EighthButton2, 536, 211, 30, 30, Me.Size, Globals.WindowKind.MiniPlayer_DJ, 0)
-        Globals.Utility.ScaleControl(TertiaryDropButton, 445, 175, 91, 66, Me.Size, Globals.WindowKind.MiniPlayer_DJ, 0)
+        Globals.Utility.ScaleControl(PlayPauseButton, 445, 175, 91, 66, Me.Size, Globals.WindowKind.MiniPlayer_DJ, 0)
         Globals.Utility.ScaleControl(FirstTrackBar2, 100, 246, 279, 30, Me.Size, Globals.WindowKind.MiniPlayer_DJ, 0)
         Globals.Utility.ScaleControl(ThirdCheckBox2, 5, 246, 30, 30, Me.Size, Globals.WindowKind.MiniPlayer_DJ, -1)
         Globals.Utility.ScaleControl(SecondCheckBox2, 35, 246, 30, 30, Me.Size, Globals.WindowKind.MiniPlayer_DJ, -1)

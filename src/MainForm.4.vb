@@ -41,7 +41,7 @@ Partial Public Class MainForm
         SetButtonTooltip(SecondaryDropButton, 49, False)
         SetButtonTooltip(PrimaryDropButton, 50, True)
         SetButtonTooltip(TenthButton2, 51, True)
-        SetButtonTooltip(TertiaryDropButton, 52, False)
+        SetButtonTooltip(PlayPauseButton, 52, False)
         SetButtonTooltip(FifthButton, 53, False)
         SetButtonTooltip(FourthButton, 54, False)
         SetButtonTooltip(SeventhButton2, 55, False)

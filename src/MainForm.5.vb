@@ -479,9 +479,9 @@ Partial Public Class MainForm
 
         ' The image is compared by reference; the assignment is skipped only when that same object
         ' is already set.
-        If ButtonImage Is TertiaryDropButton.Image Then
+        If ButtonImage Is PlayPauseButton.Image Then
         Else
-            TertiaryDropButton.Image = ButtonImage
+            PlayPauseButton.Image = ButtonImage
         End If
 
         If HasTrack Then
@@ -656,8 +656,8 @@ Partial Public Class MainForm
                 PlayButtonColour = Globals.ActiveColour
             End If
         End If
-        If PlayButtonColour <> TertiaryDropButton.BackColor Then
-            TertiaryDropButton.BackColor = PlayButtonColour
+        If PlayButtonColour <> PlayPauseButton.BackColor Then
+            PlayPauseButton.BackColor = PlayButtonColour
         End If
 
         TitleFore = Color.DarkRed

@@ -34,7 +34,7 @@ Partial Public Class MainForm
         ApplyVolumeAndTempo()
     End Sub
 
-    Private Sub ToggleLoopClick(ByVal sender As Object, ByVal e As EventArgs) Handles TertiaryDropButton.Click
+    Private Sub TogglePlayPauseClick(ByVal sender As Object, ByVal e As EventArgs) Handles PlayPauseButton.Click
         TogglePlayPause()
     End Sub
 

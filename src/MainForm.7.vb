@@ -163,16 +163,16 @@ Partial Public Class MainForm
     Private Sub ForwardDragEvent25(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PrimaryDropButton.DragOver
         UpdateDragEffect(e)
     End Sub
-    Private Sub ClearSelectionDragEvent08(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TertiaryDropButton.DragDrop
+    Private Sub ClearSelectionDragEvent08(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PlayPauseButton.DragDrop
         If Globals.ActiveList = Globals.PlaylistKind.None Or Globals.ActiveList = Globals.PlaylistKind.History Or Globals.ActiveList = Globals.PlaylistKind.Suggest Then
             Globals.ListViewHelper.SelectNone(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex))
         End If
         HandleDrop(sender, e)
     End Sub
-    Private Sub ForwardDragEvent26(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TertiaryDropButton.DragEnter
+    Private Sub ForwardDragEvent26(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PlayPauseButton.DragEnter
         UpdateDragEffect(e)
     End Sub
-    Private Sub ForwardDragEvent27(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TertiaryDropButton.DragOver
+    Private Sub ForwardDragEvent27(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PlayPauseButton.DragOver
         UpdateDragEffect(e)
     End Sub
     Private Sub ClearSelectionDragEvent09(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DropHintLabel.DragDrop

@@ -84,7 +84,7 @@ Partial Class MainForm
         Me.PlaylistSeparatorTwo = New System.Windows.Forms.ToolStripSeparator
         Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SecondaryDropButton = New System.Windows.Forms.Button
-        Me.TertiaryDropButton = New System.Windows.Forms.Button
+        Me.PlayPauseButton = New System.Windows.Forms.Button
         Me.DropHintLabel = New System.Windows.Forms.Label
         Me.DropStatusLabel = New System.Windows.Forms.Label
         Me.PlaybackProgressBar = New System.Windows.Forms.ProgressBar
@@ -150,7 +150,7 @@ Partial Class MainForm
         Me.MainGroupBox.Controls.Add(Me.EleventhButton)
         Me.MainGroupBox.Controls.Add(Me.PrimaryDropButton)
         Me.MainGroupBox.Controls.Add(Me.SecondaryDropButton)
-        Me.MainGroupBox.Controls.Add(Me.TertiaryDropButton)
+        Me.MainGroupBox.Controls.Add(Me.PlayPauseButton)
         Me.MainGroupBox.Controls.Add(Me.DropHintLabel)
         Me.MainGroupBox.Controls.Add(Me.DropStatusLabel)
         Me.MainGroupBox.Controls.Add(Me.PlaybackProgressBar)
@@ -843,16 +843,16 @@ Partial Class MainForm
         Me.SecondaryDropButton.Text = "0"
         Me.SecondaryDropButton.UseVisualStyleBackColor = True
         '
-        'TertiaryDropButton
+        'PlayPauseButton
         '
-        Me.TertiaryDropButton.AllowDrop = True
-        Me.TertiaryDropButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TertiaryDropButton.Image = ImageResources.Play32
-        Me.TertiaryDropButton.Location = New System.Drawing.Point(445, 175)
-        Me.TertiaryDropButton.Name = "PP"
-        Me.TertiaryDropButton.Size = New System.Drawing.Size(91, 66)
-        Me.TertiaryDropButton.TabIndex = 9
-        Me.TertiaryDropButton.UseVisualStyleBackColor = True
+        Me.PlayPauseButton.AllowDrop = True
+        Me.PlayPauseButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PlayPauseButton.Image = ImageResources.Play32
+        Me.PlayPauseButton.Location = New System.Drawing.Point(445, 175)
+        Me.PlayPauseButton.Name = "PP"
+        Me.PlayPauseButton.Size = New System.Drawing.Size(91, 66)
+        Me.PlayPauseButton.TabIndex = 9
+        Me.PlayPauseButton.UseVisualStyleBackColor = True
         '
         'DropHintLabel
         '

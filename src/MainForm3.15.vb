@@ -266,10 +266,10 @@ Partial Public Class MainForm3
 
         End If
 
-        If PendingDeletes.Count > 0 Then
+        If PendingKeyEvents.Count > 0 Then
             ' The same dequeued object is passed as sender and as key arguments. Anything other
             ' than a KeyEventArgs makes CType throw.
-            Dim pending_key As Object = PendingDeletes.Dequeue
+            Dim pending_key As Object = PendingKeyEvents.Dequeue
             HandleShortcutKeyDown(pending_key, CType(pending_key, KeyEventArgs))
 
         End If

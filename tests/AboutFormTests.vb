@@ -58,10 +58,10 @@ Public Class AboutFormTests
             AssertEscapeAndClosingHide(about)
             about.Show()
             Dim key As New KeyEventArgs(Keys.F5)
-            Globals.PendingDeletes.Clear()
+            Globals.PendingKeyEvents.Clear()
             Raise(about, "OnKeyDown", key)
             Assert.True(about.Visible)
-            Assert.Same(key, Globals.PendingDeletes.Dequeue())
+            Assert.Same(key, Globals.PendingKeyEvents.Dequeue())
         End Using
     End Sub
 

@@ -107,7 +107,7 @@ Public Class MainForm3WindowTests
         Assert.False(about.Visible)
         Run("OnUpdateTick", Nothing, EventArgs.Empty)
         Assert.True(about.Visible)
-        Assert.Equal(0, Globals.PendingDeletes.Count)
+        Assert.Equal(0, Globals.PendingKeyEvents.Count)
     End Sub
 
     <Fact>

@@ -41,7 +41,7 @@ Public Class MainFormTests
         If Globals.MainTabs.TabPages.Count = 0 Then Globals.MainTabs.TabPages.AddRange(Globals.ListTabs)
         Globals.MainTabs.SelectedIndex = 0
         Globals.MainCommandQueue.Clear()
-        Globals.PendingDeletes.Clear()
+        Globals.PendingKeyEvents.Clear()
         If track <> "" Then Globals.SettingsStore.WriteSetting(UiText.MiniPlayerFileKey, track, index, -1, -1)
         Assert.True(Globals.MiniPlayerManager.ShowMiniPlayer(index))
         Return Globals.MiniPlayers(index)
@@ -83,7 +83,7 @@ Public Class MainFormTests
         player.TrackOpenDialog.FileName = track
         Assert.Equal(1, Answer(DialogResult.OK, Sub() player.SecondButton.PerformClick()).Count)
         Assert.Equal(track, Globals.ChannelNames(Deck(player)))
-        player.TertiaryDropButton.PerformClick()
+        player.PlayPauseButton.PerformClick()
         Assert.Equal({UiText.MessageTitle}, Answer(DialogResult.OK, Sub() player.ExportMenuItem.PerformClick()))
     End Sub
 
@@ -107,7 +107,7 @@ Public Class MainFormTests
             Raise(zone, "OnDragDrop", args)
             Assert.Equal(track, Globals.ChannelNames(Deck(player)))
         Next
-        player.TertiaryDropButton.PerformClick()
+        player.PlayPauseButton.PerformClick()
         Dim other As New DragEventArgs(New DataObject(DataFormats.FileDrop, {MakeWav("late", 0, 200, 0)}), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
         Assert.Single(Answer(DialogResult.OK, Sub() Raise(player.DropLabel, "OnDragDrop", other)))
         Assert.Contains("drop30", Globals.ChannelNames(Deck(player)))
@@ -116,9 +116,9 @@ Public Class MainFormTests
     <Fact>
     Public Sub PlayPauseRewindAndSeekByClickingTheProgressBar()
         Dim player As MainForm = Open(2, MakeWav("transport", 0, 2000, 0))
-        player.TertiaryDropButton.PerformClick()
+        player.PlayPauseButton.PerformClick()
         Assert.True(Playing(player))
-        player.TertiaryDropButton.PerformClick()
+        player.PlayPauseButton.PerformClick()
         Assert.False(Playing(player))
         Raise(player.PlaybackProgressBar, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, player.PlaybackProgressBar.Width \ 2, 5, 0))
         Assert.InRange(player.AudioEngine.GetCurrentPos(0), 950, 1050)
@@ -281,9 +281,9 @@ Public Class MainFormTests
     <Fact>
     Public Sub UnloadEmptiesTheDeckAndTheEngineButNotWhilePlaying()
         Dim player As MainForm = Open(0, MakeWav("unload", 0, 500, 0))
-        player.TertiaryDropButton.PerformClick()
+        player.PlayPauseButton.PerformClick()
         Assert.Single(Answer(DialogResult.OK, Sub() player.EleventhButton.PerformClick()))
-        player.TertiaryDropButton.PerformClick()
+        player.PlayPauseButton.PerformClick()
         player.EleventhButton.PerformClick()
         Assert.Equal("", Globals.ChannelNames(Deck(player)))
         Assert.Equal(0, player.AudioEngine.GetSoundDuration(0))
@@ -311,7 +311,7 @@ Public Class MainFormTests
         Assert.True(player.TopMost And player.OpenMenuItem.Checked)
         player.ImportMenuItem.PerformClick()
         Assert.True(player.ImportMenuItem.Checked)
-        player.TertiaryDropButton.PerformClick()
+        player.PlayPauseButton.PerformClick()
         Pump(Function() Globals.ChannelNames(Deck(player)) = "")
         Assert.Equal("", Globals.ChannelNames(Deck(player)))
         Globals.RecentHistory.LoadHistory()
@@ -324,7 +324,7 @@ Public Class MainFormTests
     <Fact>
     Public Sub EscapeAndClosingHideTheWindowAskingFirstWhilePlaying()
         Dim player As MainForm = Open(0, MakeWav("close", 0, 2000, 0))
-        player.TertiaryDropButton.PerformClick()
+        player.PlayPauseButton.PerformClick()
         Assert.Single(Answer(DialogResult.No, Sub() Raise(player, "OnKeyDown", New KeyEventArgs(Keys.Escape))))
         Assert.True(player.Visible And Playing(player))
         Answer(DialogResult.Yes, Sub() player.SaveMenuItem.PerformClick())
@@ -351,7 +351,7 @@ Public Class MainFormTests
     Public Sub KeysOtherThanEscapeGoToTheMainWindow()
         Dim player As MainForm = Open(0)
         Raise(player, "OnKeyDown", New KeyEventArgs(Keys.F5))
-        Assert.Equal(Keys.F5, CType(Globals.PendingDeletes.Dequeue(), KeyEventArgs).KeyCode)
+        Assert.Equal(Keys.F5, CType(Globals.PendingKeyEvents.Dequeue(), KeyEventArgs).KeyCode)
         Assert.True(player.Visible)
     End Sub
 
