@@ -26,8 +26,8 @@ Partial Class MainForm3
     Friend WithEvents SecondSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ThirdSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents TrayMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents VolumeTrackBar2 As System.Windows.Forms.TrackBar
-    Friend WithEvents PositionTrackBar As System.Windows.Forms.TrackBar
+    Friend WithEvents Deck1VolumeTrackBar As System.Windows.Forms.TrackBar
+    Friend WithEvents Deck2VolumeTrackBar As System.Windows.Forms.TrackBar
     Friend WithEvents ContextMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FourthSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents FifthSeparator As System.Windows.Forms.ToolStripSeparator

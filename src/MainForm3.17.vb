@@ -173,58 +173,58 @@ Partial Public Class MainForm3
         DetailsButton2_Click(sender, e)
     End Sub
     Private Sub VolumeMinMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VolumeMinMenuItem.Click
-        ' These volume menu items act on VolumeTrackBar2 only.
-        VolumeTrackBar2.Value = VolumeTrackBar2.Minimum
+        ' These volume menu items act on Deck1VolumeTrackBar only.
+        Deck1VolumeTrackBar.Value = Deck1VolumeTrackBar.Minimum
     End Sub
     Private Sub VolumeMaxMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VolumeMaxMenuItem.Click
-        VolumeTrackBar2.Value = VolumeTrackBar2.Maximum
+        Deck1VolumeTrackBar.Value = Deck1VolumeTrackBar.Maximum
     End Sub
     Private Sub VolumeUpMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VolumeUpMenuItem.Click
         Dim value As Integer
-        value = VolumeTrackBar2.Value
+        value = Deck1VolumeTrackBar.Value
         ' Steps by 10 and clamps to the bar's range, because assigning a TrackBar Value outside
         ' Minimum..Maximum throws ArgumentOutOfRangeException. With a maximum of 100, a value of
         ' 95 becomes 100 rather than 105.
         value = value + 10
-        If (value > VolumeTrackBar2.Maximum) Then
-            value = VolumeTrackBar2.Maximum
+        If (value > Deck1VolumeTrackBar.Maximum) Then
+            value = Deck1VolumeTrackBar.Maximum
         End If
-        VolumeTrackBar2.Value = value
+        Deck1VolumeTrackBar.Value = value
     End Sub
     Private Sub VolumeDownMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VolumeDownMenuItem.Click
         Dim value As Integer
-        value = VolumeTrackBar2.Value
+        value = Deck1VolumeTrackBar.Value
         ' Same clamp downwards: with a minimum of 0, a value of 4 becomes 0 rather than -6.
         value = value - 10
-        If (value < VolumeTrackBar2.Minimum) Then
-            value = VolumeTrackBar2.Minimum
+        If (value < Deck1VolumeTrackBar.Minimum) Then
+            value = Deck1VolumeTrackBar.Minimum
         End If
-        VolumeTrackBar2.Value = value
+        Deck1VolumeTrackBar.Value = value
     End Sub
     Private Sub PositionMinMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PositionMinMenuItem.Click
-        PositionTrackBar.Value = PositionTrackBar.Minimum
+        Deck2VolumeTrackBar.Value = Deck2VolumeTrackBar.Minimum
     End Sub
     Private Sub PositionMaxMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PositionMaxMenuItem.Click
-        PositionTrackBar.Value = PositionTrackBar.Maximum
+        Deck2VolumeTrackBar.Value = Deck2VolumeTrackBar.Maximum
     End Sub
     Private Sub PositionUpMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PositionUpMenuItem.Click
         Dim value As Integer
-        value = PositionTrackBar.Value
-        ' Same step of 10 and clamp as the volume items, applied to PositionTrackBar.
+        value = Deck2VolumeTrackBar.Value
+        ' Same step of 10 and clamp as the volume items, applied to Deck2VolumeTrackBar.
         value = value + 10
-        If (value > PositionTrackBar.Maximum) Then
-            value = PositionTrackBar.Maximum
+        If (value > Deck2VolumeTrackBar.Maximum) Then
+            value = Deck2VolumeTrackBar.Maximum
         End If
-        PositionTrackBar.Value = value
+        Deck2VolumeTrackBar.Value = value
     End Sub
     Private Sub PositionDownMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PositionDownMenuItem.Click
         Dim value As Integer
-        value = PositionTrackBar.Value
+        value = Deck2VolumeTrackBar.Value
         value = value - 10
-        If (value < PositionTrackBar.Minimum) Then
-            value = PositionTrackBar.Minimum
+        If (value < Deck2VolumeTrackBar.Minimum) Then
+            value = Deck2VolumeTrackBar.Minimum
         End If
-        PositionTrackBar.Value = value
+        Deck2VolumeTrackBar.Value = value
     End Sub
 
     ''' <summary>

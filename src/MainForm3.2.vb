@@ -306,10 +306,10 @@ Partial Public Class MainForm3
         If Globals.CurrentFadeMode = Globals.FadeMode.Crossfade Then
             Globals.CurrentFadeMode = Globals.FadeMode.NoFade
             If Globals.NextFadeChannel = 0 Then
-                VolumeTrackBar2.Value = VolumeTrackBar2.Maximum
+                Deck1VolumeTrackBar.Value = Deck1VolumeTrackBar.Maximum
             End If
             If Globals.NextFadeChannel = 1 Then
-                PositionTrackBar.Value = PositionTrackBar.Maximum
+                Deck2VolumeTrackBar.Value = Deck2VolumeTrackBar.Maximum
             End If
             ' CurrentFadeChannel is -1 when the crossfade started without a loaded deck to fade
             ' in.

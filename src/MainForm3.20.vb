@@ -3,30 +3,30 @@ Imports AudioDjStudio
 Partial Public Class MainForm3
     Inherits System.Windows.Forms.Form
 
-    Private Sub VolumeTrackBar2_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles VolumeTrackBar2.DragEnter
+    Private Sub Deck1VolumeTrackBar_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Deck1VolumeTrackBar.DragEnter
     End Sub
 
     ''' <summary>
     ''' Scroll and ValueChanged both write the same slot, so either event keeps it in step with the
     ''' bar.
     ''' </summary>
-    Private Sub VolumeTrackBar2_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles VolumeTrackBar2.Scroll
-        Globals.ChannelSampleCounts(0) = VolumeTrackBar2.Value
+    Private Sub Deck1VolumeTrackBar_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles Deck1VolumeTrackBar.Scroll
+        Globals.ChannelSampleCounts(0) = Deck1VolumeTrackBar.Value
         UpdatePlayerVolumes()
     End Sub
 
-    Private Sub VolumeTrackBar2_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VolumeTrackBar2.ValueChanged
-        Globals.ChannelSampleCounts(0) = VolumeTrackBar2.Value
+    Private Sub Deck1VolumeTrackBar_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Deck1VolumeTrackBar.ValueChanged
+        Globals.ChannelSampleCounts(0) = Deck1VolumeTrackBar.Value
         UpdatePlayerVolumes()
     End Sub
 
-    Private Sub PositionTrackBar_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles PositionTrackBar.Scroll
-        Globals.ChannelSampleCounts(1) = PositionTrackBar.Value
+    Private Sub Deck2VolumeTrackBar_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles Deck2VolumeTrackBar.Scroll
+        Globals.ChannelSampleCounts(1) = Deck2VolumeTrackBar.Value
         UpdatePlayerVolumes()
     End Sub
 
-    Private Sub PositionTrackBar_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PositionTrackBar.ValueChanged
-        Globals.ChannelSampleCounts(1) = PositionTrackBar.Value
+    Private Sub Deck2VolumeTrackBar_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Deck2VolumeTrackBar.ValueChanged
+        Globals.ChannelSampleCounts(1) = Deck2VolumeTrackBar.Value
         UpdatePlayerVolumes()
     End Sub
 

@@ -349,7 +349,7 @@ Partial Public Class MainForm3
         Dim level As Integer = CInt(Val(Globals.SettingsStore.ReadSetting(UiText.DSP_VOL1, -1, -1, -1)))
         If level <> 0 Then
             Globals.SettingsStore.WriteSetting(UiText.DSP_VOL1, 0, -1, -1, -1)
-            Dim bar As TrackBar = If(Globals.ScanCount = 0, VolumeTrackBar2, If(Globals.ScanCount = 1, PositionTrackBar, Nothing))
+            Dim bar As TrackBar = If(Globals.ScanCount = 0, Deck1VolumeTrackBar, If(Globals.ScanCount = 1, Deck2VolumeTrackBar, Nothing))
             If bar IsNot Nothing Then bar.Value = Math.Min(bar.Maximum, level * 1000 \ 256)
         End If
         Globals.IsFading = True

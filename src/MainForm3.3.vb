@@ -13,10 +13,10 @@ Partial Public Class MainForm3
         If Globals.CurrentFadeMode = Globals.FadeMode.Prefade Then
             Globals.CurrentFadeMode = Globals.FadeMode.NoFade
             ' Leaving prefade puts the next fade channel's slider back to maximum. These are the
-            ' same per-deck sliders that UnloadPlayer resets: VolumeTrackBar2 for channel 0 and
-            ' PositionTrackBar for channel 1.
-            If Globals.NextFadeChannel = 0 Then VolumeTrackBar2.Value = VolumeTrackBar2.Maximum
-            If Globals.NextFadeChannel = 1 Then PositionTrackBar.Value = PositionTrackBar.Maximum
+            ' same per-deck sliders that UnloadPlayer resets: Deck1VolumeTrackBar for channel 0 and
+            ' Deck2VolumeTrackBar for channel 1.
+            If Globals.NextFadeChannel = 0 Then Deck1VolumeTrackBar.Value = Deck1VolumeTrackBar.Maximum
+            If Globals.NextFadeChannel = 1 Then Deck2VolumeTrackBar.Value = Deck2VolumeTrackBar.Maximum
             ' A negative value means no fade channel, as set by ResetCrossfade. The guard keeps -1
             ' from being used as a deck index.
             If Globals.CurrentFadeChannel >= 0 Then
@@ -297,10 +297,10 @@ Partial Public Class MainForm3
             Globals.ChannelNames(channel) = ""
             Globals.SettingsStore.WriteSetting(UiText.LoadedFileKey, "", channel, -1, -1)
             If channel = 0 Then
-                VolumeTrackBar2.Value = VolumeTrackBar2.Maximum
+                Deck1VolumeTrackBar.Value = Deck1VolumeTrackBar.Maximum
             End If
             If channel = 1 Then
-                PositionTrackBar.Value = PositionTrackBar.Maximum
+                Deck2VolumeTrackBar.Value = Deck2VolumeTrackBar.Maximum
             End If
             Globals.SettingsStore.SaveSetting(UiText.LoadedFlagKey, False, channel, -1, -1)
             Globals.ChannelPans(channel) = 0

@@ -2542,8 +2542,8 @@ Partial Public Class MainForm3
         Me.NextButton = New Button()
         Me.PreviousButton = New Button()
         Me.StopButton = New Button()
-        Me.VolumeTrackBar2 = New TrackBar()
-        Me.PositionTrackBar = New TrackBar()
+        Me.Deck1VolumeTrackBar = New TrackBar()
+        Me.Deck2VolumeTrackBar = New TrackBar()
         Me.FirstCheckBox = New CheckBox()
         Me.ThirdCheckBox = New CheckBox()
         Me.SecondCheckBox = New CheckBox()
@@ -4132,7 +4132,7 @@ Partial Public Class MainForm3
             Me.DetectStart1Button, Me.SetStart1Button, Me.ResetStart1Button, Me.SetEnd1Button, Me.ClearEnd1Button, Me.DetectEnd1Button, Me.SetFade1Button, Me.ResetFade1Button, _
             Me.TrackInfo1Button, Me.ClearStart1Button, Me.ClearFade1Button, Me.DetectBoth1Button, Me.Deck1ProgressBar, Me.Deck1ScrollLabel, Me.Deck1StatusLabel, Me.Deck1TimeLeftLabel, _
             Me.Deck1RemainingLabel, Me.Deck1PercentLabel, Me.Deck1PositionLabel, Me.PositionButton, _
-            Me.IndexButton, Me.CounterButton1, Me.PlayProgressBar, Me.VolumeTrackBar2, Me.FirstCheckBox, Me.ThirdCheckBox, Me.SecondCheckBox, Me.FirstTrackBar, _
+            Me.IndexButton, Me.CounterButton1, Me.PlayProgressBar, Me.Deck1VolumeTrackBar, Me.FirstCheckBox, Me.ThirdCheckBox, Me.SecondCheckBox, Me.FirstTrackBar, _
             Me.DropZoneButton, Me.BrowseButton, Me.DropZoneButton2, Me.BrowseButton3, Me.MainPanel2, Me.DragButton1, Me.DragLabel1})
         Me.LockableGroupBox1.Bounds = New Rectangle(4, 26, 626, 330)
         Me.LockableGroupBox1.Text = "Deck 1"
@@ -4236,14 +4236,14 @@ Partial Public Class MainForm3
         Me.PreviousButton.Text = "Previous"
         Me.StopButton.Bounds = New Rectangle(89, 193, 84, 23)
         Me.StopButton.Text = "Stop"
-        Me.VolumeTrackBar2.Bounds = New Rectangle(3, 268, 146, 45)
-        Me.VolumeTrackBar2.Maximum = 1000
-        Me.VolumeTrackBar2.TickFrequency = 100
-        Me.VolumeTrackBar2.LargeChange = 100
-        Me.PositionTrackBar.Bounds = New Rectangle(175, 193, 146, 45)
-        Me.PositionTrackBar.Maximum = 1000
-        Me.PositionTrackBar.TickFrequency = 100
-        Me.PositionTrackBar.LargeChange = 100
+        Me.Deck1VolumeTrackBar.Bounds = New Rectangle(3, 268, 146, 45)
+        Me.Deck1VolumeTrackBar.Maximum = 1000
+        Me.Deck1VolumeTrackBar.TickFrequency = 100
+        Me.Deck1VolumeTrackBar.LargeChange = 100
+        Me.Deck2VolumeTrackBar.Bounds = New Rectangle(175, 193, 146, 45)
+        Me.Deck2VolumeTrackBar.Maximum = 1000
+        Me.Deck2VolumeTrackBar.TickFrequency = 100
+        Me.Deck2VolumeTrackBar.LargeChange = 100
         Me.FirstCheckBox.Bounds = New Rectangle(151, 268, 74, 20)
         Me.FirstCheckBox.Text = "First"
         Me.ThirdCheckBox.Bounds = New Rectangle(227, 268, 74, 20)
@@ -4452,7 +4452,7 @@ Partial Public Class MainForm3
             Me.DropPanel11, Me.DropPanel12, Me.DropPanel13, Me.DropPanel14, Me.DropPanel15, Me.DropPanel16, Me.DetectStart2Button, Me.SetStart2Button, _
             Me.ResetStart2Button, Me.SetEnd2Button, Me.ClearEnd2Button, Me.DetectEnd2Button, Me.SetFade2Button, Me.ResetFade2Button, Me.TrackInfo2Button, Me.ClearStart2Button, _
             Me.ClearFade2Button, Me.DetectBoth2Button, Me.BrowseButton2, Me.LoadProgressBar, Me.PauseButton, Me.NextButton, Me.PreviousButton, Me.StopButton, _
-            Me.PositionTrackBar, Me.SixthCheckBox, Me.FifthCheckBox, Me.FourthCheckBox, Me.SecondTrackBar, Me.HelpButton2, Me.LoadButton2, Me.NameLabel, _
+            Me.Deck2VolumeTrackBar, Me.SixthCheckBox, Me.FifthCheckBox, Me.FourthCheckBox, Me.SecondTrackBar, Me.HelpButton2, Me.LoadButton2, Me.NameLabel, _
             Me.ApplyButton3, Me.CancelButton3, Me.ApplyButton2, Me.SecondDropZoneButton, Me.CancelButton4, Me.BrowseButton5, _
             Me.ResetButton2, Me.TitleLabel4, Me.StatusLabel5, Me.DetailLabel2, _
             Me.HintLabel, Me.SidePanel, Me.DragButton2, Me.DragLabel2})

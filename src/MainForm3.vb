@@ -60,8 +60,8 @@ Partial Public Class MainForm3
     ''' </summary>
     Private Sub ApplySettings()
         VolumeTrackBar3.Value = Math.Max(VolumeTrackBar3.Minimum, Math.Min(VolumeTrackBar3.Maximum, Globals.DefaultDurationMs))
-        VolumeTrackBar2.Value = VolumeTrackBar2.Maximum
-        PositionTrackBar.Value = PositionTrackBar.Maximum
+        Deck1VolumeTrackBar.Value = Deck1VolumeTrackBar.Maximum
+        Deck2VolumeTrackBar.Value = Deck2VolumeTrackBar.Maximum
         Dim listIndex As Integer = CInt(Val(Globals.SettingsStore.ReadSetting(UiText.SelectedTabKey, -1, -1, -1)))
         If listIndex >= 0 And listIndex < Globals.MainTabs.TabCount Then
             Globals.MainTabs.SelectedIndex = listIndex

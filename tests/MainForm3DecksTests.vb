@@ -145,7 +145,7 @@ Public Class MainForm3DecksTests
         Assert.Equal(0.0, Globals.ChannelPercentages(0))
 
         window.VolumeDownMenuItem.PerformClick()
-        Assert.Equal(window.VolumeTrackBar2.Maximum - 10, Globals.ChannelSampleCounts(0))
+        Assert.Equal(window.Deck1VolumeTrackBar.Maximum - 10, Globals.ChannelSampleCounts(0))
         window.DJ_MIXER1_TRACKBARZERO.PerformClick()
         Assert.Equal(window.VolumeTrackBar3.Minimum, window.VolumeTrackBar3.Value)
         window.DJ_MIXER1_TRACKBARTENDOWN.PerformClick()

@@ -117,10 +117,10 @@ Public Class MainForm3RecorderTests
         window.ImgDetailsRecordMediaSkipLeft100ms.PerformClick()
         Assert.Equal(900, window.ActivePlayer.GetCurrentPos(1))
         window.ImgDetailsRecordVolDown.PerformClick()
-        Assert.Equal(312, window.PositionTrackBar.Value)
+        Assert.Equal(312, window.Deck2VolumeTrackBar.Value)
         Assert.Equal(312, Globals.ChannelSampleCounts(1))
         window.ImgDetailsRecordVolNormal.PerformClick()
-        Assert.Equal(1000, window.PositionTrackBar.Value)
+        Assert.Equal(1000, window.Deck2VolumeTrackBar.Value)
 
         Setting(UiText.CFGREC_REC, folder & "/")
         window.ToolsMenuItem3.PerformClick()
