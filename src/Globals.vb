@@ -143,27 +143,27 @@ Module Globals
 
     ' Per-channel state (index = deck, or DefaultSpacing + mini player).
     Friend ChannelNames() As String = NewStrings(ChannelTotal)
-    Friend ChannelTitles() As String = NewStrings(ChannelTotal)
+    Friend ChannelCdgFiles() As String = NewStrings(ChannelTotal)
     Friend ChannelsEnabled(ChannelTotal - 1) As Boolean
-    Friend ChannelMuted(ChannelTotal - 1) As Boolean
+    Friend ChannelScrolling(ChannelTotal - 1) As Boolean
     Friend ChannelAdjustments(ChannelTotal - 1) As AdjustmentKind
     Friend ChannelSeekModes(ChannelTotal - 1) As SeekPosition
-    Friend ChannelValues(ChannelTotal - 1) As Single
+    Friend ChannelBpms(ChannelTotal - 1) As Single
     Friend ChannelPercentages(ChannelTotal - 1) As Double
     Friend ChannelOffsets(ChannelTotal - 1) As Double
-    Friend ChannelPitches(ChannelTotal - 1) As Integer
-    Friend ChannelTrims(ChannelTotal - 1) As Integer
-    Friend ChannelIndexes() As Integer = Enumerable.Repeat(-1, ChannelTotal).ToArray()
-    Friend ChannelStates() As Integer = Enumerable.Repeat(-1, ChannelTotal).ToArray()
-    Friend ChannelPlayPositions() As Integer = Enumerable.Repeat(-1, ChannelTotal).ToArray()
-    Friend ChannelDurations() As Integer = Enumerable.Repeat(-1, ChannelTotal).ToArray()
-    Friend ChannelRates(ChannelTotal - 1) As Integer
-    Friend ChannelBalances(ChannelTotal - 1) As Integer
-    Friend ChannelLevels(ChannelTotal - 1) As Integer
-    Friend ChannelWeights(ChannelTotal - 1) As Integer
-    Friend ChannelPans(ChannelTotal - 1) As Integer
+    Friend ChannelLengths(ChannelTotal - 1) As Integer
+    Friend ChannelPositions(ChannelTotal - 1) As Integer
+    Friend ChannelStartMarkers() As Integer = Enumerable.Repeat(-1, ChannelTotal).ToArray()
+    Friend ChannelEndMarkers() As Integer = Enumerable.Repeat(-1, ChannelTotal).ToArray()
+    Friend ChannelFadeDistances() As Integer = Enumerable.Repeat(-1, ChannelTotal).ToArray()
+    Friend ChannelWaitPositions() As Integer = Enumerable.Repeat(-1, ChannelTotal).ToArray()
+    Friend ChannelFadeCountdowns(ChannelTotal - 1) As Integer
+    Friend ChannelEndCountdowns(ChannelTotal - 1) As Integer
+    Friend ChannelNextPointCountdowns(ChannelTotal - 1) As Integer
+    Friend ChannelLengthDrifts(ChannelTotal - 1) As Integer
+    Friend ChannelAdjustmentAmounts(ChannelTotal - 1) As Integer
+    Friend ChannelAdjustmentRanges(ChannelTotal - 1) As Integer
     Friend ChannelVolumes(ChannelTotal - 1) As Integer
-    Friend ChannelSampleCounts(ChannelTotal - 1) As Integer
 
     ' Button grid and auxiliary players.
     Friend GridCodes(GridTabTotal - 1, SlotTotal - 1) As Integer

@@ -90,8 +90,8 @@ Partial Public Class MainForm
         deckIndex = deckNumber + Globals.DefaultSpacing
         ' The range ApplyLoopLength stored; with none stored, 50: the default item's range, which
         ' UpdateMenuChecks shows checked for any other value.
-        Globals.ChannelVolumes(deckIndex) = CInt(Val(Globals.SettingsStore.ReadSetting(UiText.LoopLengthKey, deckNumber, -1, -1)))
-        If Globals.ChannelVolumes(deckIndex) = 0 Then Globals.ChannelVolumes(deckIndex) = 50
+        Globals.ChannelAdjustmentRanges(deckIndex) = CInt(Val(Globals.SettingsStore.ReadSetting(UiText.LoopLengthKey, deckNumber, -1, -1)))
+        If Globals.ChannelAdjustmentRanges(deckIndex) = 0 Then Globals.ChannelAdjustmentRanges(deckIndex) = 50
 
         UpdateTitle()
 
@@ -253,13 +253,13 @@ Partial Public Class MainForm
 
         ' Only 4, 8, 16 and 32 have their own item. Any other volume, including 0, checks the
         ' default item, so exactly one level item ends up checked.
-        If Globals.ChannelVolumes(deckIndex) = 4 Then
+        If Globals.ChannelAdjustmentRanges(deckIndex) = 4 Then
             Level4MenuItem.Checked = True
-        ElseIf Globals.ChannelVolumes(deckIndex) = 8 Then
+        ElseIf Globals.ChannelAdjustmentRanges(deckIndex) = 8 Then
             Level8MenuItem.Checked = True
-        ElseIf Globals.ChannelVolumes(deckIndex) = 16 Then
+        ElseIf Globals.ChannelAdjustmentRanges(deckIndex) = 16 Then
             Level16MenuItem.Checked = True
-        ElseIf Globals.ChannelVolumes(deckIndex) = 32 Then
+        ElseIf Globals.ChannelAdjustmentRanges(deckIndex) = 32 Then
             Level32MenuItem.Checked = True
         Else
             DefaultLevelMenuItem.Checked = True

@@ -252,20 +252,20 @@ Partial Public Class MainForm
         If enabled Then
             'we are in waiting playmode
 
-            If Globals.ChannelDurations(deckIndex) < 0 Then
-                Globals.ChannelDurations(deckIndex) = Globals.ChannelTrims(deckIndex)
+            If Globals.ChannelWaitPositions(deckIndex) < 0 Then
+                Globals.ChannelWaitPositions(deckIndex) = Globals.ChannelPositions(deckIndex)
             Else
-                Globals.ChannelDurations(deckIndex) = Globals.ChannelDurations(deckIndex) + offset
+                Globals.ChannelWaitPositions(deckIndex) = Globals.ChannelWaitPositions(deckIndex) + offset
 
-                ' Clamped to 0..ChannelPitches - 1, e.g. a length of 180000 with position 179990 +
+                ' Clamped to 0..ChannelLengths - 1, e.g. a length of 180000 with position 179990 +
                 ' 50 gives 179999.
-                If Globals.ChannelDurations(deckIndex) < 0 Then Globals.ChannelDurations(deckIndex) = 0
+                If Globals.ChannelWaitPositions(deckIndex) < 0 Then Globals.ChannelWaitPositions(deckIndex) = 0
 
-                If Globals.ChannelDurations(deckIndex) > Globals.ChannelPitches(deckIndex) - 1 Then
-                    Globals.ChannelDurations(deckIndex) = Globals.ChannelPitches(deckIndex) - 1
+                If Globals.ChannelWaitPositions(deckIndex) > Globals.ChannelLengths(deckIndex) - 1 Then
+                    Globals.ChannelWaitPositions(deckIndex) = Globals.ChannelLengths(deckIndex) - 1
                 End If
 
-                SeekTo(Globals.ChannelDurations(deckIndex))
+                SeekTo(Globals.ChannelWaitPositions(deckIndex))
 
             End If
 
@@ -314,8 +314,8 @@ Partial Public Class MainForm
 
     Private Sub SetEnabledState(ByVal state As Boolean)
         Globals.ChannelsEnabled(deckIndex) = state
-        ' Enabling resets the waiting position to ChannelTrims.
-        If state Then Globals.ChannelDurations(deckIndex) = Globals.ChannelTrims(deckIndex)
+        ' Enabling resets the waiting position to ChannelPositions.
+        If state Then Globals.ChannelWaitPositions(deckIndex) = Globals.ChannelPositions(deckIndex)
     End Sub
 
     Private Sub TempoCheckChanged()
@@ -351,7 +351,7 @@ Partial Public Class MainForm
 
         End If
         FirstTrackBar2.Value = 0
-        Globals.ChannelPans(deckIndex) = 0
+        Globals.ChannelAdjustmentAmounts(deckIndex) = 0
         ApplyVolumeAndTempo()
         UpdateMenuChecks()
 
@@ -370,7 +370,7 @@ Partial Public Class MainForm
 
         End If
         FirstTrackBar2.Value = 0
-        Globals.ChannelPans(deckIndex) = 0
+        Globals.ChannelAdjustmentAmounts(deckIndex) = 0
         ApplyVolumeAndTempo()
         UpdateMenuChecks()
 
@@ -379,7 +379,7 @@ Partial Public Class MainForm
     Private Sub OnBpmAvailable(ByVal sender As System.Object, ByVal e As AudioDjStudio.BPMAvailableEventArgs) Handles AudioEngine.BPMAvailable
         ' BPM (tempo) is available
 
-        Globals.ChannelValues(deckIndex) = e.fBPM
+        Globals.ChannelBpms(deckIndex) = e.fBPM
         UpdateBpmLabel()
 
     End Sub
@@ -416,26 +416,26 @@ Partial Public Class MainForm
             ' A start silence of 30000 or more, or a negative one, is treated as no usable intro
             ' and the start marker becomes 0.
             If e.nInitialSilencePos >= 30000 Or e.nInitialSilencePos < 0 Then
-                Globals.ChannelIndexes(deckIndex) = 0
+                Globals.ChannelStartMarkers(deckIndex) = 0
 
             Else
-                Globals.ChannelIndexes(deckIndex) = e.nInitialSilencePos
+                Globals.ChannelStartMarkers(deckIndex) = e.nInitialSilencePos
 
 
             End If
             ' The detected start is saved per file so later loads read it back instead of
             ' detecting again.
-            Globals.PlayStats.SetStartPosition(Globals.ChannelNames(deckIndex), Globals.ChannelIndexes(deckIndex))
+            Globals.PlayStats.SetStartPosition(Globals.ChannelNames(deckIndex), Globals.ChannelStartMarkers(deckIndex))
 
         End If
 
 
         ' seek to start
-        If seekToStart And Globals.ChannelIndexes(deckIndex) > 0 Then
+        If seekToStart And Globals.ChannelStartMarkers(deckIndex) > 0 Then
 
             ' startposition is modified by the length of the intro silence
 
-            SeekTo(Globals.ChannelIndexes(deckIndex))
+            SeekTo(Globals.ChannelStartMarkers(deckIndex))
 
         End If
 
@@ -445,17 +445,17 @@ Partial Public Class MainForm
 
             ' Fade marker is the distance from the end of the track, e.g. length 200000 and final
             ' silence at 195500 give 4500.
-            endOffset = Globals.ChannelPitches(deckIndex) - e.nFinalSilencePos
+            endOffset = Globals.ChannelLengths(deckIndex) - e.nFinalSilencePos
 
             ' Same 30000 cap as the start marker; out-of-range offsets reset the fade marker to 0.
             If endOffset >= 30000 Or endOffset < 0 Then
-                Globals.ChannelPlayPositions(deckIndex) = 0
+                Globals.ChannelFadeDistances(deckIndex) = 0
 
             Else
-                Globals.ChannelPlayPositions(deckIndex) = endOffset
+                Globals.ChannelFadeDistances(deckIndex) = endOffset
 
             End If
-            Globals.PlayStats.SetFadePosition(Globals.ChannelNames(deckIndex), Globals.ChannelPlayPositions(deckIndex))
+            Globals.PlayStats.SetFadePosition(Globals.ChannelNames(deckIndex), Globals.ChannelFadeDistances(deckIndex))
 
         End If
 
@@ -466,8 +466,8 @@ Partial Public Class MainForm
     Private Sub OnPlaybackEnded(ByVal sender As System.Object, ByVal e As AudioDjStudio.PlayerEventArgs) Handles AudioEngine.SoundDone
         ' History and play stats are written before UnloadTrack, which clears ChannelNames for
         ' this deck.
-        Globals.RecentHistory.AddToHistory(Globals.ChannelNames(deckIndex), Globals.ChannelTrims(deckIndex))
-        Globals.PlayStats.RecordPlay(Globals.ChannelNames(deckIndex), False, Globals.ChannelTrims(deckIndex))
+        Globals.RecentHistory.AddToHistory(Globals.ChannelNames(deckIndex), Globals.ChannelPositions(deckIndex))
+        Globals.PlayStats.RecordPlay(Globals.ChannelNames(deckIndex), False, Globals.ChannelPositions(deckIndex))
 
         If ImportMenuItem.Checked Then
             UnloadTrack()
@@ -483,8 +483,8 @@ Partial Public Class MainForm
 
     Private Sub UpdateBpmLabel()
         ' update BPM display box
-        If HasCurrentEntry() And Globals.ChannelValues(deckIndex) > 0 Then
-            TitleLabel.Text = Globals.ChannelValues(deckIndex)
+        If HasCurrentEntry() And Globals.ChannelBpms(deckIndex) > 0 Then
+            TitleLabel.Text = Globals.ChannelBpms(deckIndex)
         Else
             TitleLabel.Text = UiText.NoBpm
         End If
@@ -528,9 +528,9 @@ Partial Public Class MainForm
         textWidth = Globals.Utility.MeasureTextWidth(FifthLabel2.Text, FifthLabel2.Font)
 
         ' Text that fits is shown once across the panel; wider text gets a second copy placed to
-        ' its right with a gap of SlotCount, and ChannelMuted records which case applies.
+        ' its right with a gap of SlotCount, and ChannelScrolling records which case applies.
         If textWidth < ContainerPanel.Width Then
-            Globals.ChannelMuted(deckIndex) = False
+            Globals.ChannelScrolling(deckIndex) = False
             FifthLabel2.Left = 0
             FifthLabel2.Width = ContainerPanel.Width
             FifthLabel2.Visible = True
@@ -545,14 +545,14 @@ Partial Public Class MainForm
             FifthLabel2.Visible = True
             FourthLabel2.Visible = True
 
-            Globals.ChannelMuted(deckIndex) = True
+            Globals.ChannelScrolling(deckIndex) = True
 
         End If
 
-        If HasCurrentEntry() And Globals.ChannelIndexes(deckIndex) >= 0 Then
+        If HasCurrentEntry() And Globals.ChannelStartMarkers(deckIndex) >= 0 Then
             ' Markers are kept in milliseconds and shown in seconds, e.g. 4500 is shown as 4.5.
-            PrimaryDropButton.Text = Format(System.Math.Round(Globals.ChannelIndexes(deckIndex), 3) / 1000, UiText.StartFormat)
-        ElseIf Globals.ChannelIndexes(deckIndex) = -2 Then
+            PrimaryDropButton.Text = Format(System.Math.Round(Globals.ChannelStartMarkers(deckIndex), 3) / 1000, UiText.StartFormat)
+        ElseIf Globals.ChannelStartMarkers(deckIndex) = -2 Then
             PrimaryDropButton.Text = UiText.StartDetecting
         Else
             PrimaryDropButton.Text = UiText.StartNotSet
@@ -560,17 +560,17 @@ Partial Public Class MainForm
 
         Globals.Utility.FitFontToControl(PrimaryDropButton)
 
-        If HasCurrentEntry() And Globals.ChannelStates(deckIndex) >= 0 Then
-            SixthButton.Text = Format(System.Math.Round(Globals.ChannelStates(deckIndex), 3) / 1000, UiText.EndFormat)
+        If HasCurrentEntry() And Globals.ChannelEndMarkers(deckIndex) >= 0 Then
+            SixthButton.Text = Format(System.Math.Round(Globals.ChannelEndMarkers(deckIndex), 3) / 1000, UiText.EndFormat)
         Else
             SixthButton.Text = UiText.EndNotSet
         End If
 
         Globals.Utility.FitFontToControl(SixthButton)
 
-        If HasCurrentEntry() And Globals.ChannelPlayPositions(deckIndex) >= 0 Then
-            TenthButton2.Text = Format(System.Math.Round(Globals.ChannelPlayPositions(deckIndex), 3) / 1000, UiText.FadeFormat)
-        ElseIf Globals.ChannelPlayPositions(deckIndex) = -2 Then
+        If HasCurrentEntry() And Globals.ChannelFadeDistances(deckIndex) >= 0 Then
+            TenthButton2.Text = Format(System.Math.Round(Globals.ChannelFadeDistances(deckIndex), 3) / 1000, UiText.FadeFormat)
+        ElseIf Globals.ChannelFadeDistances(deckIndex) = -2 Then
             TenthButton2.Text = UiText.FadeDetecting
         Else
             TenthButton2.Text = UiText.FadeNotSet
@@ -590,9 +590,9 @@ Partial Public Class MainForm
             reduction = Globals.WarningCount
         End If
 
-        ' With ChannelSampleCounts 1000, DefaultDurationMs 100 and reduction 20 this gives 100,
+        ' With ChannelVolumes 1000, DefaultDurationMs 100 and reduction 20 this gives 100,
         ' then 100 × 0.8 = 80.
-        volume = Globals.ChannelSampleCounts(deckIndex) / 10 * (Globals.DefaultDurationMs / 100)
+        volume = Globals.ChannelVolumes(deckIndex) / 10 * (Globals.DefaultDurationMs / 100)
         volume = volume * (1 - reduction / 100)
         ' A reduction above 100 would make the volume negative, so it is clamped to 0.
         If volume < 0 Then volume = 0
@@ -611,7 +611,7 @@ Partial Public Class MainForm
 
             ' Only the active adjustment kind gets this value; the other two are sent as 0, so
             ' switching modes clears the previous effect.
-            controlValue = Globals.ChannelPans(deckIndex) / 1000 * Globals.ChannelVolumes(deckIndex)
+            controlValue = Globals.ChannelAdjustmentAmounts(deckIndex) / 1000 * Globals.ChannelAdjustmentRanges(deckIndex)
             If Globals.ChannelAdjustments(deckIndex) = Globals.AdjustmentKind.Tempo Then
                 tempoValue = controlValue
             End If
@@ -656,15 +656,15 @@ Partial Public Class MainForm
         AudioEngine.CloseSound(0)
 
         ' -1 means not set, unlike -2, which means detection is pending.
-        Globals.ChannelIndexes(deckIndex) = -1
-        Globals.ChannelStates(deckIndex) = -1
-        Globals.ChannelPlayPositions(deckIndex) = -1
+        Globals.ChannelStartMarkers(deckIndex) = -1
+        Globals.ChannelEndMarkers(deckIndex) = -1
+        Globals.ChannelFadeDistances(deckIndex) = -1
         Globals.ChannelNames(deckIndex) = ""        ' track info
         Globals.SettingsStore.WriteSetting(UiText.SettingCurrentFile, "", deckNumber, -1, -1)
         SecondTrackBar2.Value = SecondTrackBar2.Maximum
         Globals.SettingsStore.SaveSetting(UiText.SettingTrackModified, False, deckNumber, -1, -1)
 
-        Globals.ChannelPans(deckIndex) = 0
+        Globals.ChannelAdjustmentAmounts(deckIndex) = 0
 
         ' The mode is cleared before recomputing so the engine gets no tempo, pitch or rate
         ' adjustment.
@@ -704,8 +704,8 @@ Partial Public Class MainForm
         End If
 
         ' Volume and all tempo, pitch and rate adjustments are reset for each new track.
-        Globals.ChannelSampleCounts(deckIndex) = 1000
-        Globals.ChannelPans(deckIndex) = 0
+        Globals.ChannelVolumes(deckIndex) = 1000
+        Globals.ChannelAdjustmentAmounts(deckIndex) = 0
         Globals.ChannelAdjustments(deckIndex) = Globals.AdjustmentKind.None
         AudioEngine.SetTempoPerc(0, 0)
         AudioEngine.SetPitch(0, 0)
@@ -716,17 +716,17 @@ Partial Public Class MainForm
         FirstCheckBox2.Checked = False
 
         FirstTrackBar2.Value = 0
-        Globals.ChannelPitches(deckIndex) = AudioEngine.GetSoundDuration(0)
-        ' A length under 1 is rejected; ChannelPitches holds the track length that the marker code
+        Globals.ChannelLengths(deckIndex) = AudioEngine.GetSoundDuration(0)
+        ' A length under 1 is rejected; ChannelLengths holds the track length that the marker code
         ' relies on.
-        If Globals.ChannelPitches(deckIndex) < 1 Then
-            Globals.ChannelPitches(deckIndex) = 0
+        If Globals.ChannelLengths(deckIndex) < 1 Then
+            Globals.ChannelLengths(deckIndex) = 0
             ReportError(UiText.InvalidDuration, 0, True)
             Globals.IsScanning = False
             Exit Sub
         End If
 
-        Globals.PlayStats.SetDuration(path, Globals.ChannelPitches(deckIndex))
+        Globals.PlayStats.SetDuration(path, Globals.ChannelLengths(deckIndex))
 
         ApplyVolumeAndTempo()
 
@@ -736,29 +736,29 @@ Partial Public Class MainForm
         SelectOutputDevice()
 
         ' keep copy of position values
-        Globals.ChannelIndexes(deckIndex) = Globals.PlayStats.GetStartPosition(path)
-        Globals.ChannelStates(deckIndex) = Globals.PlayStats.GetEndPosition(path)
-        Globals.ChannelPlayPositions(deckIndex) = Globals.PlayStats.GetFadePosition(path)
+        Globals.ChannelStartMarkers(deckIndex) = Globals.PlayStats.GetStartPosition(path)
+        Globals.ChannelEndMarkers(deckIndex) = Globals.PlayStats.GetEndPosition(path)
+        Globals.ChannelFadeDistances(deckIndex) = Globals.PlayStats.GetFadePosition(path)
 
         ' Only a known, non-negative start marker is sought.
-        If Globals.ChannelIndexes(deckIndex) >= 0 Then
-            SeekTo(Globals.ChannelIndexes(deckIndex))
+        If Globals.ChannelStartMarkers(deckIndex) >= 0 Then
+            SeekTo(Globals.ChannelStartMarkers(deckIndex))
         End If
 
         ' A stored marker of -2 means it still has to be detected; the mode requests only the
         ' missing markers and always seeks to the start once it is known.
-        If Globals.ChannelPlayPositions(deckIndex) <> -2 And Globals.ChannelIndexes(deckIndex) = -2 Then
+        If Globals.ChannelFadeDistances(deckIndex) <> -2 And Globals.ChannelStartMarkers(deckIndex) = -2 Then
             RequestSilenceDetection(Globals.SeekPosition.StartPlusSeekToStart)
-        ElseIf Globals.ChannelPlayPositions(deckIndex) = -2 And Globals.ChannelIndexes(deckIndex) <> -2 Then
+        ElseIf Globals.ChannelFadeDistances(deckIndex) = -2 And Globals.ChannelStartMarkers(deckIndex) <> -2 Then
             RequestSilenceDetection(Globals.SeekPosition.EndPlusSeekToStart)
-        ElseIf Globals.ChannelPlayPositions(deckIndex) = -2 And Globals.ChannelIndexes(deckIndex) = -2 Then
+        ElseIf Globals.ChannelFadeDistances(deckIndex) = -2 And Globals.ChannelStartMarkers(deckIndex) = -2 Then
             RequestSilenceDetection(Globals.SeekPosition.BothPlusSeekToStart)
 
         End If
 
         ' -1 marks the waiting position as unset, so the next AdjustPosition starts from
-        ' ChannelTrims instead of seeking.
-        Globals.ChannelDurations(deckIndex) = -1
+        ' ChannelPositions instead of seeking.
+        Globals.ChannelWaitPositions(deckIndex) = -1
 
         Globals.SettingsStore.WriteSetting(UiText.SettingTrackChanged, False, deckNumber, -1, -1)
         RefreshDisplay()
@@ -778,7 +778,7 @@ Partial Public Class MainForm
 
         cdgFile = Globals.FileUtils.FindCompanionFile(Globals.ChannelNames(deckIndex))
         ' The companion file path is stored before the load command is sent.
-        Globals.ChannelTitles(deckIndex) = cdgFile
+        Globals.ChannelCdgFiles(deckIndex) = cdgFile
         Globals.ChannelForms(deckIndex).Show()
         Globals.ChannelForms(deckIndex).BringToFront()
 

@@ -105,10 +105,10 @@ Partial Public Class MainForm
                     Globals.CommandQueue.SendCommand(Globals.AppCommand.CDG_Pause, Globals.WindowKind.CdgWindow, deckIndex.ToString, "", "", "", "")
                 End If
             End If
-            ' Both settings are written whether or not the pause succeeded. ChannelTrims is the
+            ' Both settings are written whether or not the pause succeeded. ChannelPositions is the
             ' position sampled at the last timer tick, not read from the engine now.
             Globals.SettingsStore.WriteSetting(UiText.PausedPlayingKey, False, deckNumber, -1, -1)
-            Globals.SettingsStore.WriteSetting(UiText.PausedPositionKey, Globals.ChannelTrims(deckIndex), deckNumber, -1, -1)
+            Globals.SettingsStore.WriteSetting(UiText.PausedPositionKey, Globals.ChannelPositions(deckIndex), deckNumber, -1, -1)
 
         End If
 
@@ -179,11 +179,11 @@ Partial Public Class MainForm
 
         If HasCurrentEntry() = True Then
 
-            ' ChannelIndexes holds the start marker; any negative value means none is set.
-            If Globals.ChannelIndexes(deckIndex) < 0 Then
+            ' ChannelStartMarkers holds the start marker; any negative value means none is set.
+            If Globals.ChannelStartMarkers(deckIndex) < 0 Then
                 ShowMessage(UiText.NoStartMarkerText & Globals.Utility.GetPathPart(Globals.ChannelNames(deckIndex), False, 0, True, False) & "'")
             Else
-                SeekTo(Globals.ChannelIndexes(deckIndex))
+                SeekTo(Globals.ChannelStartMarkers(deckIndex))
             End If
 
         End If
@@ -194,11 +194,11 @@ Partial Public Class MainForm
 
         If HasCurrentEntry() = True Then
 
-            ' ChannelStates holds the end marker; any negative value means none is set.
-            If Globals.ChannelStates(deckIndex) < 0 Then
+            ' ChannelEndMarkers holds the end marker; any negative value means none is set.
+            If Globals.ChannelEndMarkers(deckIndex) < 0 Then
                 ShowMessage(UiText.NoEndMarkerText & Globals.Utility.GetPathPart(Globals.ChannelNames(deckIndex), False, 0, True, False) & "'")
             Else
-                SeekTo(Globals.ChannelStates(deckIndex))
+                SeekTo(Globals.ChannelEndMarkers(deckIndex))
             End If
 
         End If
@@ -209,13 +209,13 @@ Partial Public Class MainForm
 
         If HasCurrentEntry() = True Then
 
-            ' ChannelPlayPositions holds the fade marker as a distance from the end.
-            If Globals.ChannelPlayPositions(deckIndex) < 0 Then
+            ' ChannelFadeDistances holds the fade marker as a distance from the end.
+            If Globals.ChannelFadeDistances(deckIndex) < 0 Then
                 ShowMessage(UiText.NoFadeMarkerText & Globals.Utility.GetPathPart(Globals.ChannelNames(deckIndex), False, 0, True, False) & "'")
             Else
                 ' Converts the stored distance back to a position one past the fade point. Length
                 ' 200000 and fade 8000 seek to 192001.
-                SeekTo(Globals.ChannelPitches(deckIndex) - Globals.ChannelPlayPositions(deckIndex) + 1)
+                SeekTo(Globals.ChannelLengths(deckIndex) - Globals.ChannelFadeDistances(deckIndex) + 1)
             End If
 
         End If
@@ -257,7 +257,7 @@ Partial Public Class MainForm
             ' -2 marks a pending silence detection. Because it is negative, seeks and the display
             ' treat the marker as unset until detection stores a value, and ClearStartMarker
             ' leaves it alone.
-            Globals.ChannelIndexes(deckIndex) = -2
+            Globals.ChannelStartMarkers(deckIndex) = -2
             RefreshDisplay()
             RequestSilenceDetection(Globals.SeekPosition.Start)
         End If
@@ -268,11 +268,11 @@ Partial Public Class MainForm
 
         If HasCurrentEntry() = False Then
             ShowMessage(UiText.StartPositionNoTrackText)
-        ElseIf Position > Globals.ChannelPitches(deckIndex) - Globals.ChannelPlayPositions(deckIndex) Then
+        ElseIf Position > Globals.ChannelLengths(deckIndex) - Globals.ChannelFadeDistances(deckIndex) Then
             ShowMessage(UiText.StartPositionTooLateText)
         Else
             Globals.PlayStats.SetStartPosition(Globals.ChannelNames(deckIndex), Position)
-            Globals.ChannelIndexes(deckIndex) = Position
+            Globals.ChannelStartMarkers(deckIndex) = Position
             RefreshDisplay()
         End If
 
@@ -282,9 +282,9 @@ Partial Public Class MainForm
 
         If HasCurrentEntry() = False Then
             ShowMessage(UiText.ClearStartNoTrackText)
-        ElseIf Globals.ChannelIndexes(deckIndex) >= 0 Then
+        ElseIf Globals.ChannelStartMarkers(deckIndex) >= 0 Then
             Globals.PlayStats.SetStartPosition(Globals.ChannelNames(deckIndex), -1)
-            Globals.ChannelIndexes(deckIndex) = -1
+            Globals.ChannelStartMarkers(deckIndex) = -1
             RefreshDisplay()
         End If
 
@@ -294,11 +294,11 @@ Partial Public Class MainForm
 
         If HasCurrentEntry() = False Then
             ShowMessage(UiText.EndPositionNoTrackText)
-        ElseIf Position < Globals.ChannelIndexes(deckIndex) Then
+        ElseIf Position < Globals.ChannelStartMarkers(deckIndex) Then
             ShowMessage(UiText.EndBeforeStartText)
         Else
             Globals.PlayStats.SetEndPosition(Globals.ChannelNames(deckIndex), Position)
-            Globals.ChannelStates(deckIndex) = Position
+            Globals.ChannelEndMarkers(deckIndex) = Position
             RefreshDisplay()
         End If
 
@@ -308,9 +308,9 @@ Partial Public Class MainForm
 
         If HasCurrentEntry() = False Then
             ShowMessage(UiText.ClearEndNoTrackText)
-        ElseIf Globals.ChannelStates(deckIndex) >= 0 Then
+        ElseIf Globals.ChannelEndMarkers(deckIndex) >= 0 Then
             Globals.PlayStats.SetEndPosition(Globals.ChannelNames(deckIndex), -1)
-            Globals.ChannelStates(deckIndex) = -1
+            Globals.ChannelEndMarkers(deckIndex) = -1
             RefreshDisplay()
         End If
 
@@ -325,7 +325,7 @@ Partial Public Class MainForm
         Else
             ' The fade marker gets the same pending value (-2). SeekToRangeEnd reports no marker
             ' until it is filled.
-            Globals.ChannelPlayPositions(deckIndex) = -2
+            Globals.ChannelFadeDistances(deckIndex) = -2
             RefreshDisplay()
             RequestSilenceDetection(Globals.SeekPosition.[End])
         End If
@@ -339,16 +339,16 @@ Partial Public Class MainForm
         Else
             ' The fade marker is stored as a distance from the end, not as a position. Length
             ' 240000 and Position 230000 store 10000.
-            Dim FadePosition As Integer = Globals.ChannelPitches(deckIndex) - Position
+            Dim FadePosition As Integer = Globals.ChannelLengths(deckIndex) - Position
             ' The fade point must lie after both the start and the end marker. An unset marker
             ' (-1) accepts any position from 0.
-            If Position <= Globals.ChannelIndexes(deckIndex) Then
+            If Position <= Globals.ChannelStartMarkers(deckIndex) Then
                 ShowMessage(UiText.FadeBeforeStartText)
-            ElseIf Position <= Globals.ChannelStates(deckIndex) Then
+            ElseIf Position <= Globals.ChannelEndMarkers(deckIndex) Then
                 ShowMessage(UiText.FadeBeforeEndText)
             Else
                 Globals.PlayStats.SetFadePosition(Globals.ChannelNames(deckIndex), FadePosition)
-                Globals.ChannelPlayPositions(deckIndex) = FadePosition
+                Globals.ChannelFadeDistances(deckIndex) = FadePosition
                 RefreshDisplay()
             End If
         End If
@@ -359,9 +359,9 @@ Partial Public Class MainForm
 
         If HasCurrentEntry() = False Then
             ShowMessage(UiText.ClearFadeNoTrackText)
-        ElseIf Globals.ChannelPlayPositions(deckIndex) >= 0 Then
+        ElseIf Globals.ChannelFadeDistances(deckIndex) >= 0 Then
             Globals.PlayStats.SetFadePosition(Globals.ChannelNames(deckIndex), -1)
-            Globals.ChannelPlayPositions(deckIndex) = -1
+            Globals.ChannelFadeDistances(deckIndex) = -1
             RefreshDisplay()
             ShowMessage(UiText.FadeClearedText & Globals.Utility.GetPathPart(Globals.ChannelNames(deckIndex), False, 0, True, False) & "'")
         End If
@@ -382,42 +382,42 @@ Partial Public Class MainForm
 
     Private Sub UpdatePositionState()
 
-        Globals.ChannelTrims(deckIndex) = AudioEngine.GetCurrentPos(0)
+        Globals.ChannelPositions(deckIndex) = AudioEngine.GetCurrentPos(0)
         ' Time left until the fade point, never below 0. Example: length 180000, fade 10000 and
         ' position 150000 give 20000. With no fade marker (-1) it is the remaining time plus 1 ms.
-        Globals.ChannelRates(deckIndex) = Globals.ChannelPitches(deckIndex) - Globals.ChannelPlayPositions(deckIndex) - Globals.ChannelTrims(deckIndex)
-        If Globals.ChannelRates(deckIndex) < 0 Then
-            Globals.ChannelRates(deckIndex) = 0
+        Globals.ChannelFadeCountdowns(deckIndex) = Globals.ChannelLengths(deckIndex) - Globals.ChannelFadeDistances(deckIndex) - Globals.ChannelPositions(deckIndex)
+        If Globals.ChannelFadeCountdowns(deckIndex) < 0 Then
+            Globals.ChannelFadeCountdowns(deckIndex) = 0
         End If
 
-        ' With an end marker, ChannelBalances is the signed distance to it. ChannelLevels counts
+        ' With an end marker, ChannelEndCountdowns is the signed distance to it. ChannelNextPointCountdowns counts
         ' to the end marker until it is passed, then to the fade point. Without an end marker,
         ' Balances is 0 and Levels equals the time to the fade point.
-        If Globals.ChannelStates(deckIndex) >= 0 Then
-            Globals.ChannelBalances(deckIndex) = Globals.ChannelStates(deckIndex) - Globals.ChannelTrims(deckIndex)
-            If Globals.ChannelTrims(deckIndex) > Globals.ChannelStates(deckIndex) Then
-                Globals.ChannelLevels(deckIndex) = Globals.ChannelRates(deckIndex)
+        If Globals.ChannelEndMarkers(deckIndex) >= 0 Then
+            Globals.ChannelEndCountdowns(deckIndex) = Globals.ChannelEndMarkers(deckIndex) - Globals.ChannelPositions(deckIndex)
+            If Globals.ChannelPositions(deckIndex) > Globals.ChannelEndMarkers(deckIndex) Then
+                Globals.ChannelNextPointCountdowns(deckIndex) = Globals.ChannelFadeCountdowns(deckIndex)
             Else
-                Globals.ChannelLevels(deckIndex) = Globals.ChannelBalances(deckIndex)
+                Globals.ChannelNextPointCountdowns(deckIndex) = Globals.ChannelEndCountdowns(deckIndex)
             End If
         Else
-            Globals.ChannelBalances(deckIndex) = 0
-            Globals.ChannelLevels(deckIndex) = Globals.ChannelRates(deckIndex)
+            Globals.ChannelEndCountdowns(deckIndex) = 0
+            Globals.ChannelNextPointCountdowns(deckIndex) = Globals.ChannelFadeCountdowns(deckIndex)
         End If
 
         If HasCurrentEntry() = True Then
-            ' The difference between the length the engine reports and ChannelPitches, shown after
+            ' The difference between the length the engine reports and ChannelLengths, shown after
             ' the duration in seconds.
-            Globals.ChannelWeights(deckIndex) = AudioEngine.GetSoundDuration(0) - Globals.ChannelPitches(deckIndex)
+            Globals.ChannelLengthDrifts(deckIndex) = AudioEngine.GetSoundDuration(0) - Globals.ChannelLengths(deckIndex)
         Else
-            Globals.ChannelWeights(deckIndex) = 0
+            Globals.ChannelLengthDrifts(deckIndex) = 0
         End If
 
-        ' Once playback runs more than 2000 ms past ChannelDurations, it is pulled back there.
+        ' Once playback runs more than 2000 ms past ChannelWaitPositions, it is pulled back there.
         ' With 60000, a position of 62001 seeks to 60000. This only applies while the deck is
         ' enabled and playing.
-        If Globals.ChannelsEnabled(deckIndex) AndAlso (Globals.ChannelDurations(deckIndex) >= 0 And AudioEngine.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING And Globals.ChannelTrims(deckIndex) > Globals.ChannelDurations(deckIndex) + 2000) Then
-            SeekTo(Globals.ChannelDurations(deckIndex))
+        If Globals.ChannelsEnabled(deckIndex) AndAlso (Globals.ChannelWaitPositions(deckIndex) >= 0 And AudioEngine.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING And Globals.ChannelPositions(deckIndex) > Globals.ChannelWaitPositions(deckIndex) + 2000) Then
+            SeekTo(Globals.ChannelWaitPositions(deckIndex))
         End If
 
     End Sub
@@ -485,7 +485,7 @@ Partial Public Class MainForm
         End If
 
         If HasTrack Then
-            PositionText = Globals.Utility.FormatDuration(Globals.ChannelTrims(deckIndex), Globals.HoursDisplayMode.Never, True)
+            PositionText = Globals.Utility.FormatDuration(Globals.ChannelPositions(deckIndex), Globals.HoursDisplayMode.Never, True)
         Else
             PositionText = UiText.EmptyPositionText
         End If
@@ -494,7 +494,7 @@ Partial Public Class MainForm
         End If
 
         If HasTrack Then
-            RemainingText = Globals.Utility.FormatDuration(Globals.ChannelPitches(deckIndex) - Globals.ChannelTrims(deckIndex), Globals.HoursDisplayMode.Never, True)
+            RemainingText = Globals.Utility.FormatDuration(Globals.ChannelLengths(deckIndex) - Globals.ChannelPositions(deckIndex), Globals.HoursDisplayMode.Never, True)
         Else
             RemainingText = UiText.EmptyRemainingText
         End If
@@ -503,10 +503,10 @@ Partial Public Class MainForm
         End If
 
         If HasTrack Then
-            If Globals.ChannelDurations(deckIndex) >= 0 And Globals.ChannelsEnabled(deckIndex) Then
-                TitleText = Globals.Utility.FormatDuration(Globals.ChannelDurations(deckIndex), Globals.HoursDisplayMode.Never, True)
+            If Globals.ChannelWaitPositions(deckIndex) >= 0 And Globals.ChannelsEnabled(deckIndex) Then
+                TitleText = Globals.Utility.FormatDuration(Globals.ChannelWaitPositions(deckIndex), Globals.HoursDisplayMode.Never, True)
             Else
-                TitleText = Globals.Utility.FormatDuration(Globals.ChannelRates(deckIndex), Globals.HoursDisplayMode.Never, True)
+                TitleText = Globals.Utility.FormatDuration(Globals.ChannelFadeCountdowns(deckIndex), Globals.HoursDisplayMode.Never, True)
             End If
         Else
             TitleText = UiText.EmptyTitleText
@@ -516,14 +516,14 @@ Partial Public Class MainForm
         End If
 
         If HasTrack Then
-            If Globals.ChannelStates(deckIndex) >= 0 Then
-                If Globals.ChannelBalances(deckIndex) > 0 Then
+            If Globals.ChannelEndMarkers(deckIndex) >= 0 Then
+                If Globals.ChannelEndCountdowns(deckIndex) > 0 Then
                     ' Countdown in seconds to the end marker: 4250 ms shows as 4.25 in
                     ' CountdownFormat. Once the marker is reached or passed, its own position is
                     ' shown instead.
-                    CaptionText = Format(Math.Round(CDec(Globals.ChannelBalances(deckIndex)), 3) / 1000, UiText.CountdownFormat)
+                    CaptionText = Format(Math.Round(CDec(Globals.ChannelEndCountdowns(deckIndex)), 3) / 1000, UiText.CountdownFormat)
                 Else
-                    CaptionText = Format(Math.Round(CDec(Globals.ChannelStates(deckIndex)), 3) / 1000, UiText.EndMarkerFormat)
+                    CaptionText = Format(Math.Round(CDec(Globals.ChannelEndMarkers(deckIndex)), 3) / 1000, UiText.EndMarkerFormat)
                 End If
             Else
                 CaptionText = UiText.NoEndMarkerCaption
@@ -537,15 +537,15 @@ Partial Public Class MainForm
 
         Dim ThirdCheckColour, SecondaryColour As Color
         If HasTrack Then
-            DurationText = Globals.Utility.FormatDuration(Globals.ChannelPitches(deckIndex), Globals.HoursDisplayMode.OnlyIfSixtyOrAbove, True)
+            DurationText = Globals.Utility.FormatDuration(Globals.ChannelLengths(deckIndex), Globals.HoursDisplayMode.OnlyIfSixtyOrAbove, True)
             Dim Sign As String = ""
-            If Globals.ChannelWeights(deckIndex) > 0 Then
+            If Globals.ChannelLengthDrifts(deckIndex) > 0 Then
                 Sign = "+"
             End If
-            If Globals.ChannelWeights(deckIndex) <> 0 Then
+            If Globals.ChannelLengthDrifts(deckIndex) <> 0 Then
                 ' Math.Round rounds half to even, so 250 ms shows as 0.2 and 350 ms as 0.4.
                 ' Negative values get their minus sign from CStr.
-                DurationText = DurationText & UiText.DurationDifferencePrefix & Sign & CStr(Math.Round(Globals.ChannelWeights(deckIndex) / 1000, 1)) & ")"
+                DurationText = DurationText & UiText.DurationDifferencePrefix & Sign & CStr(Math.Round(Globals.ChannelLengthDrifts(deckIndex) / 1000, 1)) & ")"
             End If
         Else
             DurationText = UiText.EmptyDurationText
@@ -556,10 +556,10 @@ Partial Public Class MainForm
         End If
 
         If HasTrack Then
-            ' ChannelPitches must be non-zero while a track is loaded, or the quotient is infinite
+            ' ChannelLengths must be non-zero while a track is loaded, or the quotient is infinite
             ' or NaN and CInt throws OverflowException. Example: 90000 of 180000 ms with a Maximum
             ' of 1000 gives 500.
-            Progress = CInt(Int(Globals.ChannelTrims(deckIndex) / Globals.ChannelPitches(deckIndex) * PlaybackProgressBar.Maximum))
+            Progress = CInt(Int(Globals.ChannelPositions(deckIndex) / Globals.ChannelLengths(deckIndex) * PlaybackProgressBar.Maximum))
             ' Dividing by 10 gives a percentage only when the bar's Maximum is 1000; 500 then
             ' reads "50%".
             PercentText = CStr(Progress / 10) & "%"
@@ -592,7 +592,7 @@ Partial Public Class MainForm
         ' While muted, both labels move one pixel left per tick. A label whose offset exceeds its
         ' width is placed behind the other with a gap of Globals.SlotCount pixels, so the pair
         ' scrolls as a ticker.
-        If Globals.ChannelMuted(deckIndex) Then
+        If Globals.ChannelScrolling(deckIndex) Then
             FifthLabel2.Left = FifthLabel2.Left - 1
             FourthLabel2.Left = FourthLabel2.Left - 1
             If Math.Abs(FifthLabel2.Left) > FifthLabel2.Width Then
@@ -604,7 +604,7 @@ Partial Public Class MainForm
         End If
 
         ' Highlights during the first 10 ms of the track.
-        If Globals.ChannelTrims(deckIndex) < 10 And HasTrack Then
+        If Globals.ChannelPositions(deckIndex) < 10 And HasTrack Then
             SecondaryColour = Globals.PrimaryColour
         Else
             SecondaryColour = Globals.BackgroundColour
@@ -615,7 +615,7 @@ Partial Public Class MainForm
 
         ' Highlights when the position is within 5 ms of the start marker, exclusive on both
         ' sides.
-        If Globals.ChannelIndexes(deckIndex) >= 0 And Globals.ChannelTrims(deckIndex) > Globals.ChannelIndexes(deckIndex) - 5 And Globals.ChannelTrims(deckIndex) < Globals.ChannelIndexes(deckIndex) + 5 And HasTrack Then
+        If Globals.ChannelStartMarkers(deckIndex) >= 0 And Globals.ChannelPositions(deckIndex) > Globals.ChannelStartMarkers(deckIndex) - 5 And Globals.ChannelPositions(deckIndex) < Globals.ChannelStartMarkers(deckIndex) + 5 And HasTrack Then
             StartButtonColour = Globals.PrimaryColour
         Else
             StartButtonColour = Globals.BackgroundColour
@@ -624,7 +624,7 @@ Partial Public Class MainForm
             PrimaryDropButton.BackColor = StartButtonColour
         End If
 
-        If Globals.ChannelStates(deckIndex) >= 0 And Globals.ChannelTrims(deckIndex) > Globals.ChannelStates(deckIndex) - 5 And Globals.ChannelTrims(deckIndex) < Globals.ChannelStates(deckIndex) + 5 And HasTrack Then
+        If Globals.ChannelEndMarkers(deckIndex) >= 0 And Globals.ChannelPositions(deckIndex) > Globals.ChannelEndMarkers(deckIndex) - 5 And Globals.ChannelPositions(deckIndex) < Globals.ChannelEndMarkers(deckIndex) + 5 And HasTrack Then
             EndButtonColour = Globals.PrimaryColour
         Else
             EndButtonColour = Globals.BackgroundColour
@@ -633,10 +633,10 @@ Partial Public Class MainForm
             SixthButton.BackColor = EndButtonColour
         End If
 
-        If Globals.ChannelPlayPositions(deckIndex) >= 0 And HasTrack Then
-            If Globals.ChannelTrims(deckIndex) > Globals.ChannelPitches(deckIndex) - Globals.ChannelPlayPositions(deckIndex) - 5 And Globals.ChannelTrims(deckIndex) < Globals.ChannelPitches(deckIndex) - Globals.ChannelPlayPositions(deckIndex) + 5 Then
+        If Globals.ChannelFadeDistances(deckIndex) >= 0 And HasTrack Then
+            If Globals.ChannelPositions(deckIndex) > Globals.ChannelLengths(deckIndex) - Globals.ChannelFadeDistances(deckIndex) - 5 And Globals.ChannelPositions(deckIndex) < Globals.ChannelLengths(deckIndex) - Globals.ChannelFadeDistances(deckIndex) + 5 Then
                 RangeButtonColour = Globals.PrimaryColour
-            ElseIf Globals.ChannelPlayPositions(deckIndex) <= 100 Then
+            ElseIf Globals.ChannelFadeDistances(deckIndex) <= 100 Then
                 RangeButtonColour = Globals.ActiveColour
             Else
                 RangeButtonColour = Globals.BackgroundColour
@@ -662,13 +662,13 @@ Partial Public Class MainForm
 
         TitleFore = Color.DarkRed
         If HasTrack Then
-            ' A set ChannelDurations on an enabled deck keeps the title inverted. Otherwise, in
+            ' A set ChannelWaitPositions on an enabled deck keeps the title inverted. Otherwise, in
             ' the last 10 s before the fade point while playing, it is normal or inverted
             ' depending on whether ActiveColour equals PrimaryColour, and stays inverted at 0.
-            If Globals.ChannelDurations(deckIndex) >= 0 And Globals.ChannelsEnabled(deckIndex) Then
+            If Globals.ChannelWaitPositions(deckIndex) >= 0 And Globals.ChannelsEnabled(deckIndex) Then
                 TitleFore = Globals.BackgroundColour
-            ElseIf Globals.ChannelRates(deckIndex) < 10000 And AudioEngine.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING Then
-                If Globals.ChannelRates(deckIndex) = 0 Then
+            ElseIf Globals.ChannelFadeCountdowns(deckIndex) < 10000 And AudioEngine.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING Then
+                If Globals.ChannelFadeCountdowns(deckIndex) = 0 Then
                     TitleFore = Globals.BackgroundColour
                 ElseIf Globals.ActiveColour = Globals.PrimaryColour Then
                     TitleFore = Color.DarkRed
@@ -699,7 +699,7 @@ Partial Public Class MainForm
         If HasTrack Then
             ' Same scheme for the remaining time, triggered in the last 10000 ms of the track
             ' while playing.
-            If Globals.ChannelPitches(deckIndex) - Globals.ChannelTrims(deckIndex) < 10000 And AudioEngine.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING Then
+            If Globals.ChannelLengths(deckIndex) - Globals.ChannelPositions(deckIndex) < 10000 And AudioEngine.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING Then
                 If Globals.ActiveColour = Globals.PrimaryColour Then
                     HintFore = Color.DarkGreen
                 Else
@@ -727,8 +727,8 @@ Partial Public Class MainForm
         If HasTrack Then
             ' Same scheme for the caption, triggered within 5000 ms of the end marker while
             ' playing. At or past the marker it stays inverted.
-            If Globals.ChannelBalances(deckIndex) < 5000 And Globals.ChannelStates(deckIndex) >= 0 And AudioEngine.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING Then
-                If Globals.ChannelBalances(deckIndex) <= 0 Then
+            If Globals.ChannelEndCountdowns(deckIndex) < 5000 And Globals.ChannelEndMarkers(deckIndex) >= 0 And AudioEngine.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING Then
+                If Globals.ChannelEndCountdowns(deckIndex) <= 0 Then
                     CaptionFore = Globals.BackgroundColour
                 ElseIf Globals.ActiveColour = Globals.PrimaryColour Then
                     CaptionFore = Color.Indigo

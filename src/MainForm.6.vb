@@ -25,12 +25,12 @@ Partial Public Class MainForm
         ' Scroll and ValueChanged both store the value, so a user drag can run ApplyVolumeAndTempo
         ' twice. The volume menu items set Value in code, which raises only ValueChanged, so that
         ' handler is the one they depend on.
-        Globals.ChannelSampleCounts(deckIndex) = SecondTrackBar2.Value
+        Globals.ChannelVolumes(deckIndex) = SecondTrackBar2.Value
         ApplyVolumeAndTempo()
     End Sub
 
     Private Sub VolumeValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SecondTrackBar2.ValueChanged
-        Globals.ChannelSampleCounts(deckIndex) = SecondTrackBar2.Value
+        Globals.ChannelVolumes(deckIndex) = SecondTrackBar2.Value
         ApplyVolumeAndTempo()
     End Sub
 
@@ -47,18 +47,18 @@ Partial Public Class MainForm
         End If
 
         If (e.Button = System.Windows.Forms.MouseButtons.Left) Then
-            ' The click's share of the bar width scales this deck's ChannelPitches value, so the
+            ' The click's share of the bar width scales this deck's ChannelLengths value, so the
             ' right edge maps to that value. The `/` divides in floating point and the result is
             ' rounded when stored in the Integer. For example, x = 150 on a 300-pixel bar with a
             ' value of 200000 gives 100000.
-            position = e.X / PlaybackProgressBar.Width * Globals.ChannelPitches(deckIndex)
+            position = e.X / PlaybackProgressBar.Width * Globals.ChannelLengths(deckIndex)
             SeekTo(position)
 
             If (Globals.ChannelsEnabled(deckIndex)) Then
                 ' The clicked position is kept only for an enabled channel. The set-start, set-end
                 ' and range-start menu items use it while it is zero or more and the channel is
-                ' enabled, and otherwise fall back to ChannelTrims.
-                Globals.ChannelDurations(deckIndex) = position
+                ' enabled, and otherwise fall back to ChannelPositions.
+                Globals.ChannelWaitPositions(deckIndex) = position
             End If
         End If
     End Sub
@@ -88,20 +88,20 @@ Partial Public Class MainForm
             Exit Sub
         End If
 
-        Globals.ChannelPans(deckIndex) = FirstTrackBar2.Value
+        Globals.ChannelAdjustmentAmounts(deckIndex) = FirstTrackBar2.Value
         ApplyVolumeAndTempo()
     End Sub
 
     ''' <summary>
     ''' While AutoAdvance is set, slider changes, including those made by the pitch menu items, do
-    ''' not reach ChannelPans.
+    ''' not reach ChannelAdjustmentAmounts.
     ''' </summary>
     Private Sub PitchValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles FirstTrackBar2.ValueChanged
         If (Globals.AutoAdvance) Then
             Exit Sub
         End If
 
-        Globals.ChannelPans(deckIndex) = FirstTrackBar2.Value
+        Globals.ChannelAdjustmentAmounts(deckIndex) = FirstTrackBar2.Value
         ApplyVolumeAndTempo()
     End Sub
 
@@ -203,12 +203,12 @@ Partial Public Class MainForm
 
     Private Sub LoadCueTrackClick(ByVal sender As Object, ByVal e As EventArgs) Handles PlaylistSortMenuItem.Click
         ' The start position goes at the last clicked position only while that value is zero or
-        ' more and the channel is enabled; otherwise it goes at ChannelTrims. VB's And evaluates
+        ' more and the channel is enabled; otherwise it goes at ChannelPositions. VB's And evaluates
         ' both operands.
-        If (Globals.ChannelDurations(deckIndex) >= 0 And Globals.ChannelsEnabled(deckIndex)) Then
-            SetStartPosition(Globals.ChannelDurations(deckIndex))
+        If (Globals.ChannelWaitPositions(deckIndex) >= 0 And Globals.ChannelsEnabled(deckIndex)) Then
+            SetStartPosition(Globals.ChannelWaitPositions(deckIndex))
         Else
-            SetStartPosition(Globals.ChannelTrims(deckIndex))
+            SetStartPosition(Globals.ChannelPositions(deckIndex))
         End If
     End Sub
 
@@ -222,10 +222,10 @@ Partial Public Class MainForm
 
     Private Sub LoadTrackAltClick(ByVal sender As Object, ByVal e As EventArgs) Handles AboutMenuItem.Click
         ' The end position uses the same choice as the start position.
-        If (Globals.ChannelDurations(deckIndex) >= 0 And Globals.ChannelsEnabled(deckIndex)) Then
-            SetEndPosition(Globals.ChannelDurations(deckIndex))
+        If (Globals.ChannelWaitPositions(deckIndex) >= 0 And Globals.ChannelsEnabled(deckIndex)) Then
+            SetEndPosition(Globals.ChannelWaitPositions(deckIndex))
         Else
-            SetEndPosition(Globals.ChannelTrims(deckIndex))
+            SetEndPosition(Globals.ChannelPositions(deckIndex))
         End If
     End Sub
 
@@ -239,17 +239,17 @@ Partial Public Class MainForm
 
     Private Sub LoadTrackToMixerClick(ByVal sender As Object, ByVal e As EventArgs) Handles WindowMenuItem.Click
         ' The range start uses the same choice as the start position.
-        If (Globals.ChannelDurations(deckIndex) >= 0 And Globals.ChannelsEnabled(deckIndex)) Then
-            SetRangeStart(Globals.ChannelDurations(deckIndex))
+        If (Globals.ChannelWaitPositions(deckIndex) >= 0 And Globals.ChannelsEnabled(deckIndex)) Then
+            SetRangeStart(Globals.ChannelWaitPositions(deckIndex))
         Else
-            SetRangeStart(Globals.ChannelTrims(deckIndex))
+            SetRangeStart(Globals.ChannelPositions(deckIndex))
         End If
     End Sub
 
     Private Sub LoadEndTrackClick(ByVal sender As Object, ByVal e As EventArgs) Handles CloseMenuItem.Click
-        ' ChannelPitches is the value the bar's right edge maps to when seeking by click, so the
+        ' ChannelLengths is the value the bar's right edge maps to when seeking by click, so the
         ' range starts at that end.
-        SetRangeStart(Globals.ChannelPitches(deckIndex))
+        SetRangeStart(Globals.ChannelLengths(deckIndex))
     End Sub
 
     Private Sub ApplyTrackClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExitMenuItem.Click
@@ -372,15 +372,15 @@ Partial Public Class MainForm
     Private Sub LoopLengthChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CloseMenuItem2.Click
         ' Lengths cycle 4, 8, 16, 32, 50 and back to 4. Any other stored value leaves the length
         ' unchanged.
-        If (Globals.ChannelVolumes(deckIndex) = 4) Then
+        If (Globals.ChannelAdjustmentRanges(deckIndex) = 4) Then
             LoopLength8Click(sender, e)
-        ElseIf (Globals.ChannelVolumes(deckIndex) = 8) Then
+        ElseIf (Globals.ChannelAdjustmentRanges(deckIndex) = 8) Then
             LoopLength16Click(sender, e)
-        ElseIf (Globals.ChannelVolumes(deckIndex) = 16) Then
+        ElseIf (Globals.ChannelAdjustmentRanges(deckIndex) = 16) Then
             LoopLength32Click(sender, e)
-        ElseIf (Globals.ChannelVolumes(deckIndex) = 32) Then
+        ElseIf (Globals.ChannelAdjustmentRanges(deckIndex) = 32) Then
             LoopLength50Click(sender, e)
-        ElseIf (Globals.ChannelVolumes(deckIndex) = 50) Then
+        ElseIf (Globals.ChannelAdjustmentRanges(deckIndex) = 50) Then
             LoopLength4Click(sender, e)
         End If
     End Sub
@@ -388,7 +388,7 @@ Partial Public Class MainForm
     Private Sub ApplyLoopLength(ByVal length As Integer)
         ' The length is saved per deck before the in-memory value and the display change.
         Globals.SettingsStore.WriteSetting(UiText.LoopLengthKey, length, deckNumber, -1, -1)
-        Globals.ChannelVolumes(deckIndex) = length
+        Globals.ChannelAdjustmentRanges(deckIndex) = length
         ApplyVolumeAndTempo()
         RefreshDisplay()
         UpdateMenuChecks()
@@ -411,13 +411,13 @@ Partial Public Class MainForm
             Globals.ChannelAdjustments(deckIndex) = Globals.AdjustmentKind.None
         End If
         FirstTrackBar2.Value = 0
-        Globals.ChannelPans(deckIndex) = 0
+        Globals.ChannelAdjustmentAmounts(deckIndex) = 0
         ApplyVolumeAndTempo()
         UpdateMenuChecks()
     End Sub
 
     ''' <summary>
-    ''' Same rules as ApplyTempoMode for the pitch box, and ChannelPans is zeroed directly as well.
+    ''' Same rules as ApplyTempoMode for the pitch box, and ChannelAdjustmentAmounts is zeroed directly as well.
     ''' </summary>
     Private Sub ApplyPitchMode()
         If (Globals.AutoAdvance) Then
@@ -432,7 +432,7 @@ Partial Public Class MainForm
             Globals.ChannelAdjustments(deckIndex) = Globals.AdjustmentKind.None
         End If
         FirstTrackBar2.Value = 0
-        Globals.ChannelPans(deckIndex) = 0
+        Globals.ChannelAdjustmentAmounts(deckIndex) = 0
         ApplyVolumeAndTempo()
         UpdateMenuChecks()
     End Sub
@@ -453,7 +453,7 @@ Partial Public Class MainForm
             Globals.ChannelAdjustments(deckIndex) = Globals.AdjustmentKind.None
         End If
         FirstTrackBar2.Value = 0
-        Globals.ChannelPans(deckIndex) = 0
+        Globals.ChannelAdjustmentAmounts(deckIndex) = 0
         ApplyVolumeAndTempo()
         UpdateMenuChecks()
     End Sub
@@ -467,7 +467,7 @@ Partial Public Class MainForm
         FirstCheckBox2.Checked = False
         Globals.ChannelAdjustments(deckIndex) = Globals.AdjustmentKind.None
         FirstTrackBar2.Value = 0
-        Globals.ChannelPans(deckIndex) = 0
+        Globals.ChannelAdjustmentAmounts(deckIndex) = 0
         ApplyVolumeAndTempo()
         UpdateMenuChecks()
     End Sub

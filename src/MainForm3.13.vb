@@ -507,11 +507,11 @@ Partial Public Class MainForm3
     Private Sub RefreshFirstPreset(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshFirstPresetItem.Click, FifteenthMenuItem2.Click
         ' The cycle runs 4 → 8 → 16 → 32 → 50 → 4. Any other volume leaves the channel unchanged.
         ' Each Exit Sub keeps a click to a single step.
-        If Globals.ChannelVolumes(0) = 4 Then ApplyFirstPreset8(sender, e) : Exit Sub
-        If Globals.ChannelVolumes(0) = 8 Then ApplyFirstPreset16(sender, e) : Exit Sub
-        If Globals.ChannelVolumes(0) = 16 Then ApplyFirstPreset32(sender, e) : Exit Sub
-        If Globals.ChannelVolumes(0) = 32 Then ApplyFirstPreset50(sender, e) : Exit Sub
-        If Globals.ChannelVolumes(0) = 50 Then ApplyFirstPreset4(sender, e) : Exit Sub
+        If Globals.ChannelAdjustmentRanges(0) = 4 Then ApplyFirstPreset8(sender, e) : Exit Sub
+        If Globals.ChannelAdjustmentRanges(0) = 8 Then ApplyFirstPreset16(sender, e) : Exit Sub
+        If Globals.ChannelAdjustmentRanges(0) = 16 Then ApplyFirstPreset32(sender, e) : Exit Sub
+        If Globals.ChannelAdjustmentRanges(0) = 32 Then ApplyFirstPreset50(sender, e) : Exit Sub
+        If Globals.ChannelAdjustmentRanges(0) = 50 Then ApplyFirstPreset4(sender, e) : Exit Sub
     End Sub
 #End Region
 
@@ -602,11 +602,11 @@ Partial Public Class MainForm3
     Private Sub RefreshSecondPreset(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshSecondPresetItem.Click, RedoMenuItem2.Click
         ' This is the same 4 → 8 → 16 → 32 → 50 → 4 cycle for the second channel. Other values are
         ' left alone.
-        If Globals.ChannelVolumes(1) = 4 Then ApplySecondPreset8(sender, e) : Exit Sub
-        If Globals.ChannelVolumes(1) = 8 Then ApplySecondPreset16(sender, e) : Exit Sub
-        If Globals.ChannelVolumes(1) = 16 Then ApplySecondPreset32(sender, e) : Exit Sub
-        If Globals.ChannelVolumes(1) = 32 Then ApplySecondPreset50(sender, e) : Exit Sub
-        If Globals.ChannelVolumes(1) = 50 Then ApplySecondPreset4(sender, e) : Exit Sub
+        If Globals.ChannelAdjustmentRanges(1) = 4 Then ApplySecondPreset8(sender, e) : Exit Sub
+        If Globals.ChannelAdjustmentRanges(1) = 8 Then ApplySecondPreset16(sender, e) : Exit Sub
+        If Globals.ChannelAdjustmentRanges(1) = 16 Then ApplySecondPreset32(sender, e) : Exit Sub
+        If Globals.ChannelAdjustmentRanges(1) = 32 Then ApplySecondPreset50(sender, e) : Exit Sub
+        If Globals.ChannelAdjustmentRanges(1) = 50 Then ApplySecondPreset4(sender, e) : Exit Sub
     End Sub
 #End Region
 

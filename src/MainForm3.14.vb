@@ -200,7 +200,7 @@ Partial Class MainForm3
         End If
 
         If ShowPointsMaster = True Then
-            positiontext = Globals.Utility.FormatDuration(Globals.ChannelTrims(0), Globals.HoursDisplayMode.Never, True)
+            positiontext = Globals.Utility.FormatDuration(Globals.ChannelPositions(0), Globals.HoursDisplayMode.Never, True)
         Else
             positiontext = UiText.Deck1PositionOff
         End If
@@ -209,7 +209,7 @@ Partial Class MainForm3
         End If
 
         If ShowPoints2ndValue = True Then
-            positiontext2nd = Globals.Utility.FormatDuration(Globals.ChannelTrims(1), Globals.HoursDisplayMode.Never, True)
+            positiontext2nd = Globals.Utility.FormatDuration(Globals.ChannelPositions(1), Globals.HoursDisplayMode.Never, True)
         Else
             positiontext2nd = UiText.Deck2PositionOff
         End If
@@ -218,9 +218,9 @@ Partial Class MainForm3
         End If
 
         If ShowPointsMaster = True Then
-            ' Remaining time is ChannelPitches minus ChannelTrims. The percentage and flash logic
+            ' Remaining time is ChannelLengths minus ChannelPositions. The percentage and flash logic
             ' below use the same pair.
-            remaintext = Globals.Utility.FormatDuration(Globals.ChannelPitches(0) - Globals.ChannelTrims(0), Globals.HoursDisplayMode.Never, True)
+            remaintext = Globals.Utility.FormatDuration(Globals.ChannelLengths(0) - Globals.ChannelPositions(0), Globals.HoursDisplayMode.Never, True)
         Else
             remaintext = UiText.Deck1RemainingOff
         End If
@@ -229,7 +229,7 @@ Partial Class MainForm3
         End If
 
         If ShowPoints2ndValue = True Then
-            remaintext2nd = Globals.Utility.FormatDuration(Globals.ChannelPitches(1) - Globals.ChannelTrims(1), Globals.HoursDisplayMode.Never, True)
+            remaintext2nd = Globals.Utility.FormatDuration(Globals.ChannelLengths(1) - Globals.ChannelPositions(1), Globals.HoursDisplayMode.Never, True)
         Else
             remaintext2nd = UiText.Deck2RemainingOff
         End If
@@ -238,12 +238,12 @@ Partial Class MainForm3
         End If
 
         If ShowPointsMaster = True Then
-            ' A negative ChannelDurations value, or a disabled channel, falls back to showing
-            ' ChannelRates. The same condition picks the time-left colours further down.
-            If Globals.ChannelDurations(0) >= 0 And Globals.ChannelsEnabled(0) Then
-                timelefttext = Globals.Utility.FormatDuration(Globals.ChannelDurations(0), Globals.HoursDisplayMode.Never, True)
+            ' A negative ChannelWaitPositions value, or a disabled channel, falls back to showing
+            ' ChannelFadeCountdowns. The same condition picks the time-left colours further down.
+            If Globals.ChannelWaitPositions(0) >= 0 And Globals.ChannelsEnabled(0) Then
+                timelefttext = Globals.Utility.FormatDuration(Globals.ChannelWaitPositions(0), Globals.HoursDisplayMode.Never, True)
             Else
-                timelefttext = Globals.Utility.FormatDuration(Globals.ChannelRates(0), Globals.HoursDisplayMode.Never, True)
+                timelefttext = Globals.Utility.FormatDuration(Globals.ChannelFadeCountdowns(0), Globals.HoursDisplayMode.Never, True)
             End If
         Else
             timelefttext = UiText.Deck1TimeLeftOff
@@ -253,10 +253,10 @@ Partial Class MainForm3
         End If
 
         If ShowPoints2ndValue = True Then
-            If Globals.ChannelDurations(1) >= 0 And Globals.ChannelsEnabled(1) Then
-                timelefttext2nd = Globals.Utility.FormatDuration(Globals.ChannelDurations(1), Globals.HoursDisplayMode.Never, True)
+            If Globals.ChannelWaitPositions(1) >= 0 And Globals.ChannelsEnabled(1) Then
+                timelefttext2nd = Globals.Utility.FormatDuration(Globals.ChannelWaitPositions(1), Globals.HoursDisplayMode.Never, True)
             Else
-                timelefttext2nd = Globals.Utility.FormatDuration(Globals.ChannelRates(1), Globals.HoursDisplayMode.Never, True)
+                timelefttext2nd = Globals.Utility.FormatDuration(Globals.ChannelFadeCountdowns(1), Globals.HoursDisplayMode.Never, True)
             End If
         Else
             timelefttext2nd = UiText.Deck2TimeLeftOff
@@ -266,18 +266,18 @@ Partial Class MainForm3
         End If
 
         If ShowPointsMaster = True Then
-            If Globals.ChannelStates(0) >= 0 Then
-                If Globals.ChannelBalances(0) > 0 Then
+            If Globals.ChannelEndMarkers(0) >= 0 Then
+                If Globals.ChannelEndCountdowns(0) > 0 Then
                     ' The value is rounded as a Decimal to 3 places before dividing, so it is
                     ' shown in thousandths. For example, 12345 becomes 12.345 before the format is
-                    ' applied. A positive ChannelBalances value takes precedence over the mark in
-                    ' ChannelStates.
-                    marktext = Format(Math.Round(CDec(Globals.ChannelBalances(0)), 3) / 1000, UiText.Deck1CueFormat)
+                    ' applied. A positive ChannelEndCountdowns value takes precedence over the mark in
+                    ' ChannelEndMarkers.
+                    marktext = Format(Math.Round(CDec(Globals.ChannelEndCountdowns(0)), 3) / 1000, UiText.Deck1CueFormat)
                 Else
-                    marktext = Format(Math.Round(CDec(Globals.ChannelStates(0)), 3) / 1000, UiText.Deck1MarkFormat)
+                    marktext = Format(Math.Round(CDec(Globals.ChannelEndMarkers(0)), 3) / 1000, UiText.Deck1MarkFormat)
                 End If
             Else
-                ' A negative ChannelStates value means the mark text is shown instead of a number.
+                ' A negative ChannelEndMarkers value means the mark text is shown instead of a number.
                 marktext = UiText.Deck1NoMark
             End If
         Else
@@ -288,11 +288,11 @@ Partial Class MainForm3
         End If
 
         If ShowPoints2ndValue = True Then
-            If Globals.ChannelStates(1) >= 0 Then
-                If Globals.ChannelBalances(1) > 0 Then
-                    marktext2nd = Format(Math.Round(CDec(Globals.ChannelBalances(1)), 3) / 1000, UiText.Deck2CueFormat)
+            If Globals.ChannelEndMarkers(1) >= 0 Then
+                If Globals.ChannelEndCountdowns(1) > 0 Then
+                    marktext2nd = Format(Math.Round(CDec(Globals.ChannelEndCountdowns(1)), 3) / 1000, UiText.Deck2CueFormat)
                 Else
-                    marktext2nd = Format(Math.Round(CDec(Globals.ChannelStates(1)), 3) / 1000, UiText.Deck2MarkFormat)
+                    marktext2nd = Format(Math.Round(CDec(Globals.ChannelEndMarkers(1)), 3) / 1000, UiText.Deck2MarkFormat)
                 End If
             Else
                 marktext2nd = UiText.Deck2NoMark
@@ -305,18 +305,18 @@ Partial Class MainForm3
         End If
 
         If ShowPointsMaster Then
-            playerformat = Globals.Utility.FormatDuration(Globals.ChannelPitches(0), Globals.HoursDisplayMode.OnlyIfSixtyOrAbove, True)
+            playerformat = Globals.Utility.FormatDuration(Globals.ChannelLengths(0), Globals.HoursDisplayMode.OnlyIfSixtyOrAbove, True)
             formattedtime = ""
             ' Only positive weights get an explicit "+". Negative numbers carry their own minus
             ' sign, and zero adds no suffix at all.
-            If Globals.ChannelWeights(0) > 0 Then
+            If Globals.ChannelLengthDrifts(0) > 0 Then
                 formattedtime = "+"
             End If
-            If Globals.ChannelWeights(0) <> 0 Then
+            If Globals.ChannelLengthDrifts(0) <> 0 Then
                 ' Example: a weight of 1500 appends the offset prefix, then "+1.5)". A weight of
                 ' -2340 gives "-2.3)". Math.Round uses banker's rounding here, so 1.25 becomes
                 ' 1.2.
-                playerformat = playerformat & UiText.Deck1OffsetPrefix & formattedtime & Math.Round(Globals.ChannelWeights(0) / 1000, 1) & ")"
+                playerformat = playerformat & UiText.Deck1OffsetPrefix & formattedtime & Math.Round(Globals.ChannelLengthDrifts(0) / 1000, 1) & ")"
             End If
         Else
             playerformat = UiText.Deck1LengthOff
@@ -327,13 +327,13 @@ Partial Class MainForm3
         End If
 
         If ShowPoints2ndValue Then
-            playerformat2nd = Globals.Utility.FormatDuration(Globals.ChannelPitches(1), Globals.HoursDisplayMode.OnlyIfSixtyOrAbove, True)
+            playerformat2nd = Globals.Utility.FormatDuration(Globals.ChannelLengths(1), Globals.HoursDisplayMode.OnlyIfSixtyOrAbove, True)
             formattedtime2nd = ""
-            If Globals.ChannelWeights(1) > 0 Then
+            If Globals.ChannelLengthDrifts(1) > 0 Then
                 formattedtime2nd = "+"
             End If
-            If Globals.ChannelWeights(1) <> 0 Then
-                playerformat2nd = playerformat2nd & UiText.Deck2OffsetPrefix & formattedtime2nd & Math.Round(Globals.ChannelWeights(1) / 1000, 1) & ")"
+            If Globals.ChannelLengthDrifts(1) <> 0 Then
+                playerformat2nd = playerformat2nd & UiText.Deck2OffsetPrefix & formattedtime2nd & Math.Round(Globals.ChannelLengthDrifts(1) / 1000, 1) & ")"
             End If
         Else
             playerformat2nd = UiText.Deck2LengthOff
@@ -347,7 +347,7 @@ Partial Class MainForm3
             ' The scale is the bar's Maximum, and the text divides by 10, so the text reads as a
             ' percentage only when Maximum is 1000. Example: 45000 of 90000 with Maximum 1000
             ' gives 500, shown as "50%".
-            PercentDone = CInt(Int((Globals.ChannelTrims(0) / Globals.ChannelPitches(0)) * Deck1ProgressBar.Maximum))
+            PercentDone = CInt(Int((Globals.ChannelPositions(0) / Globals.ChannelLengths(0)) * Deck1ProgressBar.Maximum))
             PercentDoneFormatted = CStr(PercentDone / 10) & "%"
         Else
             PercentDone = 0
@@ -366,7 +366,7 @@ Partial Class MainForm3
         End If
 
         If ShowPoints2ndValue Then
-            timeUNTIL2ndvalue = CInt(Int((Globals.ChannelTrims(1) / Globals.ChannelPitches(1)) * LoadProgressBar.Maximum))
+            timeUNTIL2ndvalue = CInt(Int((Globals.ChannelPositions(1) / Globals.ChannelLengths(1)) * LoadProgressBar.Maximum))
             PercentDoneFormatted2ndValue = CStr(timeUNTIL2ndvalue / 10) & "%"
         Else
             timeUNTIL2ndvalue = 0
@@ -388,7 +388,7 @@ Partial Class MainForm3
         ' Two labels form a left-scrolling marquee, moving 1 px per tick. When one has moved past
         ' its own width to the left, it is placed after the other with a gap of Globals.SlotCount,
         ' so the two keep chaining.
-        If Globals.ChannelMuted(0) Then
+        If Globals.ChannelScrolling(0) Then
             Deck1ScrollLabel.Left = Deck1ScrollLabel.Left - 1
             DropLabel.Left = DropLabel.Left - 1
             If Math.Abs(Deck1ScrollLabel.Left) > Deck1ScrollLabel.Width Then
@@ -400,7 +400,7 @@ Partial Class MainForm3
         End If
 
         ' Same marquee for deck 2.
-        If Globals.ChannelMuted(1) Then
+        If Globals.ChannelScrolling(1) Then
             NoteLabel.Left = NoteLabel.Left - 1
             FooterLabel.Left = FooterLabel.Left - 1
             If Math.Abs(NoteLabel.Left) > NoteLabel.Width Then
@@ -425,23 +425,23 @@ Partial Class MainForm3
             End If
         Next
 
-        ' The cue button lights only for the first 10 units of the track, counted in ChannelTrims.
-        If (Globals.ChannelTrims(0) < 10) And (ShowPointsMaster) Then
+        ' The cue button lights only for the first 10 units of the track, counted in ChannelPositions.
+        If (Globals.ChannelPositions(0) < 10) And (ShowPointsMaster) Then
             beatcolor = Globals.PrimaryColour
         Else
             beatcolor = Globals.BackgroundColour
         End If
         If Deck1CueButton.BackColor <> beatcolor Then Deck1CueButton.BackColor = beatcolor
-        If (Globals.ChannelTrims(1) < 10) And (ShowPoints2ndValue) Then
+        If (Globals.ChannelPositions(1) < 10) And (ShowPoints2ndValue) Then
             linepadbackcolor = Globals.PrimaryColour
         Else
             linepadbackcolor = Globals.BackgroundColour
         End If
         If HelpButton.BackColor <> linepadbackcolor Then HelpButton.BackColor = linepadbackcolor
 
-        ' Lights while ChannelTrims is strictly within 5 of ChannelIndexes. For example, an index
+        ' Lights while ChannelPositions is strictly within 5 of ChannelStartMarkers. For example, an index
         ' of 1000 lights for values above 995 and below 1005. A negative index never lights.
-        If ((Globals.ChannelIndexes(0) >= 0) And (Globals.ChannelTrims(0) > Globals.ChannelIndexes(0) - 5) And (Globals.ChannelTrims(0) < Globals.ChannelIndexes(0) + 5)) And (ShowPointsMaster) Then
+        If ((Globals.ChannelStartMarkers(0) >= 0) And (Globals.ChannelPositions(0) > Globals.ChannelStartMarkers(0) - 5) And (Globals.ChannelPositions(0) < Globals.ChannelStartMarkers(0) + 5)) And (ShowPointsMaster) Then
             STARTFADEBACKCOLOR = Globals.PrimaryColour
         Else
             STARTFADEBACKCOLOR = Globals.BackgroundColour
@@ -449,7 +449,7 @@ Partial Class MainForm3
         If Deck1StartFadeButton.BackColor <> STARTFADEBACKCOLOR Then
             Deck1StartFadeButton.BackColor = STARTFADEBACKCOLOR
         End If
-        If ((Globals.ChannelIndexes(1) >= 0) And (Globals.ChannelTrims(1) > Globals.ChannelIndexes(1) - 5) And (Globals.ChannelTrims(1) < Globals.ChannelIndexes(1) + 5)) And (ShowPoints2ndValue) Then
+        If ((Globals.ChannelStartMarkers(1) >= 0) And (Globals.ChannelPositions(1) > Globals.ChannelStartMarkers(1) - 5) And (Globals.ChannelPositions(1) < Globals.ChannelStartMarkers(1) + 5)) And (ShowPoints2ndValue) Then
             beatdivision22 = Globals.PrimaryColour
         Else
             beatdivision22 = Globals.BackgroundColour
@@ -457,8 +457,8 @@ Partial Class MainForm3
         If CloseButton.BackColor <> beatdivision22 Then
             CloseButton.BackColor = beatdivision22
         End If
-        ' Same ±5 window around the mark held in ChannelStates.
-        If ((Globals.ChannelStates(0) >= 0) And (Globals.ChannelTrims(0) > Globals.ChannelStates(0) - 5) And (Globals.ChannelTrims(0) < Globals.ChannelStates(0) + 5)) And (ShowPointsMaster) Then
+        ' Same ±5 window around the mark held in ChannelEndMarkers.
+        If ((Globals.ChannelEndMarkers(0) >= 0) And (Globals.ChannelPositions(0) > Globals.ChannelEndMarkers(0) - 5) And (Globals.ChannelPositions(0) < Globals.ChannelEndMarkers(0) + 5)) And (ShowPointsMaster) Then
             FadeBackColor = Globals.PrimaryColour
         Else
             FadeBackColor = Globals.BackgroundColour
@@ -466,7 +466,7 @@ Partial Class MainForm3
         If DragButton1.BackColor <> FadeBackColor Then
             DragButton1.BackColor = FadeBackColor
         End If
-        If ((Globals.ChannelStates(1) >= 0) And (Globals.ChannelTrims(1) > Globals.ChannelStates(1) - 5) And (Globals.ChannelTrims(1) < Globals.ChannelStates(1) + 5)) And (ShowPoints2ndValue) Then
+        If ((Globals.ChannelEndMarkers(1) >= 0) And (Globals.ChannelPositions(1) > Globals.ChannelEndMarkers(1) - 5) And (Globals.ChannelPositions(1) < Globals.ChannelEndMarkers(1) + 5)) And (ShowPoints2ndValue) Then
             stopfadebackcolor22 = Globals.PrimaryColour
         Else
             stopfadebackcolor22 = Globals.BackgroundColour
@@ -475,13 +475,13 @@ Partial Class MainForm3
             DragButton2.BackColor = stopfadebackcolor22
         End If
 
-        ' This point is counted back from the end. With ChannelPitches 180000 and
-        ' ChannelPlayPositions 8000, it lights strictly between 171995 and 172005. The near-point
+        ' This point is counted back from the end. With ChannelLengths 180000 and
+        ' ChannelFadeDistances 8000, it lights strictly between 171995 and 172005. The near-point
         ' test comes first, so it wins over the ActiveColour case for values of 100 or less.
-        If (Globals.ChannelPlayPositions(0) >= 0) And (ShowPointsMaster) Then
-            If (Globals.ChannelTrims(0) > Globals.ChannelPitches(0) - Globals.ChannelPlayPositions(0) - 5) And (Globals.ChannelTrims(0) < Globals.ChannelPitches(0) - Globals.ChannelPlayPositions(0) + 5) Then
+        If (Globals.ChannelFadeDistances(0) >= 0) And (ShowPointsMaster) Then
+            If (Globals.ChannelPositions(0) > Globals.ChannelLengths(0) - Globals.ChannelFadeDistances(0) - 5) And (Globals.ChannelPositions(0) < Globals.ChannelLengths(0) - Globals.ChannelFadeDistances(0) + 5) Then
                 FadeBackColor2 = Globals.PrimaryColour
-            ElseIf (Globals.ChannelPlayPositions(0) <= 100) Then
+            ElseIf (Globals.ChannelFadeDistances(0) <= 100) Then
                 FadeBackColor2 = Globals.ActiveColour
             Else
                 FadeBackColor2 = Globals.BackgroundColour
@@ -492,10 +492,10 @@ Partial Class MainForm3
         If Deck1EndButton.BackColor <> FadeBackColor2 Then
             Deck1EndButton.BackColor = FadeBackColor2
         End If
-        If (Globals.ChannelPlayPositions(1) >= 0) And (ShowPoints2ndValue) Then
-            If (Globals.ChannelTrims(1) > Globals.ChannelPitches(1) - Globals.ChannelPlayPositions(1) - 5) And (Globals.ChannelTrims(1) < Globals.ChannelPitches(1) - Globals.ChannelPlayPositions(1) + 5) Then
+        If (Globals.ChannelFadeDistances(1) >= 0) And (ShowPoints2ndValue) Then
+            If (Globals.ChannelPositions(1) > Globals.ChannelLengths(1) - Globals.ChannelFadeDistances(1) - 5) And (Globals.ChannelPositions(1) < Globals.ChannelLengths(1) - Globals.ChannelFadeDistances(1) + 5) Then
                 linebackcolor33 = Globals.PrimaryColour
-            ElseIf (Globals.ChannelPlayPositions(1) <= 100) Then
+            ElseIf (Globals.ChannelFadeDistances(1) <= 100) Then
                 linebackcolor33 = Globals.ActiveColour
             Else
                 linebackcolor33 = Globals.BackgroundColour
@@ -556,15 +556,15 @@ Partial Class MainForm3
             RefreshButton2.BackColor = playbuttoncolor2nd
         End If
 
-        ' Default foreground is DarkRed. While playing with ChannelRates between 1 and 9999, the
+        ' Default foreground is DarkRed. While playing with ChannelFadeCountdowns between 1 and 9999, the
         ' foreground follows whether ActiveColour equals PrimaryColour, so it changes whenever
         ' either of those does. A rate of exactly 0 always gives the background colour.
         PlayerlblPlayerPlayTimeLeftCOLOR = Color.DarkRed
         If ShowPointsMaster Then
-            If Globals.ChannelDurations(0) >= 0 And Globals.ChannelsEnabled(0) Then
+            If Globals.ChannelWaitPositions(0) >= 0 And Globals.ChannelsEnabled(0) Then
                 PlayerlblPlayerPlayTimeLeftCOLOR = Globals.BackgroundColour
-            ElseIf Globals.ChannelRates(0) < 10000 And ActivePlayer.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING Then
-                If Globals.ChannelRates(0) = 0 Then
+            ElseIf Globals.ChannelFadeCountdowns(0) < 10000 And ActivePlayer.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING Then
+                If Globals.ChannelFadeCountdowns(0) = 0 Then
                     PlayerlblPlayerPlayTimeLeftCOLOR = Globals.BackgroundColour
                 ElseIf Globals.ActiveColour = Globals.PrimaryColour Then
                     PlayerlblPlayerPlayTimeLeftCOLOR = Color.DarkRed
@@ -596,10 +596,10 @@ Partial Class MainForm3
         ' Same time-left colour rules for deck 2.
         plc2ndvalue = Color.DarkRed
         If ShowPoints2ndValue Then
-            If Globals.ChannelDurations(1) >= 0 And Globals.ChannelsEnabled(1) Then
+            If Globals.ChannelWaitPositions(1) >= 0 And Globals.ChannelsEnabled(1) Then
                 plc2ndvalue = Globals.BackgroundColour
-            ElseIf Globals.ChannelRates(1) < 10000 And ActivePlayer.GetPlayerStatus(1) = enumPlayerStatus.SOUND_PLAYING Then
-                If Globals.ChannelRates(1) = 0 Then
+            ElseIf Globals.ChannelFadeCountdowns(1) < 10000 And ActivePlayer.GetPlayerStatus(1) = enumPlayerStatus.SOUND_PLAYING Then
+                If Globals.ChannelFadeCountdowns(1) = 0 Then
                     plc2ndvalue = Globals.BackgroundColour
                 ElseIf Globals.ActiveColour = Globals.PrimaryColour Then
                     plc2ndvalue = Color.DarkRed
@@ -630,7 +630,7 @@ Partial Class MainForm3
         If ShowPointsMaster Then
             ' Under 10000 units remaining while playing, the remaining-time foreground follows the
             ' ActiveColour/PrimaryColour comparison. Otherwise it stays DarkGreen.
-            If (Globals.ChannelPitches(0) - Globals.ChannelTrims(0)) < 10000 And ActivePlayer.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING Then
+            If (Globals.ChannelLengths(0) - Globals.ChannelPositions(0)) < 10000 And ActivePlayer.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING Then
                 If Globals.ActiveColour = Globals.PrimaryColour Then
                     PlayerClock = Color.DarkGreen
                 Else
@@ -660,7 +660,7 @@ Partial Class MainForm3
         Playerbackcolor1 = Color.DarkRed
         If ShowPoints2ndValue Then
             ' Same remaining-time colour rules for deck 2.
-            If (Globals.ChannelPitches(1) - Globals.ChannelTrims(1)) < 10000 And ActivePlayer.GetPlayerStatus(1) = enumPlayerStatus.SOUND_PLAYING Then
+            If (Globals.ChannelLengths(1) - Globals.ChannelPositions(1)) < 10000 And ActivePlayer.GetPlayerStatus(1) = enumPlayerStatus.SOUND_PLAYING Then
                 If Globals.ActiveColour = Globals.PrimaryColour Then
                     Playerbackcolor1 = Color.DarkGreen
                 Else
@@ -688,10 +688,10 @@ Partial Class MainForm3
 
         efcback = Color.Indigo
         If ShowPointsMaster Then
-            ' This flashes only while playing, with a mark set and ChannelBalances below 5000. A
+            ' This flashes only while playing, with a mark set and ChannelEndCountdowns below 5000. A
             ' balance of 0 or less gives the inverted look.
-            If Globals.ChannelBalances(0) < 5000 And Globals.ChannelStates(0) >= 0 And ActivePlayer.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING Then
-                If Globals.ChannelBalances(0) <= 0 Then
+            If Globals.ChannelEndCountdowns(0) < 5000 And Globals.ChannelEndMarkers(0) >= 0 And ActivePlayer.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING Then
+                If Globals.ChannelEndCountdowns(0) <= 0 Then
                     efcback = Globals.BackgroundColour
                 ElseIf Globals.ActiveColour = Globals.PrimaryColour Then
                     efcback = Color.Indigo
@@ -722,8 +722,8 @@ Partial Class MainForm3
         BackColor999 = Color.Indigo
         If ShowPoints2ndValue Then
             ' Same mark colour rules for deck 2.
-            If Globals.ChannelBalances(1) < 5000 And Globals.ChannelStates(1) >= 0 And ActivePlayer.GetPlayerStatus(1) = enumPlayerStatus.SOUND_PLAYING Then
-                If Globals.ChannelBalances(1) <= 0 Then
+            If Globals.ChannelEndCountdowns(1) < 5000 And Globals.ChannelEndMarkers(1) >= 0 And ActivePlayer.GetPlayerStatus(1) = enumPlayerStatus.SOUND_PLAYING Then
+                If Globals.ChannelEndCountdowns(1) <= 0 Then
                     BackColor999 = Globals.BackgroundColour
                 ElseIf Globals.ActiveColour = Globals.PrimaryColour Then
                     BackColor999 = Color.Indigo

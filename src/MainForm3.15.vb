@@ -11,41 +11,41 @@ Partial Public Class MainForm3
 
         For c As Integer = 0 To 1
 
-            ChannelTrims(c) = ActivePlayer.GetCurrentPos(c)
-            ' Clamped at zero below. For example, 180000 - 5000 - 60000 = 115000. ChannelRates(c)
+            ChannelPositions(c) = ActivePlayer.GetCurrentPos(c)
+            ' Clamped at zero below. For example, 180000 - 5000 - 60000 = 115000. ChannelFadeCountdowns(c)
             ' <= 0 is what later triggers the crossfade.
-            ChannelRates(c) = ChannelPitches(c) - ChannelPlayPositions(c) - ChannelTrims(c)
-            If ChannelRates(c) < 0 Then ChannelRates(c) = 0
+            ChannelFadeCountdowns(c) = ChannelLengths(c) - ChannelFadeDistances(c) - ChannelPositions(c)
+            If ChannelFadeCountdowns(c) < 0 Then ChannelFadeCountdowns(c) = 0
 
-            ' A negative ChannelStates means no marker is set. Otherwise the level counts down to
-            ' the marker, then switches to ChannelRates once the position passes it.
-            If ChannelStates(c) >= 0 Then
-                ChannelBalances(c) = ChannelStates(c) - ChannelTrims(c)
+            ' A negative ChannelEndMarkers means no marker is set. Otherwise the level counts down to
+            ' the marker, then switches to ChannelFadeCountdowns once the position passes it.
+            If ChannelEndMarkers(c) >= 0 Then
+                ChannelEndCountdowns(c) = ChannelEndMarkers(c) - ChannelPositions(c)
 
-                If ChannelTrims(c) > ChannelStates(c) Then
+                If ChannelPositions(c) > ChannelEndMarkers(c) Then
 
-                    ChannelLevels(c) = ChannelRates(c)
+                    ChannelNextPointCountdowns(c) = ChannelFadeCountdowns(c)
 
                 Else
 
-                    ChannelLevels(c) = ChannelBalances(c)
+                    ChannelNextPointCountdowns(c) = ChannelEndCountdowns(c)
 
                 End If
 
             Else
 
-                ChannelBalances(c) = 0
-                ChannelLevels(c) = ChannelRates(c)
+                ChannelEndCountdowns(c) = 0
+                ChannelNextPointCountdowns(c) = ChannelFadeCountdowns(c)
 
             End If
             If IsPlayerReady(c) Then
                 Dim sound_duration As Integer = ActivePlayer.GetSoundDuration(c)
 
-                ChannelWeights(c) = sound_duration - ChannelPitches(c)
+                ChannelLengthDrifts(c) = sound_duration - ChannelLengths(c)
 
             Else
 
-                ChannelWeights(c) = 0
+                ChannelLengthDrifts(c) = 0
 
             End If
 
@@ -54,17 +54,17 @@ Partial Public Class MainForm3
         ' recomputed further down. FadeStep therefore lags deck selection by one tick. It is -1
         ' when no deck was selected.
         If ScanCount >= 0 Then
-            If (ChannelStates(ScanCount) >= 0) And (ChannelTrims(ScanCount) < ChannelStates(ScanCount)) Then
-                FadeStep = ChannelLevels(ScanCount)
+            If (ChannelEndMarkers(ScanCount) >= 0) And (ChannelPositions(ScanCount) < ChannelEndMarkers(ScanCount)) Then
+                FadeStep = ChannelNextPointCountdowns(ScanCount)
             Else
-                ' The current deck has passed its ChannelStates marker or has none, so the next
-                ' deck's level is added, but only if that deck has its own marker (ChannelStates
+                ' The current deck has passed its ChannelEndMarkers marker or has none, so the next
+                ' deck's level is added, but only if that deck has its own marker (ChannelEndMarkers
                 ' >= 0).
-                FadeStep = ChannelLevels(ScanCount)
+                FadeStep = ChannelNextPointCountdowns(ScanCount)
 
                 If (LoadAttempts >= 0) Then
-                    If ChannelStates(LoadAttempts) >= 0 Then
-                        FadeStep = FadeStep + ChannelLevels(LoadAttempts)
+                    If ChannelEndMarkers(LoadAttempts) >= 0 Then
+                        FadeStep = FadeStep + ChannelNextPointCountdowns(LoadAttempts)
                     End If
                 End If
             End If
@@ -89,17 +89,17 @@ Partial Public Class MainForm3
         End If
 
         If ChannelsEnabled(0) Then
-            ' Skips to the next cart only once playback has overrun ChannelDurations by more than
+            ' Skips to the next cart only once playback has overrun ChannelWaitPositions by more than
             ' 2000. A cutoff of 60000 acts only after position 62000. A negative cutoff disables
             ' this.
-            If ChannelDurations(0) >= 0 And ActivePlayer.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING And ChannelTrims(0) > ChannelDurations(0) + 2000 Then
-                SeekPlayer(0, ChannelDurations(0))
+            If ChannelWaitPositions(0) >= 0 And ActivePlayer.GetPlayerStatus(0) = enumPlayerStatus.SOUND_PLAYING And ChannelPositions(0) > ChannelWaitPositions(0) + 2000 Then
+                SeekPlayer(0, ChannelWaitPositions(0))
             End If
         End If
 
         If ChannelsEnabled(1) Then
-            If ChannelDurations(1) >= 0 And ActivePlayer.GetPlayerStatus(1) = enumPlayerStatus.SOUND_PLAYING And ChannelTrims(1) > ChannelDurations(1) + 2000 Then
-                SeekPlayer(1, ChannelDurations(1))
+            If ChannelWaitPositions(1) >= 0 And ActivePlayer.GetPlayerStatus(1) = enumPlayerStatus.SOUND_PLAYING And ChannelPositions(1) > ChannelWaitPositions(1) + 2000 Then
+                SeekPlayer(1, ChannelWaitPositions(1))
             End If
         End If
 
@@ -137,7 +137,7 @@ Partial Public Class MainForm3
             Else
                 ' With both decks playing, the deck with the lower position becomes current. On
                 ' equal positions deck 1 wins.
-                If ChannelTrims(0) < ChannelTrims(1) Then
+                If ChannelPositions(0) < ChannelPositions(1) Then
                     ScanCount = 0
                 Else
                     ScanCount = 1
@@ -169,7 +169,7 @@ Partial Public Class MainForm3
 
             If ((ActivePlayer.GetPlayerStatus(LoadAttempts) <> enumPlayerStatus.SOUND_PLAYING) And (ActivePlayer.GetPlayerStatus(ScanCount) = enumPlayerStatus.SOUND_PLAYING)) Then
 
-                If ChannelRates(ScanCount) <= 0 Then
+                If ChannelFadeCountdowns(ScanCount) <= 0 Then
 
                     If (IsPlayerReady(LoadAttempts)) Then
                         ToggleCrossfade()
@@ -491,7 +491,7 @@ Partial Public Class MainForm3
                 If ActivePlayer.GetPlayerStatus(c) = enumPlayerStatus.SOUND_PLAYING Then
 
                     ' The position of each playing deck is stored on every tick.
-                    SettingsStore.WriteSetting(UiText.DeckPositionSetting, ChannelTrims(c), c, -1, -1)
+                    SettingsStore.WriteSetting(UiText.DeckPositionSetting, ChannelPositions(c), c, -1, -1)
                 End If
             End If
 

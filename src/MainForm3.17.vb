@@ -392,20 +392,20 @@ Partial Public Class MainForm3
         If enabled Then
             ' A negative stored position is not moved. It is replaced by the channel's trim and no
             ' seek is made, so the first nudge after that only primes the value.
-            If Globals.ChannelDurations(channel) < 0 Then
-                Globals.ChannelDurations(channel) = Globals.ChannelTrims(channel)
+            If Globals.ChannelWaitPositions(channel) < 0 Then
+                Globals.ChannelWaitPositions(channel) = Globals.ChannelPositions(channel)
             Else
-                Globals.ChannelDurations(channel) = Globals.ChannelDurations(channel) + delta
-                If Globals.ChannelDurations(channel) < 0 Then
-                    Globals.ChannelDurations(channel) = 0
+                Globals.ChannelWaitPositions(channel) = Globals.ChannelWaitPositions(channel) + delta
+                If Globals.ChannelWaitPositions(channel) < 0 Then
+                    Globals.ChannelWaitPositions(channel) = 0
                 End If
                 ' The position is clamped to 0 .. pitch - 1 before seeking. With a pitch of 1000,
                 ' a position of 995 and a delta of 10, the sum 1005 becomes 999. A delta of -10
                 ' from 4 becomes 0.
-                If Globals.ChannelDurations(channel) > (Globals.ChannelPitches(channel) - 1) Then
-                    Globals.ChannelDurations(channel) = (Globals.ChannelPitches(channel) - 1)
+                If Globals.ChannelWaitPositions(channel) > (Globals.ChannelLengths(channel) - 1) Then
+                    Globals.ChannelWaitPositions(channel) = (Globals.ChannelLengths(channel) - 1)
                 End If
-                SeekPlayer(channel, Globals.ChannelDurations(channel))
+                SeekPlayer(channel, Globals.ChannelWaitPositions(channel))
             End If
         End If
     End Sub
@@ -429,7 +429,7 @@ Partial Public Class MainForm3
     Private Sub SetChannelEnabled(ByVal enabled As Boolean, ByVal channel As Integer)
         Globals.ChannelsEnabled(channel) = enabled
         If enabled Then
-            Globals.ChannelDurations(channel) = Globals.ChannelTrims(channel)
+            Globals.ChannelWaitPositions(channel) = Globals.ChannelPositions(channel)
             QueueLogMessage(UiText.ChannelEnabledMessage & (channel + 1))
         Else
             QueueLogMessage(UiText.ChannelDisabledMessage & (channel + 1))
@@ -443,7 +443,7 @@ Partial Public Class MainForm3
     ''' </summary>
     Private Sub SetChannelVolume(ByVal channel As Integer, ByVal volume As Integer)
         Globals.SettingsStore.WriteSetting(UiText.VolumeSettingKey, volume, channel, -1, -1)
-        Globals.ChannelVolumes(channel) = volume
+        Globals.ChannelAdjustmentRanges(channel) = volume
         UpdatePlayerVolumes()
         UpdateSlotPanel(channel)
         RefreshDisplay()
@@ -498,13 +498,13 @@ Partial Public Class MainForm3
             ' Maps the click's x position onto the deck's pitch range. "/" yields a Double, so the
             ' ratio is not truncated before scaling. With a width of 400, x = 100 and a pitch of
             ' 2000, this gives 500. CInt rounds halves to even.
-            Dim position As Integer = CInt(e.X / LoadProgressBar.Width * Globals.ChannelPitches(1))
+            Dim position As Integer = CInt(e.X / LoadProgressBar.Width * Globals.ChannelLengths(1))
             ' The seek happens whether or not the channel is enabled. The stored position follows
             ' only for an enabled channel, so a later nudge on that channel starts from the
             ' clicked point.
             SeekPlayer(1, position)
             If Globals.ChannelsEnabled(1) Then
-                Globals.ChannelDurations(1) = position
+                Globals.ChannelWaitPositions(1) = position
             End If
         End If
     End Sub
@@ -569,10 +569,10 @@ Partial Public Class MainForm3
         End If
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             ' Same mapping as for the second deck, scaled by deck 0's pitch and this bar's width.
-            Dim position As Integer = CInt(e.X / FirstLoadProgressBar.Width * Globals.ChannelPitches(0))
+            Dim position As Integer = CInt(e.X / FirstLoadProgressBar.Width * Globals.ChannelLengths(0))
             SeekPlayer(0, position)
             If Globals.ChannelsEnabled(0) Then
-                Globals.ChannelDurations(0) = position
+                Globals.ChannelWaitPositions(0) = position
             End If
         End If
     End Sub
@@ -592,10 +592,10 @@ Partial Public Class MainForm3
         End If
         ' A negative cue index means no cue point is set. In that case the log line names the file
         ' part of the deck's path instead of seeking.
-        If (Globals.ChannelIndexes(deck) < 0) Then
+        If (Globals.ChannelStartMarkers(deck) < 0) Then
             QueueLogMessage(UiText.NoCueMessage & Globals.Utility.GetPathPart(Globals.ChannelNames(deck), False, 0, True, False) & "'")
         Else
-            SeekPlayer(deck, Globals.ChannelIndexes(deck))
+            SeekPlayer(deck, Globals.ChannelStartMarkers(deck))
         End If
     End Sub
     Private Sub JumpToMarker(ByVal deck As Integer)
@@ -603,23 +603,23 @@ Partial Public Class MainForm3
             Return
         End If
         ' A negative state means no marker is set, and only a log line is written.
-        If (Globals.ChannelStates(deck) < 0) Then
+        If (Globals.ChannelEndMarkers(deck) < 0) Then
             QueueLogMessage(UiText.NoMarkerMessage & Globals.Utility.GetPathPart(Globals.ChannelNames(deck), False, 0, True, False) & "'")
         Else
-            SeekPlayer(deck, Globals.ChannelStates(deck))
+            SeekPlayer(deck, Globals.ChannelEndMarkers(deck))
         End If
     End Sub
     Private Sub JumpToEndOffset(ByVal deck As Integer)
         If Not IsDeckLoaded(deck) Then
             Return
         End If
-        If (Globals.ChannelPlayPositions(deck) < 0) Then
+        If (Globals.ChannelFadeDistances(deck) < 0) Then
             QueueLogMessage(UiText.NoEndMarkerMessage & Globals.Utility.GetPathPart(Globals.ChannelNames(deck), False, 0, True, False) & "'")
         Else
             ' Seeks to the stored end offset counted back from the pitch value, plus one. With a
             ' pitch of 1000 and an offset of 100, the target is 901. A negative offset means none
             ' is set, and only a log line is written.
-            SeekPlayer(deck, (Globals.ChannelPitches(deck) - Globals.ChannelPlayPositions(deck)) + 1)
+            SeekPlayer(deck, (Globals.ChannelLengths(deck) - Globals.ChannelFadeDistances(deck)) + 1)
         End If
     End Sub
     Private Sub CueButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CueButton1.Click

@@ -259,7 +259,7 @@ Partial Public Class MainForm3
         ' -2 marks the start as waiting for detection, which is distinct from -1 (cleared).
         ' ClearStartPosition treats both as not set because it tests for < 0. The panel is
         ' refreshed before the request so it shows the pending state at once.
-        Globals.ChannelIndexes(channel) = -2
+        Globals.ChannelStartMarkers(channel) = -2
         UpdateSlotPanel(channel)
         RequestSilenceDetection(channel, Globals.SeekPosition.Start)
     End Sub
@@ -274,9 +274,9 @@ Partial Public Class MainForm3
         If showMessage Then
             QueueLogMessage(UiText.DetectingEndMessage & CStr(channel + 1))
         End If
-        ' -2 goes into ChannelPlayPositions, the slot that ApplyFadePosition and ClearFadePosition
-        ' use. ChannelStates is left unchanged here.
-        Globals.ChannelPlayPositions(channel) = -2
+        ' -2 goes into ChannelFadeDistances, the slot that ApplyFadePosition and ClearFadePosition
+        ' use. ChannelEndMarkers is left unchanged here.
+        Globals.ChannelFadeDistances(channel) = -2
         UpdateSlotPanel(channel)
         RequestSilenceDetection(channel, Globals.SeekPosition.End)
     End Sub
@@ -295,8 +295,8 @@ Partial Public Class MainForm3
             QueueLogMessage(UiText.DetectingBothMessage & CStr(channel + 1))
         End If
         ' Both slots are marked pending before the single request in Both mode.
-        Globals.ChannelIndexes(channel) = -2
-        Globals.ChannelPlayPositions(channel) = -2
+        Globals.ChannelStartMarkers(channel) = -2
+        Globals.ChannelFadeDistances(channel) = -2
         UpdateSlotPanel(channel)
         RequestSilenceDetection(channel, Globals.SeekPosition.Both)
     End Sub
@@ -310,22 +310,22 @@ Partial Public Class MainForm3
             QueueLogMessage(UiText.NoTrackForSetStart & CStr(channel + 1))
             Exit Sub
         End If
-        ' ChannelPitches minus ChannelPlayPositions turns the stored fade distance back into an
+        ' ChannelLengths minus ChannelFadeDistances turns the stored fade distance back into an
         ' absolute point. With 200000 - 15000 = 185000, a start of 190000 is refused and 185000 is
-        ' accepted. With no fade (-1) the limit becomes ChannelPitches + 1, and while detection is
-        ' pending (-2) it becomes ChannelPitches + 2.
-        If position > Globals.ChannelPitches(channel) - Globals.ChannelPlayPositions(channel) Then
+        ' accepted. With no fade (-1) the limit becomes ChannelLengths + 1, and while detection is
+        ' pending (-2) it becomes ChannelLengths + 2.
+        If position > Globals.ChannelLengths(channel) - Globals.ChannelFadeDistances(channel) Then
             QueueLogMessage(UiText.StartAfterFadeMessage)
             Exit Sub
         End If
-        ' The log line below reads ChannelIndexes back, so it must come after the assignment.
+        ' The log line below reads ChannelStartMarkers back, so it must come after the assignment.
         Globals.PlayStats.SetStartPosition(Globals.ChannelNames(channel), position)
-        Globals.ChannelIndexes(channel) = position
+        Globals.ChannelStartMarkers(channel) = position
         UpdateSlotPanel(channel)
         ' Positions are in milliseconds and are logged in seconds: 12345 is divided by 1000 and
         ' shown as 12.345.
         QueueLogMessage(UiText.StartSetPrefix & Globals.Utility.GetPathPart(Globals.ChannelNames(channel), False, 0, True, False) & UiText.StartSetInfix & _
-         Format(Math.Round(CDec(Globals.ChannelIndexes(channel)), 3) / 1000, UiText.StartSetFormat) & "s")
+         Format(Math.Round(CDec(Globals.ChannelStartMarkers(channel)), 3) / 1000, UiText.StartSetFormat) & "s")
     End Sub
 
     ''' <summary>
@@ -339,15 +339,15 @@ Partial Public Class MainForm3
         ' Only the start is checked here. An end equal to the start is accepted, and the end is
         ' not compared with the fade point. With the start at -1 or -2, any non-negative end
         ' passes.
-        If position < Globals.ChannelIndexes(channel) Then
+        If position < Globals.ChannelStartMarkers(channel) Then
             QueueLogMessage(UiText.EndBeforeStartMessage)
             Exit Sub
         End If
         Globals.PlayStats.SetEndPosition(Globals.ChannelNames(channel), position)
-        Globals.ChannelStates(channel) = position
+        Globals.ChannelEndMarkers(channel) = position
         UpdateSlotPanel(channel)
         QueueLogMessage(UiText.EndSetPrefix & Globals.Utility.GetPathPart(Globals.ChannelNames(channel), False, 0, True, False) & UiText.EndSetInfix & _
-         Format(Math.Round(CDec(Globals.ChannelStates(channel)), 3) / 1000, UiText.EndSetFormat) & "s")
+         Format(Math.Round(CDec(Globals.ChannelEndMarkers(channel)), 3) / 1000, UiText.EndSetFormat) & "s")
     End Sub
 
     ''' <summary>
@@ -358,29 +358,29 @@ Partial Public Class MainForm3
             QueueLogMessage(UiText.NoTrackForSetFade & CStr(channel + 1))
             Exit Sub
         End If
-        ' The fade is stored as the distance back from ChannelPitches, not as an absolute point.
-        ' With ChannelPitches 200000 and position 185000, remaining is 15000, and that is what
-        ' PlayStats, ChannelPlayPositions and the log receive.
-        Dim remaining As Integer = Globals.ChannelPitches(channel) - position
+        ' The fade is stored as the distance back from ChannelLengths, not as an absolute point.
+        ' With ChannelLengths 200000 and position 185000, remaining is 15000, and that is what
+        ' PlayStats, ChannelFadeDistances and the log receive.
+        Dim remaining As Integer = Globals.ChannelLengths(channel) - position
         ' The fade must lie strictly after the start. A start of -1 (cleared) or -2 (detection
         ' pending) lets any position of zero or more through.
-        If position <= Globals.ChannelIndexes(channel) Then
+        If position <= Globals.ChannelStartMarkers(channel) Then
             QueueLogMessage(UiText.FadeBeforeStartMessage)
             Exit Sub
         End If
-        ' The fade must also lie strictly after the end point in ChannelStates. Equal values are
+        ' The fade must also lie strictly after the end point in ChannelEndMarkers. Equal values are
         ' refused, so a fade never coincides with the end.
-        If position <= Globals.ChannelStates(channel) Then
+        If position <= Globals.ChannelEndMarkers(channel) Then
             QueueLogMessage(UiText.FadeBeforeEndMessage)
             Exit Sub
         End If
         Globals.PlayStats.SetFadePosition(Globals.ChannelNames(channel), remaining)
-        Globals.ChannelPlayPositions(channel) = remaining
+        Globals.ChannelFadeDistances(channel) = remaining
         UpdateSlotPanel(channel)
         ' The logged figure is the remaining distance, not the fade point: 15000 is divided by
         ' 1000 and shown as 15 seconds.
         QueueLogMessage(UiText.FadeSetPrefix & Globals.Utility.GetPathPart(Globals.ChannelNames(channel), False, 0, True, False) & UiText.FadeSetInfix & _
-         Format(Math.Round(CDec(Globals.ChannelPlayPositions(channel)), 3) / 1000, UiText.FadeSetFormat) & "s")
+         Format(Math.Round(CDec(Globals.ChannelFadeDistances(channel)), 3) / 1000, UiText.FadeSetFormat) & "s")
     End Sub
 
     Private Sub ClearStartPosition(ByVal channel As Integer)
@@ -390,14 +390,14 @@ Partial Public Class MainForm3
         End If
         ' Any negative value, -1 (cleared) or -2 (detection pending), counts as not set, and
         ' nothing is written in either case.
-        If Globals.ChannelIndexes(channel) < 0 Then
+        If Globals.ChannelStartMarkers(channel) < 0 Then
             QueueLogMessage("'" & Globals.Utility.GetPathPart(Globals.ChannelNames(channel), False, 0, True, False) & UiText.StartNotSetSuffix)
             Exit Sub
         End If
         ' -1 is the cleared value, both in PlayStats and in memory. Reset differs from this: it
         ' stores 0 as a real start point.
         Globals.PlayStats.SetStartPosition(Globals.ChannelNames(channel), -1)
-        Globals.ChannelIndexes(channel) = -1
+        Globals.ChannelStartMarkers(channel) = -1
         UpdateSlotPanel(channel)
         QueueLogMessage(UiText.StartClearedPrefix & Globals.Utility.GetPathPart(Globals.ChannelNames(channel), False, 0, True, False) & "'")
     End Sub
@@ -409,12 +409,12 @@ Partial Public Class MainForm3
         End If
         ' The same rule applies to the end point: any negative value means there is nothing to
         ' clear.
-        If Globals.ChannelStates(channel) < 0 Then
+        If Globals.ChannelEndMarkers(channel) < 0 Then
             QueueLogMessage("'" & Globals.Utility.GetPathPart(Globals.ChannelNames(channel), False, 0, True, False) & UiText.EndNotSetSuffix)
             Exit Sub
         End If
         Globals.PlayStats.SetEndPosition(Globals.ChannelNames(channel), -1)
-        Globals.ChannelStates(channel) = -1
+        Globals.ChannelEndMarkers(channel) = -1
         UpdateSlotPanel(channel)
         QueueLogMessage(UiText.EndClearedPrefix & Globals.Utility.GetPathPart(Globals.ChannelNames(channel), False, 0, True, False) & "'")
     End Sub
@@ -426,12 +426,12 @@ Partial Public Class MainForm3
         End If
         ' The same rule applies to the fade slot, which holds the remaining distance rather than
         ' an absolute point.
-        If Globals.ChannelPlayPositions(channel) < 0 Then
+        If Globals.ChannelFadeDistances(channel) < 0 Then
             QueueLogMessage("'" & Globals.Utility.GetPathPart(Globals.ChannelNames(channel), False, 0, True, False) & UiText.FadeNotSetSuffix)
             Exit Sub
         End If
         Globals.PlayStats.SetFadePosition(Globals.ChannelNames(channel), -1)
-        Globals.ChannelPlayPositions(channel) = -1
+        Globals.ChannelFadeDistances(channel) = -1
         UpdateSlotPanel(channel)
         QueueLogMessage(UiText.FadeClearedPrefix & Globals.Utility.GetPathPart(Globals.ChannelNames(channel), False, 0, True, False) & "'")
     End Sub
@@ -441,13 +441,13 @@ Partial Public Class MainForm3
     End Sub
 
     Private Sub SetStart1Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetStart1Button.Click
-        ' "And" evaluates both sides. ChannelDurations is used only when it is non-negative and
-        ' the channel is enabled; otherwise ChannelTrims is passed. The end and fade handlers
+        ' "And" evaluates both sides. ChannelWaitPositions is used only when it is non-negative and
+        ' the channel is enabled; otherwise ChannelPositions is passed. The end and fade handlers
         ' below make the same choice.
-        If Globals.ChannelDurations(0) >= 0 And Globals.ChannelsEnabled(0) Then
-            ApplyStartPosition(0, Globals.ChannelDurations(0))
+        If Globals.ChannelWaitPositions(0) >= 0 And Globals.ChannelsEnabled(0) Then
+            ApplyStartPosition(0, Globals.ChannelWaitPositions(0))
         Else
-            ApplyStartPosition(0, Globals.ChannelTrims(0))
+            ApplyStartPosition(0, Globals.ChannelPositions(0))
         End If
     End Sub
 
@@ -458,10 +458,10 @@ Partial Public Class MainForm3
     End Sub
 
     Private Sub SetEnd1Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetEnd1Button.Click
-        If Globals.ChannelDurations(0) >= 0 And Globals.ChannelsEnabled(0) Then
-            ApplyEndPosition(0, Globals.ChannelDurations(0))
+        If Globals.ChannelWaitPositions(0) >= 0 And Globals.ChannelsEnabled(0) Then
+            ApplyEndPosition(0, Globals.ChannelWaitPositions(0))
         Else
-            ApplyEndPosition(0, Globals.ChannelTrims(0))
+            ApplyEndPosition(0, Globals.ChannelPositions(0))
         End If
     End Sub
 
@@ -474,17 +474,17 @@ Partial Public Class MainForm3
     End Sub
 
     Private Sub SetFade1Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetFade1Button.Click
-        If Globals.ChannelDurations(0) >= 0 And Globals.ChannelsEnabled(0) Then
-            ApplyFadePosition(0, Globals.ChannelDurations(0))
+        If Globals.ChannelWaitPositions(0) >= 0 And Globals.ChannelsEnabled(0) Then
+            ApplyFadePosition(0, Globals.ChannelWaitPositions(0))
         Else
-            ApplyFadePosition(0, Globals.ChannelTrims(0))
+            ApplyFadePosition(0, Globals.ChannelPositions(0))
         End If
     End Sub
 
     Private Sub ResetFade1Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetFade1Button.Click
-        ' Passing ChannelPitches gives a remaining distance of 0. It is refused unless
-        ' ChannelPitches is greater than both the start and the end point.
-        ApplyFadePosition(0, Globals.ChannelPitches(0))
+        ' Passing ChannelLengths gives a remaining distance of 0. It is refused unless
+        ' ChannelLengths is greater than both the start and the end point.
+        ApplyFadePosition(0, Globals.ChannelLengths(0))
     End Sub
 
     ''' <summary>
@@ -496,10 +496,10 @@ Partial Public Class MainForm3
     End Sub
 
     Private Sub SetStart2Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetStart2Button.Click
-        If Globals.ChannelDurations(1) >= 0 And Globals.ChannelsEnabled(1) Then
-            ApplyStartPosition(1, Globals.ChannelDurations(1))
+        If Globals.ChannelWaitPositions(1) >= 0 And Globals.ChannelsEnabled(1) Then
+            ApplyStartPosition(1, Globals.ChannelWaitPositions(1))
         Else
-            ApplyStartPosition(1, Globals.ChannelTrims(1))
+            ApplyStartPosition(1, Globals.ChannelPositions(1))
         End If
     End Sub
 
@@ -508,10 +508,10 @@ Partial Public Class MainForm3
     End Sub
 
     Private Sub SetEnd2Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetEnd2Button.Click
-        If Globals.ChannelDurations(1) >= 0 And Globals.ChannelsEnabled(1) Then
-            ApplyEndPosition(1, Globals.ChannelDurations(1))
+        If Globals.ChannelWaitPositions(1) >= 0 And Globals.ChannelsEnabled(1) Then
+            ApplyEndPosition(1, Globals.ChannelWaitPositions(1))
         Else
-            ApplyEndPosition(1, Globals.ChannelTrims(1))
+            ApplyEndPosition(1, Globals.ChannelPositions(1))
         End If
     End Sub
 
@@ -524,15 +524,15 @@ Partial Public Class MainForm3
     End Sub
 
     Private Sub SetFade2Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetFade2Button.Click
-        If Globals.ChannelDurations(1) >= 0 And Globals.ChannelsEnabled(1) Then
-            ApplyFadePosition(1, Globals.ChannelDurations(1))
+        If Globals.ChannelWaitPositions(1) >= 0 And Globals.ChannelsEnabled(1) Then
+            ApplyFadePosition(1, Globals.ChannelWaitPositions(1))
         Else
-            ApplyFadePosition(1, Globals.ChannelTrims(1))
+            ApplyFadePosition(1, Globals.ChannelPositions(1))
         End If
     End Sub
 
     Private Sub ResetFade2Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetFade2Button.Click
-        ApplyFadePosition(1, Globals.ChannelPitches(1))
+        ApplyFadePosition(1, Globals.ChannelLengths(1))
     End Sub
 
     ''' <summary>
@@ -546,9 +546,9 @@ Partial Public Class MainForm3
         End If
         Dim shown As Func(Of Integer, String) = Function(ms) If(ms < 0, "-", Globals.Utility.FormatDuration(ms, Globals.HoursDisplayMode.OnlyIfSixtyOrAbove, True))
         Dim fadePoint As Integer = -1
-        If Globals.ChannelPlayPositions(deck) >= 0 Then fadePoint = Globals.ChannelPitches(deck) - Globals.ChannelPlayPositions(deck)
-        MsgBox(Globals.ChannelNames(deck) & vbCrLf & UiText.TrackInfoLength & shown(Globals.ChannelPitches(deck)) & vbCrLf & UiText.TrackInfoStart & shown(Globals.ChannelIndexes(deck)) & vbCrLf & _
-            UiText.TrackInfoMarker & shown(Globals.ChannelStates(deck)) & vbCrLf & UiText.TrackInfoFade & shown(fadePoint) & vbCrLf & UiText.TrackInfoTempo & Globals.ChannelValues(deck), MsgBoxStyle.Information, UiText.TrackInfoTitle & CStr(deck + 1))
+        If Globals.ChannelFadeDistances(deck) >= 0 Then fadePoint = Globals.ChannelLengths(deck) - Globals.ChannelFadeDistances(deck)
+        MsgBox(Globals.ChannelNames(deck) & vbCrLf & UiText.TrackInfoLength & shown(Globals.ChannelLengths(deck)) & vbCrLf & UiText.TrackInfoStart & shown(Globals.ChannelStartMarkers(deck)) & vbCrLf & _
+            UiText.TrackInfoMarker & shown(Globals.ChannelEndMarkers(deck)) & vbCrLf & UiText.TrackInfoFade & shown(fadePoint) & vbCrLf & UiText.TrackInfoTempo & Globals.ChannelBpms(deck), MsgBoxStyle.Information, UiText.TrackInfoTitle & CStr(deck + 1))
     End Sub
 
     Private Sub TrackInfo1Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackInfo1Button.Click

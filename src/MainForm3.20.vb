@@ -11,22 +11,22 @@ Partial Public Class MainForm3
     ''' bar.
     ''' </summary>
     Private Sub Deck1VolumeTrackBar_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles Deck1VolumeTrackBar.Scroll
-        Globals.ChannelSampleCounts(0) = Deck1VolumeTrackBar.Value
+        Globals.ChannelVolumes(0) = Deck1VolumeTrackBar.Value
         UpdatePlayerVolumes()
     End Sub
 
     Private Sub Deck1VolumeTrackBar_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Deck1VolumeTrackBar.ValueChanged
-        Globals.ChannelSampleCounts(0) = Deck1VolumeTrackBar.Value
+        Globals.ChannelVolumes(0) = Deck1VolumeTrackBar.Value
         UpdatePlayerVolumes()
     End Sub
 
     Private Sub Deck2VolumeTrackBar_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles Deck2VolumeTrackBar.Scroll
-        Globals.ChannelSampleCounts(1) = Deck2VolumeTrackBar.Value
+        Globals.ChannelVolumes(1) = Deck2VolumeTrackBar.Value
         UpdatePlayerVolumes()
     End Sub
 
     Private Sub Deck2VolumeTrackBar_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Deck2VolumeTrackBar.ValueChanged
-        Globals.ChannelSampleCounts(1) = Deck2VolumeTrackBar.Value
+        Globals.ChannelVolumes(1) = Deck2VolumeTrackBar.Value
         UpdatePlayerVolumes()
     End Sub
 
@@ -48,7 +48,7 @@ Partial Public Class MainForm3
             QueueLogMessage(UiText.Deck1TempoOffMessage)
         End If
         FirstTrackBar.Value = 0
-        Globals.ChannelPans(0) = 0
+        Globals.ChannelAdjustmentAmounts(0) = 0
         UpdatePlayerVolumes()
         RefreshPlayerDisplay(Me, EventArgs.Empty)
     End Sub
@@ -66,7 +66,7 @@ Partial Public Class MainForm3
         End If
         FirstTrackBar.Value = 0
         ' The explicit write covers a bar that was already at 0, where ValueChanged does not fire.
-        Globals.ChannelPans(0) = 0
+        Globals.ChannelAdjustmentAmounts(0) = 0
         UpdatePlayerVolumes()
         RefreshPlayerDisplay(Me, EventArgs.Empty)
     End Sub
@@ -84,7 +84,7 @@ Partial Public Class MainForm3
             QueueLogMessage(UiText.Deck1RateOffMessage)
         End If
         FirstTrackBar.Value = 0
-        Globals.ChannelPans(0) = 0
+        Globals.ChannelAdjustmentAmounts(0) = 0
         UpdatePlayerVolumes()
         RefreshPlayerDisplay(Me, EventArgs.Empty)
     End Sub
@@ -98,7 +98,7 @@ Partial Public Class MainForm3
         SecondCheckBox.Checked = False
         Globals.ChannelAdjustments(0) = Globals.AdjustmentKind.None
         FirstTrackBar.Value = 0
-        Globals.ChannelPans(0) = 0
+        Globals.ChannelAdjustmentAmounts(0) = 0
         UpdatePlayerVolumes()
         RefreshPlayerDisplay(Me, EventArgs.Empty)
         QueueLogMessage(UiText.Deck1ResetMessage)
@@ -138,7 +138,7 @@ Partial Public Class MainForm3
             QueueLogMessage(UiText.Deck2TempoOffMessage)
         End If
         SecondTrackBar.Value = 0
-        Globals.ChannelPans(1) = 0
+        Globals.ChannelAdjustmentAmounts(1) = 0
         UpdatePlayerVolumes()
         RefreshPlayerDisplay(Me, EventArgs.Empty)
     End Sub
@@ -155,7 +155,7 @@ Partial Public Class MainForm3
             QueueLogMessage(UiText.Deck2PitchOffMessage)
         End If
         SecondTrackBar.Value = 0
-        Globals.ChannelPans(1) = 0
+        Globals.ChannelAdjustmentAmounts(1) = 0
         UpdatePlayerVolumes()
         RefreshPlayerDisplay(Me, EventArgs.Empty)
     End Sub
@@ -172,7 +172,7 @@ Partial Public Class MainForm3
             QueueLogMessage(UiText.Deck2RateOffMessage)
         End If
         SecondTrackBar.Value = 0
-        Globals.ChannelPans(1) = 0
+        Globals.ChannelAdjustmentAmounts(1) = 0
         UpdatePlayerVolumes()
         RefreshPlayerDisplay(Me, EventArgs.Empty)
     End Sub
@@ -183,7 +183,7 @@ Partial Public Class MainForm3
         FourthCheckBox.Checked = False
         Globals.ChannelAdjustments(1) = Globals.AdjustmentKind.None
         SecondTrackBar.Value = 0
-        Globals.ChannelPans(1) = 0
+        Globals.ChannelAdjustmentAmounts(1) = 0
         UpdatePlayerVolumes()
         RefreshPlayerDisplay(Me, EventArgs.Empty)
         QueueLogMessage(UiText.Deck2ResetMessage)
@@ -212,22 +212,22 @@ Partial Public Class MainForm3
     ''' </summary>
     Private Sub FirstTrackBar_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstTrackBar.Scroll
         If Globals.AutoAdvance Then Exit Sub
-        Globals.ChannelPans(0) = FirstTrackBar.Value
+        Globals.ChannelAdjustmentAmounts(0) = FirstTrackBar.Value
         UpdatePlayerVolumes()
     End Sub
     Private Sub FirstTrackBar_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstTrackBar.ValueChanged
         If Globals.AutoAdvance Then Exit Sub
-        Globals.ChannelPans(0) = FirstTrackBar.Value
+        Globals.ChannelAdjustmentAmounts(0) = FirstTrackBar.Value
         UpdatePlayerVolumes()
     End Sub
     Private Sub SecondTrackBar_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondTrackBar.Scroll
         If Globals.AutoAdvance Then Exit Sub
-        Globals.ChannelPans(1) = SecondTrackBar.Value
+        Globals.ChannelAdjustmentAmounts(1) = SecondTrackBar.Value
         UpdatePlayerVolumes()
     End Sub
     Private Sub SecondTrackBar_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondTrackBar.ValueChanged
         If Globals.AutoAdvance Then Exit Sub
-        Globals.ChannelPans(1) = SecondTrackBar.Value
+        Globals.ChannelAdjustmentAmounts(1) = SecondTrackBar.Value
         UpdatePlayerVolumes()
     End Sub
 
@@ -235,7 +235,7 @@ Partial Public Class MainForm3
     ''' Both panels are refreshed whichever player reported its BPM.
     ''' </summary>
     Private Sub ActivePlayer_BPMAvailable(ByVal sender As Object, ByVal e As BPMAvailableEventArgs) Handles ActivePlayer.BPMAvailable
-        Globals.ChannelValues(e.nPlayerIndex) = e.fBPM
+        Globals.ChannelBpms(e.nPlayerIndex) = e.fBPM
         RefreshPanelValue(0)
         RefreshPanelValue(1)
     End Sub
@@ -271,33 +271,33 @@ Partial Public Class MainForm3
             ' falls back to 0 and the log names the deck counted from 1. For example, 41000 logs
             ' and stores 0, while 1200 is kept.
             If e.nInitialSilencePos >= 30000 Or e.nInitialSilencePos < 0 Then
-                Globals.ChannelIndexes(e.nPlayerIndex) = 0
+                Globals.ChannelStartMarkers(e.nPlayerIndex) = 0
                 QueueLogMessage(UiText.StartSilencePrefix & (e.nPlayerIndex + 1) & UiText.StartSilenceSuffix)
             Else
-                Globals.ChannelIndexes(e.nPlayerIndex) = e.nInitialSilencePos
+                Globals.ChannelStartMarkers(e.nPlayerIndex) = e.nInitialSilencePos
             End If
             ' The stats store gets the start position even when it fell back to 0.
-            Globals.PlayStats.SetStartPosition(Globals.ChannelNames(e.nPlayerIndex), Globals.ChannelIndexes(e.nPlayerIndex))
+            Globals.PlayStats.SetStartPosition(Globals.ChannelNames(e.nPlayerIndex), Globals.ChannelStartMarkers(e.nPlayerIndex))
         End If
 
         ' An index of 0 means play from the top, so the seek is skipped even in a seek mode.
-        If seekToStart = True And Globals.ChannelIndexes(e.nPlayerIndex) > 0 Then
-            SeekPlayer(e.nPlayerIndex, Globals.ChannelIndexes(e.nPlayerIndex))
+        If seekToStart = True And Globals.ChannelStartMarkers(e.nPlayerIndex) > 0 Then
+            SeekPlayer(e.nPlayerIndex, Globals.ChannelStartMarkers(e.nPlayerIndex))
         End If
         If trimEnd Then
             Dim finalOffset As Integer
-            ' The offset is the ChannelPitches value minus the final silence position. For
+            ' The offset is the ChannelLengths value minus the final silence position. For
             ' example, 200000 - 195500 = 4500 is kept, while 200000 - 160000 = 40000 is reset to 0
-            ' and logged. A final silence past the ChannelPitches value gives a negative offset,
+            ' and logged. A final silence past the ChannelLengths value gives a negative offset,
             ' which is also reset.
-            finalOffset = Globals.ChannelPitches(e.nPlayerIndex) - e.nFinalSilencePos
+            finalOffset = Globals.ChannelLengths(e.nPlayerIndex) - e.nFinalSilencePos
             If finalOffset >= 30000 Or finalOffset < 0 Then
-                Globals.ChannelPlayPositions(e.nPlayerIndex) = 0
+                Globals.ChannelFadeDistances(e.nPlayerIndex) = 0
                 QueueLogMessage(UiText.EndSilencePrefix & (e.nPlayerIndex + 1) & UiText.EndSilenceSuffix)
             Else
-                Globals.ChannelPlayPositions(e.nPlayerIndex) = finalOffset
+                Globals.ChannelFadeDistances(e.nPlayerIndex) = finalOffset
             End If
-            Globals.PlayStats.SetFadePosition(Globals.ChannelNames(e.nPlayerIndex), Globals.ChannelPlayPositions(e.nPlayerIndex))
+            Globals.PlayStats.SetFadePosition(Globals.ChannelNames(e.nPlayerIndex), Globals.ChannelFadeDistances(e.nPlayerIndex))
         End If
         ' The slot panel is refreshed for every mode, including ones that set no flag.
         UpdateSlotPanel(e.nPlayerIndex)
@@ -319,8 +319,8 @@ Partial Public Class MainForm3
         End If
         ' History and stats are written for the finished player whether or not another deck was
         ' started.
-        Globals.RecentHistory.AddToHistory(Globals.ChannelNames(e.nPlayerIndex), Globals.ChannelTrims(e.nPlayerIndex))
-        Globals.PlayStats.RecordPlay(Globals.ChannelNames(e.nPlayerIndex), False, Globals.ChannelTrims(e.nPlayerIndex))
+        Globals.RecentHistory.AddToHistory(Globals.ChannelNames(e.nPlayerIndex), Globals.ChannelPositions(e.nPlayerIndex))
+        Globals.PlayStats.RecordPlay(Globals.ChannelNames(e.nPlayerIndex), False, Globals.ChannelPositions(e.nPlayerIndex))
         ' FinishPlayer runs only after the name and trim have been read for the records above.
         UnloadPlayer(e.nPlayerIndex, True, False)
     End Sub

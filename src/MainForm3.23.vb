@@ -343,7 +343,7 @@ Partial Public Class MainForm3
         Dim skip As Integer = CInt(Val(Globals.SettingsStore.ReadSetting(UiText.TWEAK_BY_L1S, -1, -1, -1)))
         If skip <> 0 Then
             Globals.SettingsStore.WriteSetting(UiText.TWEAK_BY_L1S, 0, -1, -1, -1)
-            If Globals.ScanCount >= 0 Then SeekPlayer(Globals.ScanCount, Math.Max(0, Globals.ChannelTrims(Globals.ScanCount) + skip))
+            If Globals.ScanCount >= 0 Then SeekPlayer(Globals.ScanCount, Math.Max(0, Globals.ChannelPositions(Globals.ScanCount) + skip))
         End If
         ' A pending volume preset (256 = normal) moves the current deck's volume slider once.
         Dim level As Integer = CInt(Val(Globals.SettingsStore.ReadSetting(UiText.DSP_VOL1, -1, -1, -1)))

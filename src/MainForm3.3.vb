@@ -139,7 +139,7 @@ Partial Public Class MainForm3
             End If
             ' History must be recorded before the unload, because UnloadPlayer clears ChannelNames
             ' for this channel.
-            Globals.RecentHistory.AddToHistory(Globals.ChannelNames(fromChannel), Globals.ChannelTrims(fromChannel))
+            Globals.RecentHistory.AddToHistory(Globals.ChannelNames(fromChannel), Globals.ChannelPositions(fromChannel))
             ' The unload is forced so that the playing check in UnloadPlayer cannot skip it.
             UnloadPlayer(fromChannel, True, False)
             QueueLogMessage(UiText.SwitchedToPlayer & toChannel + 1 & UiText.UnloadedPlayer & fromChannel + 1)
@@ -160,8 +160,8 @@ Partial Public Class MainForm3
         ' Example: LoadPlayer sets the sample count to 1000, giving 1000 / 10 = 100. With
         ' VolumeTrackBar3 at 50 the result is 50, and with attenuation 20 the next step gives 50 *
         ' 0.8 = 40. CInt rounds halves to even.
-        leftVolume = CInt(Globals.ChannelSampleCounts(0) / 10 * (VolumeTrackBar3.Value / 100))
-        rightVolume = CInt(Globals.ChannelSampleCounts(1) / 10 * (VolumeTrackBar3.Value / 100))
+        leftVolume = CInt(Globals.ChannelVolumes(0) / 10 * (VolumeTrackBar3.Value / 100))
+        rightVolume = CInt(Globals.ChannelVolumes(1) / 10 * (VolumeTrackBar3.Value / 100))
         Dim auxVolume As Integer = CInt(ZoomTrackBar.Value * (VolumeTrackBar3.Value / 100))
         leftVolume = CInt(leftVolume * (1 - attenuation / 100))
         rightVolume = CInt(rightVolume * (1 - attenuation / 100))
@@ -192,7 +192,7 @@ Partial Public Class MainForm3
             ' Example: pan 500 and volume 10 give 500 / 1000 * 10 = 5. Only the selected kind gets
             ' this amount; the other two are sent as 0, so switching kinds clears the previous
             ' effect.
-            amount0 = Globals.ChannelPans(0) / 1000 * Globals.ChannelVolumes(0)
+            amount0 = Globals.ChannelAdjustmentAmounts(0) / 1000 * Globals.ChannelAdjustmentRanges(0)
             If Globals.ChannelAdjustments(0) = Globals.AdjustmentKind.Tempo Then
                 tempo0 = amount0
             End If
@@ -226,7 +226,7 @@ Partial Public Class MainForm3
             tempo1 = 0
             pitch1 = 0
             rate1 = 0
-            amount1 = Globals.ChannelPans(1) / 1000 * Globals.ChannelVolumes(1)
+            amount1 = Globals.ChannelAdjustmentAmounts(1) / 1000 * Globals.ChannelAdjustmentRanges(1)
             If Globals.ChannelAdjustments(1) = Globals.AdjustmentKind.Tempo Then
                 tempo1 = amount1
             End If
@@ -289,9 +289,9 @@ Partial Public Class MainForm3
             Globals.CurrentFadeMode = Globals.FadeMode.NoFade
             CloseChannelVideo(channel)
             ActivePlayer.CloseSound(channel)
-            Globals.ChannelIndexes(channel) = -1
-            Globals.ChannelStates(channel) = -1
-            Globals.ChannelPlayPositions(channel) = -1
+            Globals.ChannelStartMarkers(channel) = -1
+            Globals.ChannelEndMarkers(channel) = -1
+            Globals.ChannelFadeDistances(channel) = -1
             ' Clearing the name is what makes IsPlayerReady false. It must happen before
             ' UpdatePlayerVolumes below, so that the tempo, pitch and rate blocks skip this deck.
             Globals.ChannelNames(channel) = ""
@@ -303,7 +303,7 @@ Partial Public Class MainForm3
                 Deck2VolumeTrackBar.Value = Deck2VolumeTrackBar.Maximum
             End If
             Globals.SettingsStore.SaveSetting(UiText.LoadedFlagKey, False, channel, -1, -1)
-            Globals.ChannelPans(channel) = 0
+            Globals.ChannelAdjustmentAmounts(channel) = 0
             Globals.ChannelAdjustments(channel) = Globals.AdjustmentKind.None
             UpdatePlayerVolumes()
             If channel = 0 Then
@@ -368,7 +368,7 @@ Partial Public Class MainForm3
     ''' Puts a deck that was faded in back to its start marker (0 when none is set).
     ''' </summary>
     Private Sub UnprefadePlayer(ByVal channel As Integer)
-        SeekPlayer(channel, Math.Max(Globals.ChannelIndexes(channel), 0))
+        SeekPlayer(channel, Math.Max(Globals.ChannelStartMarkers(channel), 0))
         UpdateSlotPanel(channel)
     End Sub
 
@@ -380,7 +380,7 @@ Partial Public Class MainForm3
     ''' Shows the channel's CDG window with the companion graphics file of its track.
     ''' </summary>
     Private Sub LoadCdgGraphics(ByVal channel As Integer)
-        Globals.ChannelTitles(channel) = Globals.FileUtils.FindCompanionFile(Globals.ChannelNames(channel))
+        Globals.ChannelCdgFiles(channel) = Globals.FileUtils.FindCompanionFile(Globals.ChannelNames(channel))
         Globals.ChannelForms(channel).Show()
         Globals.ChannelForms(channel).BringToFront()
         Globals.CommandQueue.SendCommand(Globals.AppCommand.CDG_Load, Globals.WindowKind.CdgWindow, channel.ToString(), "", "", "", "")
@@ -397,8 +397,8 @@ Partial Public Class MainForm3
         Dim result As Integer = ActivePlayer.LoadSound(channel, fileName)
         ' Neutral settings are applied before the result is checked, so even a failed load leaves
         ' the deck at defaults.
-        Globals.ChannelSampleCounts(channel) = 1000
-        Globals.ChannelPans(channel) = 0
+        Globals.ChannelVolumes(channel) = 1000
+        Globals.ChannelAdjustmentAmounts(channel) = 0
         Globals.ChannelAdjustments(channel) = Globals.AdjustmentKind.None
         ActivePlayer.SetTempoPerc(channel, 0)
         ActivePlayer.SetPitch(channel, 0)
@@ -425,16 +425,16 @@ Partial Public Class MainForm3
             FifthCheckBox.Checked = False
             FourthCheckBox.Checked = False
         End If
-        ' ChannelPitches holds the duration here. A value below 1 is rejected, and the method
+        ' ChannelLengths holds the duration here. A value below 1 is rejected, and the method
         ' returns before the file name is recorded.
-        Globals.ChannelPitches(channel) = ActivePlayer.GetSoundDuration(channel)
-        If Globals.ChannelPitches(channel) < 1 Then
-            Globals.ChannelPitches(channel) = 0
+        Globals.ChannelLengths(channel) = ActivePlayer.GetSoundDuration(channel)
+        If Globals.ChannelLengths(channel) < 1 Then
+            Globals.ChannelLengths(channel) = 0
             QueueLogMessage(UiText.InvalidDurationPrefix & channel & UiText.InvalidDurationSuffix)
             Globals.IsScanning = False
             Exit Sub
         End If
-        Globals.PlayStats.SetDuration(fileName, Globals.ChannelPitches(channel))
+        Globals.PlayStats.SetDuration(fileName, Globals.ChannelLengths(channel))
         ' This runs before ChannelNames is set, so this channel's adjustment block is skipped; its
         ' engine values were already zeroed above.
         UpdatePlayerVolumes()
@@ -442,21 +442,21 @@ Partial Public Class MainForm3
         Globals.SettingsStore.WriteSetting(UiText.FileNameKey, fileName, channel, -1, -1)
         Globals.SettingsStore.WriteSetting(UiText.ListIndexKey, listIndex, channel, -1, -1)
         ApplyOutputDevice(channel)
-        Globals.ChannelIndexes(channel) = Globals.PlayStats.GetStartPosition(fileName)
-        Globals.ChannelStates(channel) = Globals.PlayStats.GetEndPosition(fileName)
-        Globals.ChannelPlayPositions(channel) = Globals.PlayStats.GetFadePosition(fileName)
-        If Globals.ChannelIndexes(channel) >= 0 Then
-            SeekPlayer(channel, Globals.ChannelIndexes(channel))
+        Globals.ChannelStartMarkers(channel) = Globals.PlayStats.GetStartPosition(fileName)
+        Globals.ChannelEndMarkers(channel) = Globals.PlayStats.GetEndPosition(fileName)
+        Globals.ChannelFadeDistances(channel) = Globals.PlayStats.GetFadePosition(fileName)
+        If Globals.ChannelStartMarkers(channel) >= 0 Then
+            SeekPlayer(channel, Globals.ChannelStartMarkers(channel))
         End If
         ' A value of -2 in the start or fade position selects which seek marker mode is applied.
-        If Globals.ChannelPlayPositions(channel) <> -2 And Globals.ChannelIndexes(channel) = -2 Then
+        If Globals.ChannelFadeDistances(channel) <> -2 And Globals.ChannelStartMarkers(channel) = -2 Then
             RequestSilenceDetection(channel, Globals.SeekPosition.StartPlusSeekToStart)
-        ElseIf Globals.ChannelPlayPositions(channel) = -2 And Globals.ChannelIndexes(channel) <> -2 Then
+        ElseIf Globals.ChannelFadeDistances(channel) = -2 And Globals.ChannelStartMarkers(channel) <> -2 Then
             RequestSilenceDetection(channel, Globals.SeekPosition.EndPlusSeekToStart)
-        ElseIf Globals.ChannelPlayPositions(channel) = -2 And Globals.ChannelIndexes(channel) = -2 Then
+        ElseIf Globals.ChannelFadeDistances(channel) = -2 And Globals.ChannelStartMarkers(channel) = -2 Then
             RequestSilenceDetection(channel, Globals.SeekPosition.BothPlusSeekToStart)
         End If
-        Globals.ChannelDurations(channel) = -1
+        Globals.ChannelWaitPositions(channel) = -1
         UpdateDeckState()
         Globals.SettingsStore.WriteSetting(UiText.LoadedPlayingKey, False, channel, -1, -1)
         UpdateTitle()
@@ -509,7 +509,7 @@ Partial Public Class MainForm3
         End If
         UpdateTitle()
         Globals.SettingsStore.WriteSetting(UiText.PausedPlayingKey, False, channel, -1, -1)
-        Globals.SettingsStore.WriteSetting(UiText.PausePositionKey, Globals.ChannelTrims(channel), channel, -1, -1)
+        Globals.SettingsStore.WriteSetting(UiText.PausePositionKey, Globals.ChannelPositions(channel), channel, -1, -1)
     End Sub
 
     Private Sub TogglePlayPause(ByVal channel As Integer)

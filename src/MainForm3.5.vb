@@ -400,9 +400,9 @@ Partial Public Class MainForm3
             'Note: Index 0 = Player 1, Index1 = Player2 etc:::
             For index = 0 To 1
                 ' The saved pitch is applied only to a loaded deck, and only when it lies strictly
-                ' between 0 and that channel's ChannelPitches value. With a limit of 10, a stored
+                ' between 0 and that channel's ChannelLengths value. With a limit of 10, a stored
                 ' 0 or 10 is skipped and 5 is applied.
-                If (IsDeckLoaded(index) And pitches(index) > 0 And pitches(index) < Globals.ChannelPitches(index)) Then
+                If (IsDeckLoaded(index) And pitches(index) > 0 And pitches(index) < Globals.ChannelLengths(index)) Then
                     Call SeekPlayer(index, pitches(index))
                 End If
                 If (autoPlay(index) = True) Then

@@ -126,7 +126,7 @@ Partial Public Class MainForm3
             Globals.SettingsStore.SaveSetting(UiText.StageEnabled, True, e, -1, -1)
         Next
 
-        For e = 0 To Globals.ChannelTitles.GetUpperBound(0)
+        For e = 0 To Globals.ChannelCdgFiles.GetUpperBound(0)
             Globals.SettingsStore.SaveSetting(UiText.ChannelSelected, False, e, -1, -1)
             Globals.SettingsStore.SaveSetting(UiText.ChannelEnabled, True, e, -1, -1)
             Globals.SettingsStore.SaveSetting(UiText.ChannelText, UiText.ChannelTextDefault, e, -1, -1)

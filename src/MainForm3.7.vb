@@ -752,10 +752,10 @@ Partial Public Class MainForm3
 
         ' Add remaining playing time for current track in each TK.
 
-        If IsDeckPlaying(0) = True Then totalTime = totalTime + Globals.ChannelRates(0) ' Remaining track playing time.
-        ' Each playing deck adds its ChannelRates value, taken in milliseconds like the queue
+        If IsDeckPlaying(0) = True Then totalTime = totalTime + Globals.ChannelFadeCountdowns(0) ' Remaining track playing time.
+        ' Each playing deck adds its ChannelFadeCountdowns value, taken in milliseconds like the queue
         ' durations.
-        If IsDeckPlaying(1) = True Then totalTime = totalTime + Globals.ChannelRates(1)
+        If IsDeckPlaying(1) = True Then totalTime = totalTime + Globals.ChannelFadeCountdowns(1)
 
         ' Get time now, plus remaining milliseconds.
         Dim finishTime As Date

@@ -184,16 +184,16 @@ Partial Public Class MainForm3
         If player = 0 Then
             ' A value is shown only while the player is loaded and its value is above 0; otherwise
             ' the placeholder text is shown.
-            If IsPlayerLoaded(0) And Globals.ChannelValues(0) > 0 Then
-                InfoLabel.Text = Globals.ChannelValues(0)
+            If IsPlayerLoaded(0) And Globals.ChannelBpms(0) > 0 Then
+                InfoLabel.Text = Globals.ChannelBpms(0)
             Else
                 InfoLabel.Text = UiText.NoValueText1
             End If
             ' The font is refitted after each text change so the new text fits the label.
             Globals.Utility.FitFontToControl(InfoLabel)
         Else
-            If IsPlayerLoaded(1) And Globals.ChannelValues(1) > 0 Then
-                HintLabel3.Text = Globals.ChannelValues(1)
+            If IsPlayerLoaded(1) And Globals.ChannelBpms(1) > 0 Then
+                HintLabel3.Text = Globals.ChannelBpms(1)
             Else
                 HintLabel3.Text = UiText.NoValueText2
             End If
@@ -256,12 +256,12 @@ Partial Public Class MainForm3
 
             textWidth = Globals.Utility.MeasureTextWidth(TitleLabel.Text, TitleLabel.Font)
 
-            ' If the title fits, it fills the panel, its copy is hidden and ChannelMuted(0)
+            ' If the title fits, it fills the panel, its copy is hidden and ChannelScrolling(0)
             ' becomes False. Otherwise both labels take the text width, the copy starts
-            ' Globals.SlotCount pixels after the title's right edge, and ChannelMuted(0) becomes
+            ' Globals.SlotCount pixels after the title's right edge, and ChannelScrolling(0) becomes
             ' True.
             If textWidth < MainPanel2.Width Then
-                Globals.ChannelMuted(0) = False
+                Globals.ChannelScrolling(0) = False
                 TitleLabel.Left = 0
                 TitleLabel.Width = MainPanel2.Width
                 TitleLabel.Visible = True
@@ -273,14 +273,14 @@ Partial Public Class MainForm3
                 DropLabel.Left = TitleLabel.Left + TitleLabel.Width + Globals.SlotCount
                 TitleLabel.Visible = True
                 DropLabel.Visible = True
-                Globals.ChannelMuted(0) = True
+                Globals.ChannelScrolling(0) = True
             End If
 
-            If IsPlayerLoaded(0) And Globals.ChannelIndexes(0) >= 0 Then
+            If IsPlayerLoaded(0) And Globals.ChannelStartMarkers(0) >= 0 Then
                 ' The value is held in thousandths and shown in whole units. For example, 12345
                 ' becomes 12.345 before IndexFormat1 is applied.
-                IndexButton.Text = Format(Math.Round(CDec(Globals.ChannelIndexes(0)), 3) / 1000, UiText.IndexFormat1)
-            ElseIf Globals.ChannelIndexes(0) = -2 Then
+                IndexButton.Text = Format(Math.Round(CDec(Globals.ChannelStartMarkers(0)), 3) / 1000, UiText.IndexFormat1)
+            ElseIf Globals.ChannelStartMarkers(0) = -2 Then
                 IndexButton.Text = UiText.IndexPendingText1
             Else
                 IndexButton.Text = UiText.IndexNoneText1
@@ -289,16 +289,16 @@ Partial Public Class MainForm3
 
             ' The state value has no pending case; any negative value or an unloaded player shows
             ' the none text.
-            If IsPlayerLoaded(0) And Globals.ChannelStates(0) >= 0 Then
-                DragButton1.Text = Format(Math.Round(CDec(Globals.ChannelStates(0)), 3) / 1000, UiText.StateFormat1)
+            If IsPlayerLoaded(0) And Globals.ChannelEndMarkers(0) >= 0 Then
+                DragButton1.Text = Format(Math.Round(CDec(Globals.ChannelEndMarkers(0)), 3) / 1000, UiText.StateFormat1)
             Else
                 DragButton1.Text = UiText.StateNoneText1
             End If
             Globals.Utility.FitFontToControl(DragButton1)
 
-            If IsPlayerLoaded(0) And Globals.ChannelPlayPositions(0) >= 0 Then
-                PositionButton.Text = Format(Math.Round(CDec(Globals.ChannelPlayPositions(0)), 3) / 1000, UiText.PositionFormat1)
-            ElseIf Globals.ChannelPlayPositions(0) = -2 Then
+            If IsPlayerLoaded(0) And Globals.ChannelFadeDistances(0) >= 0 Then
+                PositionButton.Text = Format(Math.Round(CDec(Globals.ChannelFadeDistances(0)), 3) / 1000, UiText.PositionFormat1)
+            ElseIf Globals.ChannelFadeDistances(0) = -2 Then
                 PositionButton.Text = UiText.PositionPendingText1
             Else
                 PositionButton.Text = UiText.PositionNoneText1
@@ -341,7 +341,7 @@ Partial Public Class MainForm3
             textWidth = Globals.Utility.MeasureTextWidth(NoteLabel.Text, NoteLabel.Font)
 
             If textWidth < SidePanel.Width Then
-                Globals.ChannelMuted(1) = False
+                Globals.ChannelScrolling(1) = False
                 NoteLabel.Left = 0
                 NoteLabel.Width = SidePanel.Width
                 NoteLabel.Visible = True
@@ -353,28 +353,28 @@ Partial Public Class MainForm3
                 FooterLabel.Left = NoteLabel.Left + NoteLabel.Width + Globals.SlotCount
                 NoteLabel.Visible = True
                 FooterLabel.Visible = True
-                Globals.ChannelMuted(1) = True
+                Globals.ChannelScrolling(1) = True
             End If
 
-            If IsPlayerLoaded(1) And Globals.ChannelIndexes(1) >= 0 Then
-                CloseButton.Text = Format(Math.Round(CDec(Globals.ChannelIndexes(1)), 3) / 1000, UiText.IndexFormat2)
-            ElseIf Globals.ChannelIndexes(1) = -2 Then
+            If IsPlayerLoaded(1) And Globals.ChannelStartMarkers(1) >= 0 Then
+                CloseButton.Text = Format(Math.Round(CDec(Globals.ChannelStartMarkers(1)), 3) / 1000, UiText.IndexFormat2)
+            ElseIf Globals.ChannelStartMarkers(1) = -2 Then
                 CloseButton.Text = UiText.IndexPendingText2
             Else
                 CloseButton.Text = UiText.IndexNoneText2
             End If
             Globals.Utility.FitFontToControl(CloseButton)
 
-            If IsPlayerLoaded(1) And Globals.ChannelStates(1) >= 0 Then
-                DragButton2.Text = Format(Math.Round(CDec(Globals.ChannelStates(1)), 3) / 1000, UiText.StateFormat2)
+            If IsPlayerLoaded(1) And Globals.ChannelEndMarkers(1) >= 0 Then
+                DragButton2.Text = Format(Math.Round(CDec(Globals.ChannelEndMarkers(1)), 3) / 1000, UiText.StateFormat2)
             Else
                 DragButton2.Text = UiText.StateNoneText2
             End If
             Globals.Utility.FitFontToControl(DragButton2)
 
-            If IsPlayerLoaded(1) And Globals.ChannelPlayPositions(1) >= 0 Then
-                ResetButton2.Text = Format(Math.Round(CDec(Globals.ChannelPlayPositions(1)), 3) / 1000, UiText.PositionFormat2)
-            ElseIf Globals.ChannelPlayPositions(1) = -2 Then
+            If IsPlayerLoaded(1) And Globals.ChannelFadeDistances(1) >= 0 Then
+                ResetButton2.Text = Format(Math.Round(CDec(Globals.ChannelFadeDistances(1)), 3) / 1000, UiText.PositionFormat2)
+            ElseIf Globals.ChannelFadeDistances(1) = -2 Then
                 ResetButton2.Text = UiText.PositionPendingText2
             Else
                 ResetButton2.Text = UiText.PositionNoneText2

@@ -34,8 +34,8 @@ Partial Public Class MainForm3
     ''' </summary>
     Private Sub InitializeVariables()
         For deck As Integer = 0 To 1
-            Globals.ChannelVolumes(deck) = CInt(Val(Globals.SettingsStore.ReadSetting(UiText.VolumeSettingKey, deck, -1, -1)))
-            If Globals.ChannelVolumes(deck) = 0 Then Globals.ChannelVolumes(deck) = 32
+            Globals.ChannelAdjustmentRanges(deck) = CInt(Val(Globals.SettingsStore.ReadSetting(UiText.VolumeSettingKey, deck, -1, -1)))
+            If Globals.ChannelAdjustmentRanges(deck) = 0 Then Globals.ChannelAdjustmentRanges(deck) = 32
         Next
     End Sub
 

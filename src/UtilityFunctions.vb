@@ -166,7 +166,7 @@ Public Class UtilityFunctions
 
     ' Keeps a seek position inside the loaded track of the channel.
     Friend Function AdjustPositionForChannel(ByVal position As Integer, ByVal channel As Integer) As Integer
-        If Globals.ChannelPitches(channel) > 0 Then position = Math.Min(position, Globals.ChannelPitches(channel))
+        If Globals.ChannelLengths(channel) > 0 Then position = Math.Min(position, Globals.ChannelLengths(channel))
         Return Math.Max(0, position)
     End Function
 

@@ -37,7 +37,7 @@ Public Class MainForm3DeckTests
         Assert.Equal("", Globals.ChannelNames(0))
         Run(window, "LoadPlayer", 0, Wav("full", 1000), 0, False)
         Assert.False(Globals.IsScanning)
-        Assert.Equal(1000, Globals.ChannelPitches(0))
+        Assert.Equal(1000, Globals.ChannelLengths(0))
     End Sub
 
     <Fact>
@@ -75,7 +75,7 @@ Public Class MainForm3DeckTests
     Public Sub DeckTwoTempoSetsItsOffset()
         Main()
         Run(window, "LoadPlayer", 1, Wav("tempo", 1000), 0, False)
-        Globals.ChannelAdjustments(1) = Globals.AdjustmentKind.Tempo : Globals.ChannelPans(1) = 500 : Globals.ChannelVolumes(1) = 10
+        Globals.ChannelAdjustments(1) = Globals.AdjustmentKind.Tempo : Globals.ChannelAdjustmentAmounts(1) = 500 : Globals.ChannelAdjustmentRanges(1) = 10
         Run(window, "UpdatePlayerVolumes")
         Assert.Equal(5.0, Globals.ChannelPercentages(1))
         Assert.Equal(-5.0, Globals.ChannelOffsets(1))

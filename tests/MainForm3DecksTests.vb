@@ -65,7 +65,7 @@ Public Class MainForm3DecksTests
         window.OpenDeckFileDialog.FileName = track
         Answer(DialogResult.OK, Sub() window.BrowseButton2.PerformClick())
         Assert.Equal(track, Globals.ChannelNames(1))
-        Assert.Equal(2000, Globals.ChannelPitches(1))
+        Assert.Equal(2000, Globals.ChannelLengths(1))
 
         Put(Path.Combine(folder, "gone.wav"))
         window.QueueToDeckAMenuItem.PerformClick()
@@ -145,7 +145,7 @@ Public Class MainForm3DecksTests
         Assert.Equal(0.0, Globals.ChannelPercentages(0))
 
         window.VolumeDownMenuItem.PerformClick()
-        Assert.Equal(window.Deck1VolumeTrackBar.Maximum - 10, Globals.ChannelSampleCounts(0))
+        Assert.Equal(window.Deck1VolumeTrackBar.Maximum - 10, Globals.ChannelVolumes(0))
         window.DJ_MIXER1_TRACKBARZERO.PerformClick()
         Assert.Equal(window.VolumeTrackBar3.Minimum, window.VolumeTrackBar3.Value)
         window.DJ_MIXER1_TRACKBARTENDOWN.PerformClick()
@@ -162,9 +162,9 @@ Public Class MainForm3DecksTests
         Assert.Equal(50, Globals.DefaultDurationMs)
         Dim half As Integer = Engine(window.ActivePlayer, 0, "Volume")
         Assert.NotEqual(0, half)
-        Assert.Equal(CInt(Globals.ChannelSampleCounts(0) / 10 * 0.5), half)
+        Assert.Equal(CInt(Globals.ChannelVolumes(0) / 10 * 0.5), half)
         window.MasterTrackBar.Value = 100
-        Assert.Equal(CInt(Globals.ChannelSampleCounts(0) / 10), Engine(window.ActivePlayer, 0, "Volume"))
+        Assert.Equal(CInt(Globals.ChannelVolumes(0) / 10), Engine(window.ActivePlayer, 0, "Volume"))
     End Sub
 
     ' The buttons and menu items that carry a key slot run the slot's command, as its key does.
@@ -219,7 +219,7 @@ Public Class MainForm3DecksTests
         Next
         For row As Integer = 0 To nudges.GetUpperBound(0)
             Dim deck As Integer = nudges(row, 1)
-            Globals.ChannelDurations(deck) = 1000
+            Globals.ChannelWaitPositions(deck) = 1000
             nudges(row, 0).PerformClick()
             Assert.Equal(1000 + nudges(row, 2), window.ActivePlayer.GetCurrentPos(deck))
         Next
@@ -252,7 +252,7 @@ Public Class MainForm3DecksTests
         Assert.True(firstMode.Checked)
         range4.PerformClick()
         nextRange.PerformClick()
-        Assert.Equal(8, Globals.ChannelVolumes(deck))
+        Assert.Equal(8, Globals.ChannelAdjustmentRanges(deck))
     End Sub
 
     <Fact>
@@ -262,29 +262,29 @@ Public Class MainForm3DecksTests
         Put(track)
         window.QueueToDeckAMenuItem.PerformClick()
         window.DetectBoth1Button.PerformClick()
-        Assert.InRange(Globals.ChannelIndexes(0), 250, 350)
-        Assert.InRange(Globals.ChannelPlayPositions(0), 250, 350)
+        Assert.InRange(Globals.ChannelStartMarkers(0), 250, 350)
+        Assert.InRange(Globals.ChannelFadeDistances(0), 250, 350)
 
         Click(window.FirstLoadProgressBar, x:=window.FirstLoadProgressBar.Width * 4 \ 5)
-        Pump(Function() Globals.ChannelTrims(0) = window.ActivePlayer.GetCurrentPos(0))
+        Pump(Function() Globals.ChannelPositions(0) = window.ActivePlayer.GetCurrentPos(0))
         window.SetFade1Button.PerformClick()
-        Assert.Equal(3000 - window.ActivePlayer.GetCurrentPos(0), Globals.ChannelPlayPositions(0))
-        Dim start As Integer = Globals.ChannelIndexes(0)
+        Assert.Equal(3000 - window.ActivePlayer.GetCurrentPos(0), Globals.ChannelFadeDistances(0))
+        Dim start As Integer = Globals.ChannelStartMarkers(0)
         Click(window.FirstLoadProgressBar, x:=window.FirstLoadProgressBar.Width - 1)
-        Pump(Function() Globals.ChannelTrims(0) = window.ActivePlayer.GetCurrentPos(0))
+        Pump(Function() Globals.ChannelPositions(0) = window.ActivePlayer.GetCurrentPos(0))
         window.SetStart1Button.PerformClick()
         Assert.True(Logged(UiText.StartAfterFadeMessage))
-        Assert.Equal(start, Globals.ChannelIndexes(0))
+        Assert.Equal(start, Globals.ChannelStartMarkers(0))
         window.ClearStart1Button.PerformClick()
-        Assert.Equal(-1, Globals.ChannelIndexes(0))
+        Assert.Equal(-1, Globals.ChannelStartMarkers(0))
         Assert.Equal({UiText.TrackInfoTitle & "1"}, Answer(DialogResult.OK, Sub() window.TrackInfo1Button.PerformClick()))
-        Dim fade As Integer = Globals.ChannelPlayPositions(0)
+        Dim fade As Integer = Globals.ChannelFadeDistances(0)
 
         window.ResetButton1.PerformClick()
         Put(track)
         window.QueueToDeckAMenuItem.PerformClick()
-        Assert.Equal(-1, Globals.ChannelIndexes(0))
-        Assert.Equal(fade, Globals.ChannelPlayPositions(0))
+        Assert.Equal(-1, Globals.ChannelStartMarkers(0))
+        Assert.Equal(fade, Globals.ChannelFadeDistances(0))
     End Sub
 
     <Fact>
@@ -292,7 +292,7 @@ Public Class MainForm3DecksTests
         Main()
         Run(window, "LoadPlayer", 0, Wav("out", 5000), 0, False)
         Run(window, "LoadPlayer", 1, Wav("in", 3000), 0, False)
-        Globals.ChannelPlayPositions(0) = 2000
+        Globals.ChannelFadeDistances(0) = 2000
         window.chkPlayPrev.Checked = True
         Pump(Function() Globals.LastFadeDuration > 10)
         window.PlayButton1.PerformClick()
@@ -304,9 +304,9 @@ Public Class MainForm3DecksTests
         window.PauseButton.PerformClick()
         Assert.Contains(UiText.ConfirmDeckTitle, Answer(DialogResult.Yes, Sub() window.ToggleSecondSlotItem.PerformClick()))
         Assert.True(Globals.ChannelsEnabled(1))
-        Dim cursor As Integer = Globals.ChannelDurations(1)
+        Dim cursor As Integer = Globals.ChannelWaitPositions(1)
         Click(window.SecondSlotForwardButton, MouseButtons.Right)
-        Assert.Equal(cursor + Globals.VolumeStep, Globals.ChannelDurations(1))
+        Assert.Equal(cursor + Globals.VolumeStep, Globals.ChannelWaitPositions(1))
         Assert.Equal(cursor + Globals.VolumeStep, window.ActivePlayer.GetCurrentPos(1))
     End Sub
 
@@ -368,23 +368,23 @@ Public Class MainForm3DecksTests
                     End Sub
         nudge(window.SecondSlotForwardButton, 10)
         window.SetStart2Button.PerformClick()
-        Assert.Equal(1000, Globals.ChannelIndexes(1))
+        Assert.Equal(1000, Globals.ChannelStartMarkers(1))
         nudge(window.SecondSlotBackButton, 5)
         window.SetEnd2Button.PerformClick()
         Assert.True(Logged(UiText.EndBeforeStartMessage))
-        Assert.Equal(-1, Globals.ChannelStates(1))
+        Assert.Equal(-1, Globals.ChannelEndMarkers(1))
         nudge(window.SecondSlotForwardButton, 15)
         window.SetEnd2Button.PerformClick()
-        Assert.Equal(2000, Globals.ChannelStates(1))
+        Assert.Equal(2000, Globals.ChannelEndMarkers(1))
         nudge(window.SecondSlotBackButton, 5)
         window.SetFade2Button.PerformClick()
         Assert.True(Logged(UiText.FadeBeforeEndMessage))
-        Assert.Equal(-1, Globals.ChannelPlayPositions(1))
+        Assert.Equal(-1, Globals.ChannelFadeDistances(1))
         window.ResetFade2Button.PerformClick()
-        Assert.Equal(0, Globals.ChannelPlayPositions(1))
+        Assert.Equal(0, Globals.ChannelFadeDistances(1))
         ' The cursor stops at the end of the track.
         nudge(window.SecondSlotForwardButton, 40)
-        Assert.Equal(2999, Globals.ChannelDurations(1))
+        Assert.Equal(2999, Globals.ChannelWaitPositions(1))
     End Sub
 
     <Fact>

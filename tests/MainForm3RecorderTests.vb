@@ -118,7 +118,7 @@ Public Class MainForm3RecorderTests
         Assert.Equal(900, window.ActivePlayer.GetCurrentPos(1))
         window.ImgDetailsRecordVolDown.PerformClick()
         Assert.Equal(312, window.Deck2VolumeTrackBar.Value)
-        Assert.Equal(312, Globals.ChannelSampleCounts(1))
+        Assert.Equal(312, Globals.ChannelVolumes(1))
         window.ImgDetailsRecordVolNormal.PerformClick()
         Assert.Equal(1000, window.Deck2VolumeTrackBar.Value)
 

@@ -206,12 +206,12 @@ Public Class MainForm3WindowTests
         Dim track As String = Wav("marker")
         Globals.PlayStats.SetStartPosition(track, 1234)
         Run("LoadPlayer", 0, track, 0, False)
-        Assert.Equal(1234, Globals.ChannelIndexes(0))
+        Assert.Equal(1234, Globals.ChannelStartMarkers(0))
         Raise(window.PrimaryIndexMenu, "OnDropDownOpened", EventArgs.Empty)
         Assert.Single(Answer(Sub() window.ConfirmLevel30MenuItem.PerformClick()))
         Assert.Equal("30", Setting(UiText.ConfirmStartLevelKey))
         Assert.True(window.ConfirmLevel30MenuItem.Checked)
-        Assert.NotEqual(1234, Globals.ChannelIndexes(0))
+        Assert.NotEqual(1234, Globals.ChannelStartMarkers(0))
         Assert.NotEqual(1234, Globals.PlayStats.GetStartPosition(track))
     End Sub
 
@@ -321,7 +321,7 @@ Public Class MainForm3WindowTests
         Assert.Equal(32.0, Globals.ChannelPercentages(1))
         window.FirstPreset8Item.PerformClick()
         Start(base)
-        Assert.Equal({8, 32}, Globals.ChannelVolumes.Take(2).ToArray())
+        Assert.Equal({8, 32}, Globals.ChannelAdjustmentRanges.Take(2).ToArray())
         Assert.Equal("32", Setting(UiText.VolumeSettingKey, 1))
     End Sub
 

@@ -26,7 +26,7 @@ Public Class MainFormTests
     Private Function Open(ByVal index As Integer, Optional ByVal track As String = "") As MainForm
         NewSettings()
         For i As Integer = 0 To Globals.ChannelNames.Length - 1
-            Globals.ChannelNames(i) = "" : Globals.ChannelsEnabled(i) = False : Globals.ChannelVolumes(i) = 0
+            Globals.ChannelNames(i) = "" : Globals.ChannelsEnabled(i) = False : Globals.ChannelAdjustmentRanges(i) = 0
             Globals.ChannelForms(i) = New CdgPlayerForm
         Next
         Array.Clear(Globals.MiniPlayerActive, 0, Globals.MiniPlayerActive.Length)
@@ -65,7 +65,7 @@ Public Class MainFormTests
         Dim player As MainForm = Open(1, track)
         Assert.True(player.Visible)
         Assert.Equal(track, Globals.ChannelNames(Deck(player)))
-        Assert.Equal(700, Globals.ChannelPitches(Deck(player)))
+        Assert.Equal(700, Globals.ChannelLengths(Deck(player)))
         Assert.Contains("handed", player.Text)
         Assert.True(Globals.MiniPlayerActive(1))
     End Sub
@@ -131,19 +131,19 @@ Public Class MainFormTests
         Dim player As MainForm = Open(0, MakeWav("markers", 400, 1000, 600))
         Dim d As Integer = Deck(player)
         player.PlaylistAddMenuItem.PerformClick()
-        Assert.InRange(Globals.ChannelIndexes(d), 390, 410)
+        Assert.InRange(Globals.ChannelStartMarkers(d), 390, 410)
         player.LogMenuItem.PerformClick()
-        Assert.InRange(Globals.ChannelPlayPositions(d), 590, 610)
+        Assert.InRange(Globals.ChannelFadeDistances(d), 590, 610)
         player.PlaylistShuffleMenuItem.PerformClick()
-        Assert.Equal(0, Globals.ChannelIndexes(d))
+        Assert.Equal(0, Globals.ChannelStartMarkers(d))
         player.AudioEngine.SeekSound(0, 700)
-        Pump(Function() Globals.ChannelTrims(d) = 700)
+        Pump(Function() Globals.ChannelPositions(d) = 700)
         player.PlaylistSortMenuItem.PerformClick()
         player.AboutMenuItem.PerformClick()
-        Assert.Equal({700, 700}, {Globals.ChannelIndexes(d), Globals.ChannelStates(d)})
+        Assert.Equal({700, 700}, {Globals.ChannelStartMarkers(d), Globals.ChannelEndMarkers(d)})
         player.CloseMenuItem.PerformClick()
         Assert.True(player.Visible)
-        Assert.Equal(0, Globals.ChannelPlayPositions(d))
+        Assert.Equal(0, Globals.ChannelFadeDistances(d))
         player.SecondaryDropButton.PerformClick()
         player.SixthButton.PerformClick()
         Assert.Equal(700, player.AudioEngine.GetCurrentPos(0))
@@ -152,7 +152,7 @@ Public Class MainFormTests
         player.HelpMenuItem.PerformClick()
         player.SettingsMenuItem.PerformClick()
         Answer(DialogResult.OK, Sub() player.ExitMenuItem.PerformClick())
-        Assert.Equal({-1, -1, -1}, {Globals.ChannelIndexes(d), Globals.ChannelStates(d), Globals.ChannelPlayPositions(d)})
+        Assert.Equal({-1, -1, -1}, {Globals.ChannelStartMarkers(d), Globals.ChannelEndMarkers(d), Globals.ChannelFadeDistances(d)})
         Assert.Equal(-1, Globals.PlayStats.GetStartPosition(Globals.ChannelNames(d)))
     End Sub
 
@@ -160,12 +160,12 @@ Public Class MainFormTests
     Public Sub VolumeFollowsTheSliderAndItsMenu()
         Dim player As MainForm = Open(0, MakeWav("volume", 0, 300, 0))
         player.ContextPlayMenuItem.PerformClick()
-        Assert.Equal(0, Globals.ChannelSampleCounts(Deck(player)))
+        Assert.Equal(0, Globals.ChannelVolumes(Deck(player)))
         player.ContextRemoveMenuItem.PerformClick()
-        Assert.Equal(10, Globals.ChannelSampleCounts(Deck(player)))
+        Assert.Equal(10, Globals.ChannelVolumes(Deck(player)))
         player.ContextQueueMenuItem.PerformClick()
         player.ContextInfoMenuItem.PerformClick()
-        Assert.Equal(990, Globals.ChannelSampleCounts(Deck(player)))
+        Assert.Equal(990, Globals.ChannelVolumes(Deck(player)))
     End Sub
 
     <Fact>
@@ -180,12 +180,12 @@ Public Class MainFormTests
         player.FirstTrackBar2.Value = 500
         Assert.Equal(4.0, Globals.ChannelPercentages(d))
         player.StopMenuItem.PerformClick()
-        Assert.Equal(510, Globals.ChannelPans(d))
+        Assert.Equal(510, Globals.ChannelAdjustmentAmounts(d))
         player.RepeatMenuItem.PerformClick()
         Assert.Equal(Globals.AdjustmentKind.Pitch, Globals.ChannelAdjustments(d))
         Assert.True(player.SecondChannelMenuItem.Checked And Not player.FirstChannelMenuItem.Checked)
         player.CloseMenuItem2.PerformClick()
-        Assert.Equal(16, Globals.ChannelVolumes(d))
+        Assert.Equal(16, Globals.ChannelAdjustmentRanges(d))
         player.ThirdChannelMenuItem.PerformClick()
         player.FirstTrackBar2.Value = -1000
         Assert.Equal(-16.0, Globals.ChannelPercentages(d))
@@ -206,9 +206,9 @@ Public Class MainFormTests
         Assert.Equal(50.0, Globals.ChannelPercentages(d))
         player.Level8MenuItem.PerformClick()
         player.Dispose()
-        Globals.ChannelVolumes(d) = 0
+        Globals.ChannelAdjustmentRanges(d) = 0
         Globals.MiniPlayerManager.ShowMiniPlayer(0)
-        Assert.Equal(8, Globals.ChannelVolumes(d))
+        Assert.Equal(8, Globals.ChannelAdjustmentRanges(d))
         Assert.True(Globals.MiniPlayers(0).Level8MenuItem.Checked)
     End Sub
 
@@ -225,8 +225,8 @@ Public Class MainFormTests
         MouseUp(player.FifthButton, MouseButtons.Right)
         MouseUp(player.FifthButton, MouseButtons.Right)
         MouseUp(player.FourthButton, MouseButtons.Right)
-        Assert.InRange(Globals.ChannelDurations(d), 590, 610)
-        Assert.Equal(Globals.ChannelDurations(d), player.AudioEngine.GetCurrentPos(0))
+        Assert.InRange(Globals.ChannelWaitPositions(d), 590, 610)
+        Assert.Equal(Globals.ChannelWaitPositions(d), player.AudioEngine.GetCurrentPos(0))
         MouseUp(player.FourthButton, MouseButtons.Left)
         Assert.False(Globals.ChannelsEnabled(d))
     End Sub
@@ -357,11 +357,11 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub ALongSilenceGivesStartAtZeroOnThisDeckOnly()
-        Globals.ChannelIndexes(0) = 1234
+        Globals.ChannelStartMarkers(0) = 1234
         Dim player As MainForm = Open(0, MakeWav("longintro", 31000, 200, 0))
         player.PlaylistAddMenuItem.PerformClick()
-        Assert.Equal(0, Globals.ChannelIndexes(Deck(player)))
-        Assert.Equal(1234, Globals.ChannelIndexes(0))
+        Assert.Equal(0, Globals.ChannelStartMarkers(Deck(player)))
+        Assert.Equal(1234, Globals.ChannelStartMarkers(0))
     End Sub
 
 End Class
