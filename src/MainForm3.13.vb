@@ -490,19 +490,19 @@ Partial Public Class MainForm3
 
 #Region "play modes"
     Private Sub ApplyFirstPreset4(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstPreset4Item.Click
-        SetChannelVolume(0, 4)
+        SetAdjustmentRange(0, 4)
     End Sub
     Private Sub ApplyFirstPreset8(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstPreset8Item.Click
-        SetChannelVolume(0, 8)
+        SetAdjustmentRange(0, 8)
     End Sub
     Private Sub ApplyFirstPreset16(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstPreset16Item.Click
-        SetChannelVolume(0, 16)
+        SetAdjustmentRange(0, 16)
     End Sub
     Private Sub ApplyFirstPreset32(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstPreset32Item.Click
-        SetChannelVolume(0, 32)
+        SetAdjustmentRange(0, 32)
     End Sub
     Private Sub ApplyFirstPreset50(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstPreset50Item.Click
-        SetChannelVolume(0, 50)
+        SetAdjustmentRange(0, 50)
     End Sub
     Private Sub RefreshFirstPreset(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshFirstPresetItem.Click, FifteenthMenuItem2.Click
         ' The cycle runs 4 → 8 → 16 → 32 → 50 → 4. Any other volume leaves the channel unchanged.
@@ -585,19 +585,19 @@ Partial Public Class MainForm3
 
 #Region "play modes"
     Private Sub ApplySecondPreset4(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondPreset4Item.Click
-        SetChannelVolume(1, 4)
+        SetAdjustmentRange(1, 4)
     End Sub
     Private Sub ApplySecondPreset8(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondPreset8Item.Click
-        SetChannelVolume(1, 8)
+        SetAdjustmentRange(1, 8)
     End Sub
     Private Sub ApplySecondPreset16(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondPreset16Item.Click
-        SetChannelVolume(1, 16)
+        SetAdjustmentRange(1, 16)
     End Sub
     Private Sub ApplySecondPreset32(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondPreset32Item.Click
-        SetChannelVolume(1, 32)
+        SetAdjustmentRange(1, 32)
     End Sub
     Private Sub ApplySecondPreset50(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondPreset50Item.Click
-        SetChannelVolume(1, 50)
+        SetAdjustmentRange(1, 50)
     End Sub
     Private Sub RefreshSecondPreset(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshSecondPresetItem.Click, RedoMenuItem2.Click
         ' This is the same 4 → 8 → 16 → 32 → 50 → 4 cycle for the second channel. Other values are

@@ -441,13 +441,13 @@ Partial Public Class MainForm3
     ''' after the array is updated. The log text treats the volume as a percentage and numbers
     ''' channels from 1.
     ''' </summary>
-    Private Sub SetChannelVolume(ByVal channel As Integer, ByVal volume As Integer)
-        Globals.SettingsStore.WriteSetting(UiText.VolumeSettingKey, volume, channel, -1, -1)
-        Globals.ChannelAdjustmentRanges(channel) = volume
+    Private Sub SetAdjustmentRange(ByVal channel As Integer, ByVal range As Integer)
+        Globals.SettingsStore.WriteSetting(UiText.VolumeSettingKey, range, channel, -1, -1)
+        Globals.ChannelAdjustmentRanges(channel) = range
         UpdatePlayerVolumes()
         UpdateSlotPanel(channel)
         RefreshDisplay()
-        QueueLogMessage(UiText.VolumeMessageStart & (channel + 1) & UiText.VolumeMessageMiddle & volume & "%")
+        QueueLogMessage(UiText.VolumeMessageStart & (channel + 1) & UiText.VolumeMessageMiddle & range & "%")
     End Sub
     ''' <summary>
     ''' Maps each of four stored modes to its successor. A stored value that matches none of them is

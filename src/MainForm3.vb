@@ -28,7 +28,7 @@ Partial Public Class MainForm3
     Private ReadOnly SessionHistory2 As New KeyCaptureForm
 
     ''' <summary>
-    ''' Each deck's adjustment range, which SetChannelVolume stores, is kept from the last session. At a first
+    ''' Each deck's adjustment range, which SetAdjustmentRange stores, is kept from the last session. At a first
     ''' start this runs before WriteDefaultSettings stores the default range (32, under DeviceVolume and
     ''' AudioOutputVolume), so a deck with none stored starts at that default.
     ''' </summary>
