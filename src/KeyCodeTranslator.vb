@@ -2,7 +2,7 @@
 ' bindings string the key viewer searches.
 Public Class KeyCodeTranslator
 
-    ' The factors of the stored default bindings (MainForm3.6: 379 = Ctrl+O, 1012 = Ctrl+Shift+F1).
+    ' The factors of the stored default bindings (MainForm3.DefaultSettings.vb: 379 = Ctrl+O, 1012 = Ctrl+Shift+F1).
     Private Const CtrlFlag As Integer = 300, ShiftFlag As Integer = 600, AltFlag As Integer = 1200
 
     ' At most 2355, so each code fits the four digits of UiText.KeyCodeFormat.

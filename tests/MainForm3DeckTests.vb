@@ -1,7 +1,7 @@
 Imports AudioDjStudio
 
 ' The main window's deck layer (load, crossfade cancel, prefade, deck volumes) and the list and menu rules of
-' MainForm3.8–3.11, on one window started as the program starts it.
+' MainForm3's PlayerPanels, MixerMenus, PlaylistFiles and PlaylistEditing pieces, on one window started as the program starts it.
 Public Class MainForm3DeckTests
 
     Private Shared window As MainForm3

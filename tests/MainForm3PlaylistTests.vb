@@ -1,4 +1,4 @@
-' The main window's playlists (MainForm3.10–3.13): tabs, editing, drag and drop, export and import, recent
+' The main window's playlists (MainForm3's Playlist… pieces and its main menu): tabs, editing, drag and drop, export and import, recent
 ' folders, on a window started as the program starts it.
 <Collection("Forms")>
 Public Class MainForm3PlaylistTests

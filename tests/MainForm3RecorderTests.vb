@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' The main window's recorder (MainForm3.23, through the recorder stand-in) and its background tasks (missing-file
+' The main window's recorder (MainForm3.SoundRecorder.vb, through the recorder stand-in) and its background tasks (missing-file
 ' finder, duration scan, library search, update check, status line and log), driven through its own menus, lists and
 ' timer handlers on a window started as the program starts it.
 <Collection("Forms")>
