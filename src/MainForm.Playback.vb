@@ -45,13 +45,14 @@ Partial Public Class MainForm
 
     Private Sub ReportError(ByVal TextMsg As String, ByVal ErrNumber As Integer, ByVal DisplayMessage As Boolean)
 
-        Globals.DebugLogger.WriteLog(TextMsg & " (" & ErrNumber.ToString & ")")
+        Dim ErrorText As String = TextMsg & " (" & ErrNumber.ToString & ")"
+        Globals.DebugLogger.WriteLog(ErrorText)
 
         ' Only a True DisplayMessage unloads the track, so a failed play, pause or seek leaves the
         ' deck empty.
         If DisplayMessage = True Then
 
-            ShowMessage(TextMsg & " (" & ErrNumber.ToString & ")")
+            ShowMessage(ErrorText)
             UnloadTrack()
 
         End If
