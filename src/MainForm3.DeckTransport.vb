@@ -425,12 +425,13 @@ Partial Public Class MainForm3
             FifthCheckBox.Checked = False
             FourthCheckBox.Checked = False
         End If
-        ' ChannelLengths holds the duration here. A value below 1 is rejected, and the method
-        ' returns before the file name is recorded.
+        ' ChannelLengths holds the duration here. A value below 1 is rejected: the deck is
+        ' unloaded, as after a load error, and the method returns before the file name is recorded.
         Globals.ChannelLengths(channel) = ActivePlayer.GetSoundDuration(channel)
         If Globals.ChannelLengths(channel) < 1 Then
             Globals.ChannelLengths(channel) = 0
             QueueLogMessage(UiText.InvalidDurationPrefix & channel & UiText.InvalidDurationSuffix)
+            UnloadPlayer(channel, True, False)
             Globals.IsScanning = False
             Exit Sub
         End If

@@ -38,6 +38,9 @@ Public Class MainForm3DeckTests
         Run(window, "LoadPlayer", 0, Wav("full", 1000), 0, False)
         Assert.False(Globals.IsScanning)
         Assert.Equal(1000, Globals.ChannelLengths(0))
+        ' Over a loaded track, the engine's sound is the new one: the deck is emptied, not left showing the old track.
+        Run(window, "LoadPlayer", 0, Wav("empty", 0), 0, False)
+        Assert.Equal("", Globals.ChannelNames(0))
     End Sub
 
     <Fact>
