@@ -333,6 +333,7 @@ Partial Public Class MainForm
 
         End If
         FirstTrackBar2.Value = 0
+        Globals.ChannelAdjustmentAmounts(deckIndex) = 0
         ApplyVolumeAndTempo()
         UpdateMenuChecks()
 

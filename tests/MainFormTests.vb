@@ -173,8 +173,11 @@ Public Class MainFormTests
         Dim player As MainForm = Open(0, MakeWav("tempo", 0, 300, 0))
         Dim d As Integer = Deck(player)
         player.Level8MenuItem.PerformClick()
+        ' An amount the main window's slider left on this deck is cleared with this player's slider at 0.
+        Globals.ChannelAdjustmentAmounts(d) = 300
         player.ThirdCheckBox2.Checked = True
         MouseUp(player.ThirdCheckBox2, MouseButtons.Left)
+        Assert.Equal(0.0, Globals.ChannelPercentages(d))
         Assert.Equal(Globals.AdjustmentKind.Tempo, Globals.ChannelAdjustments(d))
         Assert.True(player.FirstChannelMenuItem.Checked)
         player.FirstTrackBar2.Value = 500
