@@ -66,6 +66,7 @@ Partial Public Class MainForm3
         Dim extension As String = LCase(Globals.FileUtils.GetExtension(fileName))
         Dim count As Integer = 0
         Dim x, y As Integer
+        Dim cell As String
         Dim stream As FileStream
         Dim writer As StreamWriter
         Dim line As String
@@ -124,10 +125,14 @@ Partial Public Class MainForm3
                         line = Nothing
                         For y = 0 To Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Columns.Count - 1
                             If Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Columns(y).Width > 0 Then
+                                ' A field holding a comma or a quote is put in quotes, its quotes
+                                ' doubled, so the columns stay in place.
+                                cell = Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items(x).SubItems(y).Text
+                                If cell.Contains(",") Or cell.Contains("""") Then cell = """" & cell.Replace("""", """""") & """"
                                 If line Is Nothing Then
-                                    line = Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items(x).SubItems(y).Text
+                                    line = cell
                                 Else
-                                    line = line & "," & Globals.PlaylistViews(Globals.MainTabs.SelectedIndex).Items(x).SubItems(y).Text
+                                    line = line & "," & cell
                                 End If
                             End If
                         Next

@@ -326,15 +326,19 @@ Public Class MainForm3PlaylistTests
 
     <Fact>
     Public Sub TextAndCsvTablesHoldTheShownColumns()
-        Main("a")
-        ' The first column (a row's mark) is blank for a normal row and keeps its place.
+        Main("a, ""b""")
+        ' The first column (a row's mark) is blank for a normal row and keeps its place. A comma-separated field
+        ' with a comma or quote is quoted, so it reads back whole.
         For Each extension As String In {".txt", ".csv"}
             Dim target As String = Path.Combine(folder, "table" & Guid.NewGuid().ToString("N") & extension)
             Globals.SettingsStore.WriteSetting(UiText.ExportFileSettingKey, target, 0, -1, -1)
             window.CopyEntryItem.PerformClick()
             Dim row As ListViewItem = Globals.PlaylistViews(0).Items(0)
-            Dim cells = Enumerable.Range(0, Globals.PlaylistViews(0).Columns.Count).Select(Function(c) row.SubItems(c).Text)
-            Assert.Equal({String.Join(If(extension = ".txt", UiText.ColumnSeparator, ","), cells)}, File.ReadAllLines(target))
+            Dim cells = Enumerable.Range(0, Globals.PlaylistViews(0).Columns.Count).Select(Function(c) row.SubItems(c).Text).ToArray()
+            Using table As New FileIO.TextFieldParser(target) With {.Delimiters = {If(extension = ".txt", UiText.ColumnSeparator, ",")}, .HasFieldsEnclosedInQuotes = extension = ".csv", .TrimWhiteSpace = False}
+                Assert.Equal(cells, table.ReadFields())
+                Assert.True(table.EndOfData)
+            End Using
         Next
         ' An unknown extension writes nothing and forgets the tab's file.
         Globals.SettingsStore.WriteSetting(UiText.ExportFileSettingKey, Path.Combine(folder, "list.doc"), 0, -1, -1)
