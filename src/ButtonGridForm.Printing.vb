@@ -155,7 +155,7 @@ Partial Class ButtonGridForm
         If result = DialogResult.OK Then
             Dim extension As String
             ' Lowercased so "Photo.JPG" matches the lowercase extension. An extension matching
-            ' none of the three branches writes no file.
+            ' none of the three branches writes no file. A failed write is shown to the user.
             extension = LCase(Globals.FileUtils.GetExtension(SaveImageDialog.FileName))
             ' Captured again on every save, so the image shows the currently selected tab and
             ' fresh captions rather than an earlier capture.
@@ -164,16 +164,19 @@ Partial Class ButtonGridForm
                 Try
                     capturedImage.Save(SaveImageDialog.FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
                 Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, UiText.SaveImageTitle)
                 End Try
             ElseIf extension = UiText.GifExtension Then
                 Try
                     capturedImage.Save(SaveImageDialog.FileName, System.Drawing.Imaging.ImageFormat.Gif)
                 Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, UiText.SaveImageTitle)
                 End Try
             ElseIf extension = UiText.BmpExtension Then
                 Try
                     capturedImage.Save(SaveImageDialog.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
                 Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, UiText.SaveImageTitle)
                 End Try
             End If
         End If

@@ -109,14 +109,17 @@ Public Class ButtonGridFormTests
     Public Sub SaveImageWritesTheChosenFormatOnly()
         Dim folder = TempFolder()
         Using viewer = OpenViewer()
-            For Each pair In {Tuple.Create("keys.jpg", ImageFormat.Jpeg), Tuple.Create("keys.gif", ImageFormat.Gif), Tuple.Create("keys.BMP", ImageFormat.Bmp), Tuple.Create("keys.png", ImageFormat.Png)}
-                Dim file = Path.Combine(folder, pair.Item1)
-                WithDialogs(Sub() viewer.SaveImageMenuItem.PerformClick(),
+            ' Each save shows the file dialog; a file that can't be written (its name too long) is also reported.
+            Dim save = Function(file As String) WithDialogs(Sub() viewer.SaveImageMenuItem.PerformClick(),
                             Sub(dialog)
                                 Dim controls = AllControls(dialog)
                                 controls.OfType(Of ComboBox)().First(Function(box) box.GetType() Is GetType(ComboBox) AndAlso box.DropDownStyle = ComboBoxStyle.DropDown).Text = file
                                 controls.OfType(Of Button)().First(Function(button) button.Text = "Save").PerformClick()
-                            End Sub)
+                            End Sub).Count
+            Assert.Equal(2, save(Path.Combine(folder, New String("k"c, 300) & ".jpg")))
+            For Each pair In {Tuple.Create("keys.jpg", ImageFormat.Jpeg), Tuple.Create("keys.gif", ImageFormat.Gif), Tuple.Create("keys.BMP", ImageFormat.Bmp), Tuple.Create("keys.png", ImageFormat.Png)}
+                Dim file = Path.Combine(folder, pair.Item1)
+                Assert.Equal(1, save(file))
                 If pair.Item2 Is ImageFormat.Png Then
                     Assert.False(IO.File.Exists(file))
                 Else
