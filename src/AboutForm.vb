@@ -58,13 +58,13 @@ Partial Public Class AboutForm
         HoursValue.Text = Globals.Utility.FormatThousands(settingValue)
         settingValue = Globals.SettingsStore.ReadSetting(UiText.MinutesSettingKey, -1, -1, -1)
         MinutesValue.Text = Globals.Utility.FormatThousands(settingValue)
-        ' Minutes become milliseconds, for example 90 becomes 5,400,000. CInt throws
-        ' OverflowException above about 35,791 minutes.
-        Dim msString As String = Globals.Utility.FormatDuration(CInt(Val(Globals.SettingsStore.ReadSetting(UiText.UsedMinutesSettingKey, -1, -1, -1)) * 60000), Globals.HoursDisplayMode.Always, False)
+        ' Minutes become milliseconds, for example 90 becomes 5,400,000. CLng holds them well
+        ' beyond the 35,791 minutes that an Integer holds.
+        Dim msString As String = Globals.Utility.FormatDuration(CLng(Val(Globals.SettingsStore.ReadSetting(UiText.UsedMinutesSettingKey, -1, -1, -1)) * 60000), Globals.HoursDisplayMode.Always, False)
         ' This drops the last three characters of the formatted duration. Text shorter than three
         ' characters makes Mid throw.
         UsedMinutesValue.Text = Mid(msString, 1, Len(msString) - 3)
-        msString = Globals.Utility.FormatDuration(CInt(Val(Globals.SettingsStore.ReadSetting(UiText.FreeMinutesSettingKey, -1, -1, -1)) * 60000), Globals.HoursDisplayMode.Always, False)
+        msString = Globals.Utility.FormatDuration(CLng(Val(Globals.SettingsStore.ReadSetting(UiText.FreeMinutesSettingKey, -1, -1, -1)) * 60000), Globals.HoursDisplayMode.Always, False)
         FreeMinutesValue.Text = Mid(msString, 1, Len(msString) - 3)
         CountValueOne.Text = Globals.Utility.FormatThousands(Val(Globals.SettingsStore.ReadSetting(UiText.CountOneSettingKey, -1, -1, -1)))
         CountValueTwo.Text = Globals.Utility.FormatThousands(Val(Globals.SettingsStore.ReadSetting(UiText.CountTwoSettingKey, -1, -1, -1)))

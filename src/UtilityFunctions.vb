@@ -34,7 +34,7 @@ Public Class UtilityFunctions
     End Function
 
     ' m:ss style; hours lead only when asked (Always) or from sixty minutes (OnlyIfSixtyOrAbove); tenths on request.
-    Friend Function FormatDuration(ByVal ms As Integer, ByVal hours As Globals.HoursDisplayMode, ByVal withTenths As Boolean) As String
+    Friend Function FormatDuration(ByVal ms As Long, ByVal hours As Globals.HoursDisplayMode, ByVal withTenths As Boolean) As String
         Dim sign As String = If(ms < 0, "-", "")
         Dim t As TimeSpan = TimeSpan.FromMilliseconds(Math.Abs(CLng(ms)))
         Dim whole As Long = CLng(Math.Floor(t.TotalHours))
