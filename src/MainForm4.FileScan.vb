@@ -268,10 +268,13 @@ Partial Public Class MainForm4
     End Sub
     Private Sub RenameSelectedFile(sender As Object, e As EventArgs) Handles ApplyButton2.Click
         Dim 当前播放位置 As Integer = AudioEngine.GetCurrentPos(1)
-        ' Closed before renaming and reloaded afterwards from the renamed path in column 3.
-        AudioEngine.CloseSound(1)
-        Globals.ListViewHelper.RenameSelected(TrackListView, 3)
-        LoadSelectedSound()
+        ' Closed before renaming and reloaded afterwards from the renamed path in column 3. With
+        ' no track selected nothing is renamed and the preview stays as it is.
+        If TrackListView.SelectedItems.Count > 0 Then
+            AudioEngine.CloseSound(1)
+            Globals.ListViewHelper.RenameSelected(TrackListView, 3)
+            LoadSelectedSound()
+        End If
     End Sub
     Private Sub OnClearAllClick(sender As Object, e As EventArgs) Handles FifteenthMenuItem.Click
         ClearAllResults(sender, e)

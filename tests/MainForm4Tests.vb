@@ -159,6 +159,10 @@ Public Class MainForm4Tests
             Assert.True(IO.File.Exists(renamed))
             Assert.Equal(renamed, f.TrackListView.SelectedItems(0).SubItems(3).Text)
             Assert.True(f.AudioEngine.GetSoundDuration(1) > 100000)
+            ' With no track selected, rename asks nothing and keeps the preview.
+            f.TrackListView.SelectedItems(0).Selected = False
+            Assert.Empty(Answer(DialogResult.OK, AddressOf f.ApplyButton2.PerformClick))
+            Assert.True(f.AudioEngine.GetSoundDuration(1) > 100000)
         End Using
     End Sub
 
