@@ -337,7 +337,9 @@ Partial Public Class MainForm3
     Private Sub OnItemDrag(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemDragEventArgs)
 
         ' PendingCount holds the source tab index for the drop handler. A value above -1 there
-        ' means the rows came from a playlist and must be moved, not copied.
+        ' means the rows came from a playlist and must be moved, not copied. DoDragDrop returns
+        ' once the drop is handled or cancelled, and the index is cleared then, so a later drop
+        ' from another program moves nothing.
         Globals.PendingCount = Globals.MainTabs.SelectedIndex
         Globals.PrimaryList = sender
         Globals.ActiveList = Globals.PlaylistKind.Main
@@ -347,6 +349,7 @@ Partial Public Class MainForm3
         ' AddFilesToList looks for first.
         dropList = Globals.ListViewHelper.SelectedToOneString(Globals.PlaylistViews(Globals.MainTabs.SelectedIndex), 1, "|")
         DoDragDrop(dropList, DragDropEffects.All)
+        Globals.PendingCount = -1
 
     End Sub
 
