@@ -939,24 +939,23 @@ Partial Public Class MainForm3
 
     ''' <summary>
     ''' Asks before applying a new start level, because saved start positions were taken under the
-    ''' old one. The prompt appears only when saved positions exist and LEVEL differs from
-    ''' Globals.UpdateVersion, which the index menus refresh each time they open. With zero saved
-    ''' entries, or with the current level chosen again, nothing happens and the level is not
-    ''' written either.
+    ''' old one. Nothing happens when LEVEL equals Globals.UpdateVersion, which the index menus
+    ''' refresh each time they open. The prompt appears only when saved positions exist; with zero
+    ''' saved entries the new level is applied without asking.
     ''' </summary>
     Private Sub ConfirmApplyLevel(ByVal LEVEL As Integer)
 
         Dim ENTRY_COUNT As Integer = Globals.Registry.GetValueCount(Globals.RegistryRootKey, Globals.StartPositionKey)
 
-        If ENTRY_COUNT > 0 And Not (LEVEL = Globals.UpdateVersion) Then
+        If Not (LEVEL = Globals.UpdateVersion) Then
 
-            Dim RESULT As MsgBoxResult
+            Dim RESULT As MsgBoxResult = MsgBoxResult.Yes
 
             ' The prompt includes the entry count and a word pluralised to match it, e.g. a count
             ' of 3 with LEVEL 40 puts "3" before the word and "40" after the second part. The
             ' question icon shows Yes and No only, so any answer other than Yes leaves everything
             ' unchanged.
-            RESULT = MsgBox(UiText.ConfirmStartPrompt1 & CStr(ENTRY_COUNT) & Globals.Utility.Pluralise(UiText.ConfirmStartEntryWord, ENTRY_COUNT) & UiText.ConfirmStartPrompt2 & CStr(LEVEL) & UiText.ConfirmStartPrompt3, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, UiText.ConfirmStartTitle)
+            If ENTRY_COUNT > 0 Then RESULT = MsgBox(UiText.ConfirmStartPrompt1 & CStr(ENTRY_COUNT) & Globals.Utility.Pluralise(UiText.ConfirmStartEntryWord, ENTRY_COUNT) & UiText.ConfirmStartPrompt2 & CStr(LEVEL) & UiText.ConfirmStartPrompt3, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, UiText.ConfirmStartTitle)
 
             If RESULT = MsgBoxResult.Yes Then
 
@@ -1034,11 +1033,11 @@ Partial Public Class MainForm3
 
         Dim ENTRY_COUNT As Integer = Globals.Registry.GetValueCount(Globals.RegistryRootKey, Globals.FadePositionKey)
 
-        If ENTRY_COUNT > 0 And Not (LEVEL = Globals.UpdateVersion) Then
+        If Not (LEVEL = Globals.UpdateVersion) Then
 
-            Dim RESULT As MsgBoxResult
+            Dim RESULT As MsgBoxResult = MsgBoxResult.Yes
 
-            RESULT = MsgBox(UiText.ConfirmFadePrompt1 & CStr(ENTRY_COUNT) & Globals.Utility.Pluralise(UiText.ConfirmFadeEntryWord, ENTRY_COUNT) & UiText.ConfirmFadePrompt2 & CStr(LEVEL) & UiText.ConfirmFadePrompt3, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, UiText.ConfirmFadeTitle)
+            If ENTRY_COUNT > 0 Then RESULT = MsgBox(UiText.ConfirmFadePrompt1 & CStr(ENTRY_COUNT) & Globals.Utility.Pluralise(UiText.ConfirmFadeEntryWord, ENTRY_COUNT) & UiText.ConfirmFadePrompt2 & CStr(LEVEL) & UiText.ConfirmFadePrompt3, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, UiText.ConfirmFadeTitle)
 
             If RESULT = MsgBoxResult.Yes Then
 

@@ -237,13 +237,13 @@ Partial Public Class MainForm3
 
         oldValue = Val(Globals.SettingsStore.ReadSetting(UiText.EditItemValueKey, itemIndex, -1, -1))
 
-        ' Cancelling or typing text that is not a number gives Val 0. That 0 is stored whenever
-        ' the old value was not 0.
+        ' Typing text that is not a number gives Val 0. That 0 is stored whenever the old value
+        ' was not 0. A cancel, which returns an empty answer, stores nothing.
         answer = InputBox(UiText.EditItemPromptStart & itemIndex + 1 & UiText.EditItemPromptEnd, UiText.EditItemTitle & itemIndex + 1, oldValue)
 
         newValue = Val(answer)
 
-        If newValue <> oldValue Then
+        If newValue <> oldValue And answer <> "" Then
             Globals.SettingsStore.WriteSetting(UiText.EditItemWriteKey, newValue, itemIndex, -1, -1)
             DisplayList()
             QueueLogMessage(UiText.EditItemLogStart & itemIndex + 1 & UiText.EditItemLogMiddle & newValue)
@@ -315,13 +315,13 @@ Partial Public Class MainForm3
 
         newNumber = Val(answer)
 
-        ' Values below 1, including 0 from a cancel or from text that is not a number, are raised
-        ' to 1. A cancel therefore writes 1 unless the old value was already 1.
+        ' Values below 1, including 0 from text that is not a number, are raised to 1. A cancel,
+        ' which returns an empty answer, stores nothing.
         If newNumber < 1 Then
             newNumber = 1
         End If
 
-        If newNumber <> oldNumber Then
+        If newNumber <> oldNumber And answer <> "" Then
             Globals.SettingsStore.WriteSetting(UiText.EditNumberWriteKey, newNumber, itemIndex, -1, -1)
             DisplayList()
             QueueLogMessage(UiText.EditNumberLogStart & itemIndex + 1 & UiText.EditNumberLogMiddle & newNumber)

@@ -200,9 +200,28 @@ Public Class MainForm3WindowTests
         Return CType(GetType(MainForm3).GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(window), ToolStripMenuItem)
     End Function
 
+    ' A break ends once its ticks run out: the flag it was started with is cleared, and the end is logged once.
+    <Fact>
+    Public Sub ABreakEndsWhenItsTimeoutIsReached()
+        Start()
+        Globals.SettingsStore.WriteSetting(UiText.BreakTimeoutSetting, 2, -1, -1, -1)
+        Globals.SettingsStore.WriteSetting(UiText.BreakActiveSetting, True, -1, -1, -1)
+        Globals.ProgressValue = 0
+        For tick As Integer = 1 To 3
+            Run("OnRefreshTick", Nothing, EventArgs.Empty)
+            Assert.Equal(tick < 2, CBool(Setting(UiText.BreakActiveSetting)))
+        Next
+        Assert.Equal(1, Globals.PendingMiniPlayerQueue.Cast(Of String)().Count(Function(m) m.Contains(UiText.BreakEndedMessage)) + If(window.ContentTextBox.Text.Contains(UiText.BreakEndedMessage), 1, 0))
+    End Sub
+
     <Fact>
     Public Sub StartMarkerLevelAsksDropsTheSavedStartsAndRedetectsTheLoadedDeck()
         Start()
+        ' With no saved starts, a level is taken without a question.
+        Globals.Registry.DeleteRegistryKey(Globals.RegistryRootKey, Globals.StartPositionKey)
+        Raise(window.PrimaryIndexMenu, "OnDropDownOpened", EventArgs.Empty)
+        Assert.Empty(Answer(Sub() window.ConfirmLevel20MenuItem.PerformClick()))
+        Assert.Equal("20", Setting(UiText.ConfirmStartLevelKey))
         Dim track As String = Wav("marker")
         Globals.PlayStats.SetStartPosition(track, 1234)
         Run("LoadPlayer", 0, track, 0, False)
@@ -256,6 +275,11 @@ Public Class MainForm3WindowTests
         Assert.Equal("1", Setting(UiText.EditNumberValueKey, 0))
         Answer(Sub() window.EditTextMenuItem.PerformClick(), "")
         Assert.Equal("intro", Setting(UiText.EditTextValueKey, 0))
+        ' Cancel keeps the stored value and number.
+        Answer(Sub() window.EditNumberMenuItem.PerformClick(), "4")
+        FormTesting.Answer(DialogResult.Cancel, Sub() window.EditItemMenuItem.PerformClick())
+        FormTesting.Answer(DialogResult.Cancel, Sub() window.EditNumberMenuItem.PerformClick())
+        Assert.Equal({"7", "4"}, {Setting(UiText.EditItemValueKey, 0), Setting(UiText.EditNumberValueKey, 0)})
     End Sub
 
     <Fact>
