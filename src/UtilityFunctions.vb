@@ -36,7 +36,7 @@ Public Class UtilityFunctions
     ' m:ss style; hours lead only when asked (Always) or from sixty minutes (OnlyIfSixtyOrAbove); tenths on request.
     Friend Function FormatDuration(ByVal ms As Long, ByVal hours As Globals.HoursDisplayMode, ByVal withTenths As Boolean) As String
         Dim sign As String = If(ms < 0, "-", "")
-        Dim t As TimeSpan = TimeSpan.FromMilliseconds(Math.Abs(CLng(ms)))
+        Dim t As TimeSpan = TimeSpan.FromMilliseconds(Math.Abs(ms))
         Dim whole As Long = CLng(Math.Floor(t.TotalHours))
         Dim text As String
         If hours = Globals.HoursDisplayMode.Always OrElse (hours = Globals.HoursDisplayMode.OnlyIfSixtyOrAbove AndAlso whole > 0) Then
